@@ -1,0 +1,4 @@
+Partial Class frmAssembPP
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmPanne
+    Inherits System.Windows.Forms.Form
+
+End Class

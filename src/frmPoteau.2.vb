@@ -1,0 +1,474 @@
+Imports System.IO
+
+Partial Public Class frmPoteau
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Mz and dz can be edited only while the distributed-load option is checked; unchecking it
+    ''' also empties them, so no earlier value stays in a disabled box.
+    ''' </summary>
+    Private Sub RbtnMomentQrepartieZ_CheckedChanged(sender As Object, e As EventArgs)
+        ' effort intérieur variable suivant l'axe Z
+        If RbtnMzQrepartie.Checked = True Then
+            TextMz.Enabled = True
+            Textdz.Enabled = True
+            ' Focus moves to Mz, the first of the two fields that have just been enabled.
+            TextMz.Focus()
+        Else
+            TextMz.Text = ""
+            TextMz.Enabled = False
+            Textdz.Text = ""
+            Textdz.Enabled = False
+        End If
+    End Sub
+
+    Private Sub BtnLtBeam_Click_1(sender As Object, e As EventArgs)
+        Try
+            ' The executable is resolved against the current working directory, not the program
+            ' folder; the file dialogs set RestoreDirectory, so browsing in them does not move it.
+            Dim pathToLtBeamExe = Directory.GetCurrentDirectory()
+            Dim startExcel As New System.Diagnostics.ProcessStartInfo(pathToLtBeamExe + "\LTBeam\ltbeam.exe")
+            ' A missing executable or a refused start ends in the warning below instead of
+            ' stopping the program.
+            Process.Start(startExcel)
+
+        Catch ex As Exception
+            ' Local error variable:
+            Dim strError As String = String.Empty
+            ' Error messages:
+            strError = "Problème d'accés au logiciel LTBeam" + Environment.NewLine +
+                       "Exception: " + Environment.NewLine +
+                       ex.Message + Environment.NewLine + ex.StackTrace
+            MessageBox.Show(strError, "Calculette Métal :  Module d'appel au logiciel LtBeam", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    'bouton d'aide 
+    Private Sub BtnHlpNoDevers_Click(sender As Object, e As EventArgs)
+        ' Each help button differs only in the page number written to FichierAide before Show; the
+        ' numbers 1 to 10 are each used by exactly one button.
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 2
+        Fenetre_aide.Show()
+    End Sub
+    Private Sub BtnHlpNoDevers1_Click(sender As Object, e As EventArgs)
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 6
+        Fenetre_aide.Show()
+    End Sub
+    Private Sub BtnHlpMtExtremite_Click_1(sender As Object, e As EventArgs)
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 1
+        Fenetre_aide.Show()
+    End Sub
+    Private Sub BtnHlpMtExtremite1_Click(sender As Object, e As EventArgs)
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 7
+        Fenetre_aide.Show()
+    End Sub
+    Private Sub BtnHlpChargeTransDevers_Click(sender As Object, e As EventArgs)
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 3
+        Fenetre_aide.Show()
+    End Sub
+    Private Sub BtnHlpDeversMtQ_Click(sender As Object, e As EventArgs)
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 4
+        Fenetre_aide.Show()
+    End Sub
+    Private Sub BtnHlpLTBeam_Click(sender As Object, e As EventArgs)
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 5
+        Fenetre_aide.Show()
+    End Sub
+    Private Sub BtnHlpChargeTransPonct1_Click(sender As Object, e As EventArgs)
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 8
+        Fenetre_aide.Show()
+    End Sub
+    Private Sub BtnHlpChargeTransPonct2_Click(sender As Object, e As EventArgs)
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 9
+        Fenetre_aide.Show()
+    End Sub
+    Private Sub BtnHlpDeversMtQ1_Click(sender As Object, e As EventArgs)
+        Dim Fenetre_aide = New frmAide
+        FichierAide = 10
+        Fenetre_aide.Show()
+    End Sub
+
+    '     SELECTION MODE DE CALCUL
+
+    Private Sub BtnCalcul_Click(sender As Object, e As EventArgs) Handles BtnCalcul.Click
+
+        Dim Lcry, Lcrz, Lt, lc, Ned, MyEdh, MzEdh, MyEdb, MzEdb, VyEdh, VzEdh, VyEdb, VzEdb, C1, C2, dy, dz As Double
+        Dim q, Mz, Mcr, Zg, Kcy As Double
+        Dim l_barre, My_Crit, Chi, Np_crit, Chi_maj_LT, Mrd_maj_LT, Sigma12, Sigma3 As Double
+        Dim Type_Profil, MODE_Profil, fy, MODE_De, DiagMTz, Classe As Integer
+        Try
+
+            Dim message As String
+            Dim verif As Boolean = True
+
+            Lecture(Lcry, Lcrz, Lt, lc, Ned, MyEdh, MzEdh, MyEdb, MzEdb, VyEdh, VzEdh, VyEdb, VzEdb, C1, C2, dy, dz, q, Mz, Mcr, Zg, fy, MODE_Profil, Type_Profil, MODE_De, DiagMTz, Kcy)
+            ' Only the first missing length is reported, and the calculation runs only when Lt,
+            ' Lcry and Lcrz are all non-zero.
+            If Lt = 0 Then
+                message = "Longueur libre de torsion non renseigné"
+                MessageBox.Show(message, "Calculette Métal :  Calcul poteau", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf Lcry = 0 Then
+                message = "Longueur de flambement suivant YY non renseigné"
+                MessageBox.Show(message, "Calculette Métal :  Calcul poteau", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf Lcrz = 0 Then
+                message = "Longueur de flambement suivant ZZ non renseigné"
+                MessageBox.Show(message, "Calculette Métal :  Calcul poteau", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Else
+
+                ' These weak-axis results start at zero before being passed to Calcul_Poteau.
+                Dim Chi_ltmin As Double = 0.0    'facteur reduction pour flambement flexion suivant l'axe faible    
+                Dim Chi_maj_LTmin As Double = 0.0  ' facteur chi_maj_LT_min
+                Dim slender_LTMin As Double = 0.0    'élancement adimmensionnel de déversement suivant l'axe faible
+                Calcul_Poteau(Ned, MyEdh, MzEdh, MyEdb, MzEdb, VyEdh, VzEdh, VyEdb, VzEdb, MODE_Profil, Type_Profil, fy, Lcry, Lcrz, Lt, lc, MODE_De, DiagMTz, C1, C2, dy, dz, q, Mz, Mcr, Zg, verif, Classe, l_barre, My_Crit, Chi, Np_crit, Chi_maj_LT, Mrd_maj_LT, Sigma12, Sigma3, slender_LTMin, Chi_ltmin, Chi_maj_LTmin, Kcy, Note_de_calcul)
+
+
+                ' Results are displayed and the tab switched only while verif is still True after
+                ' Calcul_Poteau.
+                If verif = True Then
+                    ' The smaller critical value governs: below Np_crit the label names the weak
+                    ' axis, otherwise the strong axis, and a tie falls to the strong-axis text.
+                    If My_Crit < Np_crit Then
+                        lblFlambRetenu.Text = "Effort critique de flambement retenu dans le sens de l'axe faible (petite inertie) :"
+                        ' The right edge stays at x = 196 + 183 = 379, so longer text grows to the
+                        ' left; a label 300 wide starts at 79.
+                        lblFlambRetenu.Left = 196 - lblFlambRetenu.Width + 183
+
+                    Else
+                        lblFlambRetenu.Text = "Effort critique de flambement retenu dans le sens de l'axe fort (grande inertie) :"
+                        lblFlambRetenu.Left = 196 - lblFlambRetenu.Width + 183
+                    End If
+                    Affichage_Resultat(Classe, l_barre, My_Crit, Chi, Np_crit, Chi_maj_LT, Sigma3, Sigma12, Mrd_maj_LT, slender_LTMin, Chi_ltmin, Chi_maj_LTmin, Ned)
+                    My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+                    ' Tab indexes start at zero, so 3 selects the fourth tab.
+                    TC1.SelectTab(3)
+
+                End If
+            End If
+
+        Catch ex As Exception
+            ' Local error variable:
+            Dim strError As String = String.Empty
+            ' Error messages:
+            strError = "Calcul non exécuté" + Environment.NewLine +
+                       "Exception: " + Environment.NewLine +
+                       ex.Message + Environment.NewLine + ex.StackTrace
+            MessageBox.Show(strError, "Calculette Métal :  Calcul poteau", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+
+    End Sub
+    '  ENREGISTRMENT DES DONNEES
+    Private Sub BtnSauvegarde_Click(sender As Object, e As EventArgs) Handles BtnSauvegarde.Click
+
+        Dim Lcry, Lcrz, Lt, lc, Ned, MyEdh, MzEdh, MyEdb, MzEdb, VyEdh, VzEdh, VyEdb, VzEdb, C1, C2, dy, dz As Double
+        Dim q, Mz, Mcr, Zg, Kcy As Double
+        Dim Type_Profil, MODE_Profil, fy, MODE_De, DiagMTz As Integer
+        Dim SauveguardeFenetre As New SaveFileDialog()
+        Dim verif As Boolean = True
+        Dim filename As String
+
+        Try
+
+            Dim message As String
+
+            SauveguardeFenetre.Title = "Enregistrer le projet sous ..."
+            ' The data folder is a sibling of the working directory, that is, the working
+            ' directory's parent plus "\data".
+            SauveguardeFenetre.InitialDirectory = Directory.GetParent(Directory.GetCurrentDirectory()).ToString + "\data"
+
+            SauveguardeFenetre.Filter = "Fichiers textes (*.txt)|*.txt|Tous les fichiers (*.*)|*.*"
+            SauveguardeFenetre.FilterIndex = 1
+            SauveguardeFenetre.RestoreDirectory = True
+
+            ' The dialog result is not read; a new dialog left by Cancel keeps an empty FileName,
+            ' and the next test catches that.
+            SauveguardeFenetre.ShowDialog()
+
+            If SauveguardeFenetre.FileName <> "" Then
+                ' The values are taken from the form at the moment of saving, not from the last
+                ' calculation.
+                Lecture(Lcry, Lcrz, Lt, lc, Ned, MyEdh, MzEdh, MyEdb, MzEdb, VyEdh, VzEdh, VyEdb, VzEdb, C1, C2, dy, dz, q, Mz, Mcr, Zg, fy, MODE_Profil, Type_Profil, MODE_De, DiagMTz, Kcy)
+                If verif = False Then
+                    Exit Sub
+                End If
+                filename = SauveguardeFenetre.FileName
+                Ecriture_fichier(filename, Lcry, Lcrz, Lt, lc, Ned, MyEdh, MzEdh, MyEdb, MzEdb, VyEdh, VzEdh, VyEdb, VzEdb, C1, C2, dy, dz, q, Mz, Mcr, Zg, fy, MODE_Profil, Type_Profil, MODE_De, DiagMTz, Kcy)
+
+            End If
+
+        Catch ex As Exception
+            ' Local error variable:
+            Dim strError As String = String.Empty
+            ' Error messages:
+            strError = "Le fichier n'a pas pu être ouvert ou écrit." + Environment.NewLine +
+                         "Vérifiez le nom du fichier, le chemin d'accès et la permission de lire ou d'écrire dans le répertoire indiqué." + Environment.NewLine +
+                         "Exception: " + Environment.NewLine +
+                         ex.Message + Environment.NewLine + ex.StackTrace
+            MessageBox.Show(strError, "Module Sauvegarde", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' The save format is a header line followed by five lines of space-separated values, holding
+    ''' 3, 4, 5, 4 and 11 fields; Lecture_chaine reads them back in this exact order, so both must
+    ''' change together.
+    ''' </summary>
+    Private Sub Ecriture_fichier(filename As String, Lcry As Double, Lcrz As Double, Lt As Double, lc As Double, Ned As Double, MyEdh As Double, MzEdh As Double, MyEdb As Double, MzEdb As Double, VyEdh As Double, VzEdh As Double, VyEdb As Double, VzEdb As Double, C1 As Double, C2 As Double, dy As Double, dz As Double, q As Double, Mz As Double, Mcr As Double, Zg As Double, fy As Integer, Mod_Prof As Integer, type_prof As Integer, Deversement As Integer, DiagMtZ As Integer, Kcy As Double)
+        Dim sw As StreamWriter = Nothing
+        Try
+            ' CreateText overwrites any existing file of that name.
+            sw = File.CreateText(filename)
+            sw.WriteLine("Fichier de sauvegarde de données pour le calcul de poteau")
+            sw.WriteLine(Mod_Prof & " " & type_prof & " " & fy)
+            ' The numbers are written with the current culture and read back with CDbl, which also
+            ' uses the current culture, so a file reads back correctly under the same regional
+            ' settings.
+            sw.WriteLine(Lcry & " " & Lcrz & " " & Lt & " " & lc)
+            sw.WriteLine(Ned & " " & MyEdh & " " & MzEdh & " " & VyEdh & " " & VzEdh)
+            ' The bottom line carries no axial force; only the top line holds Ned.
+            sw.WriteLine(MyEdb & " " & MzEdb & " " & VyEdb & " " & VzEdb)
+            sw.WriteLine(Deversement & " " & C1 & " " & C2 & " " & dy & " " & dz & " " & q & " " & Mz & " " & Mcr & " " & Zg & " " & DiagMtZ & " " & Kcy)
+            sw.Flush()
+
+        Catch ex As Exception
+            ' Local error variable:
+            Dim strError As String = String.Empty
+            ' Error messages:
+            strError = "Le fichier n'a pas pu être ouvert ou écrit." + Environment.NewLine +
+                         "Vérifiez le nom du fichier, le chemin d'accès et la permission de lire ou d'écrire dans le répertoire indiqué." + Environment.NewLine +
+                         "Exception: " + Environment.NewLine +
+                         ex.Message + Environment.NewLine + ex.StackTrace
+            MessageBox.Show(strError, "Module d'écriture", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Finally
+            ' Closing in Finally releases the file even when a write has failed.
+            If sw IsNot Nothing Then sw.Close()
+        End Try
+
+    End Sub
+    ' ON OUVRE UN FICHIER 
+    Private Sub BtnFichier_Click(sender As Object, e As EventArgs) Handles BtnFichier.Click
+        Dim fic As String
+        Dim verif As Boolean = True
+        Dim Lcry, Lcrz, Lt, lc, Ned, MyEdh, MzEdh, MyEdb, MzEdb, VyEdh, VzEdh, VyEdb, VzEdb, C1, C2, dy, dz As Double
+        Dim q, Mz, Mcr, Zg, Kcy As Double
+        Dim Type_Profil, MODE_Profil, fy, MODE_De, DiagMTz As Integer
+
+        Try
+
+            OpenFileDialog1.Title = "Ouvrir le projet"
+            ' The open dialog starts in the same sibling data folder as the save dialog.
+            OpenFileDialog1.InitialDirectory = Directory.GetParent(Directory.GetCurrentDirectory()).ToString + "\data"
+            OpenFileDialog1.Filter = "Fichiers textes (*.txt)|*.txt|Fichiers textes (*.rtf)|*.rtf|Tous les fichiers (*.*)|*.*"
+            OpenFileDialog1.FilterIndex = 1
+            OpenFileDialog1.RestoreDirectory = True
+
+            OpenFileDialog1.ShowDialog()
+
+            If OpenFileDialog1.FileName <> "" Then
+                fic = OpenFileDialog1.FileName
+                Lecture_chaine(fic, Lcry, Lcrz, Lt, lc, Ned, MyEdh, MzEdh, MyEdb, MzEdb, VyEdh, VzEdh, VyEdb, VzEdb, C1, C2, dy, dz, q, Mz, Mcr, Zg, fy, MODE_Profil, Type_Profil, MODE_De, DiagMTz, Kcy, verif)
+                ' Lecture_chaine has already shown its own message, so here the routine only
+                ' stops.
+                If verif = False Then
+                    Exit Sub
+                End If
+
+                ' The form is refreshed only after every line has been read without error.
+                Affichage_Page1_2(Lt, Lcry, Lcrz, lc, Ned, MyEdh, MzEdh, MyEdb, MzEdb, VyEdh, VzEdh, VyEdb, VzEdb, dy, MODE_De, C1, C2, Zg, q, Mcr, DiagMTz, Mz, dz, MODE_Profil, Type_Profil, fy, Kcy)
+
+            End If
+
+        Catch ex As Exception
+            ' Local error variable:
+            Dim strError As String = String.Empty
+            ' Error messages:
+            strError = "Le fichier n'a pas pu être ouvert ou lu." + Environment.NewLine +
+                         "Vérifiez le nom du fichier, le chemin d'accès et la permission de lire ou d'écrire dans le répertoire indiqué." + Environment.NewLine +
+                         "Exception: " + Environment.NewLine +
+                         ex.Message + Environment.NewLine + ex.StackTrace
+            MessageBox.Show(strError, "Module d'appel au module de lecture", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    '///////////////////////////////////////////////////////////////////////////////////////////
+    ' LECTURE DU FICHIER INPUT
+    ' module de lecture de fichier nouvelle version 2017
+    Private Sub Lecture_chaine(ByRef filename As String, ByRef Lcry As Double, ByRef Lcrz As Double, ByRef Lt As Double, ByRef lc As Double, ByRef Ned As Double, ByRef MyEdh As Double, ByRef MzEdh As Double, ByRef MyEdb As Double,
+                               ByRef MzEdb As Double, ByRef VyEdh As Double, ByRef VzEdh As Double, ByRef VyEdb As Double, ByRef VzEdb As Double, ByRef C1 As Double, ByRef C2 As Double, ByRef dy As Double, ByRef dz As Double,
+                               ByRef q As Double, ByRef Mz As Double, ByRef Mcr As Double, ByRef Zg As Double, ByRef fy As Integer, ByRef Mod_Prof As Integer, ByRef type_prof As Integer, ByRef Deversement As Integer, ByRef DiagMtZ As Integer, ByRef Kcy As Double, ByRef Verif As Boolean)
+        Dim sr As StreamReader = Nothing
+        Dim s As String
+        ' Only indexes 1 to 11 are filled and read; index 0 is never used.
+        Dim word(0 To 20) As String
+
+
+        Verif = True
+
+        Try
+            sr = File.OpenText(filename)
+            ' The first line is the header written by Ecriture_fichier, and its text is skipped
+            ' without being checked.
+            s = sr.ReadLine()
+            s = sr.ReadLine()
+            ' The last argument gives the number of fields expected on the line. On a failed line
+            ' the routine stops: values already read stay assigned, and the caller sees Verif
+            ' False and displays nothing.
+            Lecture_Gen(s, word, Verif, 3, True)
+            If Verif = False Then
+                MessageBox.Show("Défaut de lecture sur la ligne " + s, "EC3 - Module Poteau : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+
+            Mod_Prof = CInt(word(1))  '  mode profil 
+            type_prof = CInt(word(2)) ' profil , creux ou poutre , soudé ou non 
+            fy = CInt(word(3))    '  limite élastique 
+
+
+            s = sr.ReadLine()
+            Lecture_Gen(s, word, Verif, 4, True)
+            If Verif = False Then
+                MessageBox.Show("Défaut de lecture sur la ligne " + s, "EC3 - Module Poteau : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+
+            Lcry = CDbl(word(1))  ' Longueur de flambement suivant YY
+            Lcrz = CDbl(word(2))  ' Longueur de flambement suivant ZZ
+            Lt = CDbl(word(3))  '   longueur (distance des appuis issus de l'analyse globale)
+            lc = CDbl(word(4))  '   longueur critique
+
+            s = sr.ReadLine()
+            Lecture_Gen(s, word, Verif, 5, True)
+            If Verif = False Then
+                MessageBox.Show("Défaut de lecture sur la ligne " + s, "EC3 - Module Poteau : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+
+            Ned = CDbl(word(1))  ' effort de compression en MN haut
+            MyEdh = CDbl(word(2))  ' moment fléchissant suivant YY de calcul en haut
+            MzEdh = CDbl(word(3))  ' moment fléchissant suivant ZZ de calcul en haut
+            VyEdh = CDbl(word(4))  ' effort tranchant suivant YY de calcul en haut
+            VzEdh = CDbl(word(5))  ' effort tranchant suivants ZZ de calcul en haut
+
+            s = sr.ReadLine()
+            Lecture_Gen(s, word, Verif, 4, True)
+            If Verif = False Then
+                MessageBox.Show("Défaut de lecture sur la ligne " + s, "EC3 - Module Poteau : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+
+            MyEdb = CDbl(word(1))  ' moment fléchissant suivant YY de calcul en bas
+            MzEdb = CDbl(word(2))  ' moment fléchissant suivant ZZ de calcul en bas
+            VyEdb = CDbl(word(3))  ' effort tranchant suivant YY de calcul en bas
+            VzEdb = CDbl(word(4))  ' effort tranchant suivants ZZ de calcul  en bas
+
+            s = sr.ReadLine()
+            Lecture_Gen(s, word, Verif, 11, True)
+            If Verif = False Then
+                MessageBox.Show("Défaut de lecture sur la ligne " + s, "EC3 - Module Poteau : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+            ' This line must hold 11 fields, in the same order that Ecriture_fichier writes them.
+            Deversement = CInt(word(1))
+            C1 = CDbl(word(2))
+            C2 = CDbl(word(3))
+            dy = CDbl(word(4))
+            dz = CDbl(word(5))
+            q = CInt(word(6))
+            Mz = CDbl(word(7))
+            Mcr = CDbl(word(8))
+            Zg = CDbl(word(9))
+            DiagMtZ = CInt(word(10))
+            Kcy = CDbl(word(11))
+
+        Catch ex As Exception
+            ' Local error variable:
+            Dim strError As String = String.Empty
+            ' Error messages:
+            strError = "Le fichier n'a pas pu être ouvert ou lu." + Environment.NewLine +
+                       "Vérifiez le nom du fichier, le chemin d'accès et la permission de lire ou d'écrire dans le répertoire indiqué." + Environment.NewLine +
+                       "Exception: " + Environment.NewLine +
+                       ex.Message + Environment.NewLine + ex.StackTrace
+            MessageBox.Show(strError, "Module d'appel au module lecture_chaine", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ' Verif False tells BtnFichier_Click not to display partly read values.
+            Verif = False
+        Finally
+            If sr IsNot Nothing Then sr.Close()
+        End Try
+
+
+    End Sub
+
+    'Note de calcul 
+    Private Sub BtnNoteCalcul_Click(sender As Object, e As EventArgs) Handles BtnNoteCalcul.Click
+        Dim Afficher As New Editeur.frmEdit
+
+        ' The path is Aff.msgResult, a backslash, and then the report name.
+        Afficher.Affichage_frmEdit(Aff.msgResult + "\" + Note_de_calcul)
+    End Sub
+
+    ' test qsi  valeur est numérique
+    Private Function IsNumeric(ByVal Expression As Object) As Boolean
+        Dim isNum As Boolean
+
+        Dim retNum As Double
+
+        ' This uses the invariant culture with NumberStyles.Any: "1.5" passes, "1,5" also passes
+        ' (the comma is read as a group separator, giving 15), and Nothing or "" gives False.
+        isNum = Double.TryParse(Convert.ToString(Expression), System.Globalization.NumberStyles.Any, System.Globalization.NumberFormatInfo.InvariantInfo, retNum)
+        Return isNum
+    End Function
+
+    ' bouton d'aide pour l'affciahge du guide utilisateur :
+    Private Sub BtnAide_Click(sender As Object, e As EventArgs)
+        ' GUIDE EN LIGNE 
+        Dim pathNotice As String = String.Empty
+
+        Try
+            ' Lecteur pdf par défaut (pour etre récupéré dynamiquement)
+            pathNotice = Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\.pdf\OpenWithList", "C", "")
+
+            If pathNotice Is Nothing Then
+                MessageBox.Show("Impossible d'accèder au lecteur pdf par défaut!" &
+                                    System.Environment.NewLine &
+                                    "Affichage de la notice du logiciel annulé.",
+                                    "Calculette Métal - Lecteur pdf par défaut",
+                                    System.Windows.Forms.MessageBoxButtons.OK,
+                                    System.Windows.Forms.MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+
+            ' The notice is looked up in the program folder, not in the current working directory.
+            Dim pathDossier As String = My.Application.Info.DirectoryPath
+            Dim startInfo As New ProcessStartInfo(pathNotice)
+            startInfo.WindowStyle = ProcessWindowStyle.Normal
+
+            ' Démarrage du fichier avec le lecteur pdf par défaut:
+            startInfo.Arguments = pathDossier + "\Calculette_Metal_Notice.pdf"
+            ' Process.Start receives the notice path itself, so the shell opens it with whatever
+            ' application is associated with .pdf.
+            Process.Start(startInfo.Arguments)
+
+
+        Catch ex As Exception
+            Dim strError As String = String.Empty
+
+            strError = "Impossible d'afficher le manuel d'utilisation" + Environment.NewLine +
+                           "Exception: " + Environment.NewLine +
+                           ex.Message + Environment.NewLine + ex.StackTrace
+            MessageBox.Show(strError, "Calculette Métal : appel à la notice", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    Private Sub BtnQuitter_Click(sender As Object, e As EventArgs)
+        Me.Close()
+    End Sub
+End Class
