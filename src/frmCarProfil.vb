@@ -1,0 +1,4 @@
+Public Class frmCarProfil
+    Inherits System.Windows.Forms.Form
+    ' Contenu : voir l'issue du module.
+End Class
