@@ -74,7 +74,7 @@ Namespace To_Rtf
         Public Sub New(output As TextWriter, font As Font)
             If output Is Nothing Then Throw New ArgumentNullException(NameOf(output))
             _out = output
-            _fontName = If(font Is Nothing, "Times New Roman", font.Name)
+            _fontName = If(font Is Nothing, "Serif", font.Name)
             _fontSize = If(font Is Nothing, 12.0F, font.SizeInPoints)
             _fontHalfPoints = CInt(Math.Round(_fontSize * 2))
         End Sub
