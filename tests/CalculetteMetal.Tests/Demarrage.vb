@@ -15,6 +15,13 @@ Public Class Demarrage
         m = Menu()
         Assert.Equal("bureau_acier", General.Aff.Redacteur)
         Assert.Empty(Messages)
-        m.Dispose()
+
+        Reponse = DialogResult.No
+        m.Close()
+        Assert.Equal({"Voulez-vous quitter l'application ?"}, Messages)
+        Assert.False(m.IsDisposed)
+        Reponse = DialogResult.Yes
+        m.Close()
+        Assert.True(m.IsDisposed)
     End Sub
 End Class
