@@ -321,16 +321,17 @@ Module General
 
 
     ''' <summary>
-    ''' Splits a full path at its last backslash: Racine gets the folder, and toto keeps the
-    ''' backslash plus the name, so "C:\a\b.txt" gives "C:\a" and "\b.txt". With no backslash,
-    ''' Substring throws, a message is shown, Verif becomes False and Racine is unchanged.
+    ''' Splits a full path at its last backslash or slash (Mono's dialogs give "/"): Racine gets
+    ''' the folder, and toto keeps the separator plus the name, so "C:\a\b.txt" gives "C:\a" and
+    ''' "\b.txt". With no separator, Substring throws, a message is shown, Verif becomes False and
+    ''' Racine is unchanged.
     ''' </summary>
     Sub Lecture_chaine_Racine(ByRef toto As String, ByRef Racine As String, ByRef Verif As Boolean)
         Try
             toto.Trim(New Char() {Chr(32), Chr(44), Chr(59), Chr(95), Chr(58)})
 
-            Racine = toto.Substring(0, toto.LastIndexOf("\"))
-            toto = toto.Substring(toto.LastIndexOf("\"), toto.Length - toto.LastIndexOf("\"))
+            Racine = toto.Substring(0, toto.LastIndexOfAny({"\"c, "/"c}))
+            toto = toto.Substring(toto.LastIndexOfAny({"\"c, "/"c}))
         Catch ex As Exception
             MessageBox.Show("Erreur lors de la lecture de la chaine " + toto.ToString() + Environment.NewLine +
                             ex.Message + ex.StackTrace, "Module Lecture_Chaine",
@@ -559,7 +560,7 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
                         ' the XML files are loaded on this path.
                         Exit Sub
                     End If
-                    Nom_Fichier_Panne = titi(1)
+                    Nom_Fichier_Panne = toto.Trim()
 
                     toto = F_Objet.ReadLine()
                     Call Lecture_Gen(toto, titi, Verif, 1)
@@ -568,7 +569,7 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Acier = titi(1)
+                    Nom_Fichier_Acier = toto.Trim()
 
                     toto = F_Objet.ReadLine()
                     Call Lecture_Gen(toto, titi, Verif, 1)
@@ -577,7 +578,7 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Affaire = titi(1)
+                    Nom_Fichier_Affaire = toto.Trim()
 
                 Case 2
 
@@ -588,7 +589,7 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Poutre = titi(1)
+                    Nom_Fichier_Poutre = toto.Trim()
 
                     toto = F_Objet.ReadLine()
                     Call Lecture_Gen(toto, titi, Verif, 1)
@@ -597,7 +598,7 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Acier = titi(1)
+                    Nom_Fichier_Acier = toto.Trim()
 
                     toto = F_Objet.ReadLine()
                     Call Lecture_Gen(toto, titi, Verif, 1)
@@ -606,7 +607,7 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Affaire = titi(1)
+                    Nom_Fichier_Affaire = toto.Trim()
 
             End Select
 
