@@ -446,7 +446,7 @@ Partial Module EC3
                 If .Chge.Q_s > 0.1 Then rtf.WriteString(" + 1.5ψ0.Q autre")
                 rtf.Bold = False
                 rtf.NewLine()
-                CombE.Charge_Pondere = (1.35 * .Chge.Gtot + 1.5 * .Chge.Sn * .Chge.ψ0sn) * Cos(.Pente) + 1.5 * .Chge.Wdep * .Couv_Iso * .Axe + .Chge.ψ0q * .Chge.Q * (Cos(.Pente)) 'Mise en pression de l'appui côté pente par la neige et l'accumulation de neige contre le mur
+                CombE.Charge_Pondere = (1.35 * .Chge.Gtot + 1.5 * .Chge.Sn * .Chge.ψ0sn) * Cos(.Pente) + 1.5 * .Chge.Wdep * .Couv_Iso * .Axe + 1.5 * .Chge.ψ0q * .Chge.Q * (Cos(.Pente)) 'Mise en pression de l'appui côté pente par la neige et l'accumulation de neige contre le mur
                 rtf.WriteString("...Charge suivant l'axe fort de la panne : " & CombE.Charge_Pondere.ToString("#,##0.0") & " daN/ml")
                 rtf.NewLine()
                 CombF.Charge_Pondere = (1.35 * .Chge.Gtot + 1.5 * .Chge.Sn * .Chge.ψ0sn) * (Sin(.Pente)) + 1.5 * .Chge.ψ0q * .Chge.Q * Sin(.Pente)

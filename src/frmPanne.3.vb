@@ -142,22 +142,22 @@ Partial Public Class frmPanne
     Private Sub TextS_tole_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtS_tole.KeyPress
         Call Gestion_Keypress(e, TxtS_tole, True, False)
     End Sub
-    Private Sub TextMcr_Enter(sender As Object, e As EventArgs)
+    Private Sub TextMcr_Enter(sender As Object, e As EventArgs) Handles TxtMcr.Enter, TxtMcr.Click
         TxtMcr.SelectionStart = 0
         TxtMcr.SelectionLength = TxtMcr.Text.Length
     End Sub
 
-    Private Sub TextMcr_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextMcr_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TxtMcr.KeyPress
         Call Gestion_Keypress(e, TxtMcr, True, False)
     End Sub
 
 #End Region
 
-    Private Sub frmPanne_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmPanne_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
     End Sub
 
-    Private Sub frmPanne_Load(sender As Object, e As EventArgs)
+    Private Sub frmPanne_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ChkbFauxPlafProjete.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         ChkbFauxPlafProjete.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -356,7 +356,7 @@ Partial Public Class frmPanne
 
             If .Chge.Q_autre Then
                 Me.ChkbAutreChargeVariable.Checked = True
-                Me.TxtQ.Text = .Chge.Q.ToString("##0.00")
+                Me.TxtQ.Text = .Chge.Q_s.ToString("##0.00")
                 Me.TxtPsi0Q.Text = .Chge.ψ0q.ToString("#0.00")
                 Me.TxtPsi2Q.Text = .Chge.ψ2Q.ToString("#0.00")
             Else

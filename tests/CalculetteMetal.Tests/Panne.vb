@@ -1,0 +1,148 @@
+Imports System.Reflection
+
+''' <summary>
+''' Pannes de toiture (frmPanne) et rigidité en cisaillement des tôles (frmS_tole), ouvertes depuis
+''' le menu. L'exemple : panne P1, IPE 160 S235, 6 m, entraxe 2 m, pente 10 %, une lierne.
+''' </summary>
+Public Class Panne
+    Private Function Fenetre() As frmPanne
+        Dossier()
+        Dim f As frmPanne = Ouvrir(Of frmPanne)(Menu().BtnPanne)
+        Messages.Clear()
+        Return f
+    End Function
+
+    Private Sub Exemple(f As frmPanne)
+        f.txtNomPanne.Text = "P1"
+        f.TextCouv.Text = "15" : f.TextGautre.Text = "5"
+        f.ChkbNeige.Checked = True : f.TxtSn.Text = "45"
+        f.ChkbVent.Checked = True : f.TxtVsurp.Text = "60" : f.TxtVdep.Text = "20"
+        f.CBMod.SelectedIndex = 1 : f.CBDim.SelectedItem = "160" : f.CBacier.SelectedIndex = 0
+        f.TextL.Text = "6" : f.Textaxe.Text = "2" : f.TextPente.Text = "10"
+        f.CBlierne.SelectedIndex = 1 : f.chkbLierneDeversement.Checked = True
+    End Sub
+
+    Private Function Note() As String
+        Dim notes As String() = Directory.GetFiles("Note_de_calcul", "Ndc_Panne_*.rtf")
+        Assert.Single(notes)
+        Return File.ReadAllText(notes(0))
+    End Function
+
+    <Fact>
+    Public Sub Le_calcul_de_l_exemple_ecrit_la_note_et_l_ouvre()
+        Dim f As frmPanne = Fenetre()
+        Exemple(f)
+        Clic(f.BtnCalcul)
+        Assert.Equal({"Calcul terminé !"}, Messages)
+        Dim n As String = Note()
+        For Each valeur As String In {"G : 63.30 daN/ml", "fort de la panne : 297.1", "faible : 25.2", "My = 1,337.0 daN.m",
+                                      "Mry = 2,911.7 daN.m", "w = 18.9 mm", "L/200 = 30.0 mm", "Lc = 3.000 m", "Aucun avertissement"}
+            Assert.Contains(valeur, n)
+        Next
+        Dim nom As String = Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single())
+        Assert.Contains(Application.OpenForms.OfType(Of Editeur.frmEdit)(), Function(e) e.Text.EndsWith(nom))
+    End Sub
+
+    <Fact>
+    Public Sub La_sauvegarde_puis_l_ouverture_rendent_la_fenetre()
+        Dim f As frmPanne = Fenetre()
+        Exemple(f)
+        f.ChkbAutreChargeVariable.Checked = True : f.TxtQ.Text = "10" : f.TxtPsi0Q.Text = "0.7" : f.TxtPsi2Q.Text = "0.3"
+        Dialogue(Path.Combine(Directory.GetCurrentDirectory(), "Data", "P1.txt"), f.BtnSauvegarde)
+        ' Le dossier rendu par la boîte (/) diffère du texte de Aff.msgData (\) : confirmation demandée.
+        Assert.Equal(2, Messages.Count)
+        Assert.Equal("Sauvegarde réalisée avec succés", Messages.Last())
+        Assert.Equal(4, Directory.GetFiles("Data").Length)
+        Clic(f.BtnZero)
+        Assert.Equal("", f.TextCouv.Text)
+        Dialogue(Path.Combine(Directory.GetCurrentDirectory(), "Data", "P1.txt"), f.BtnFichier)
+        Assert.Equal("P1", f.txtNomPanne.Text)
+        Assert.Equal({"15.00", "45.00", "60.00", "20.00", "10.00", "160", "6.00", "10.00"},
+                     {f.TextCouv.Text, f.TxtSn.Text, f.TxtVsurp.Text, f.TxtVdep.Text, f.TxtQ.Text, f.CBDim.Text, f.TextL.Text, f.TextPente.Text})
+        Assert.Equal(1, f.CBlierne.SelectedIndex)
+        Assert.True(f.chkbLierneDeversement.Checked)
+        Assert.Equal(2, Messages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Un_champ_obligatoire_vide_est_marque_sans_note()
+        Dim f As frmPanne = Fenetre()
+        Exemple(f)
+        f.TextCouv.Text = ""
+        Clic(f.BtnCalcul)
+        Assert.Contains("Défaut de lecture : Charge Couverture", Messages.Single())
+        Assert.NotEqual("", f.EP1.GetError(f.TextCouv))
+        f.TextCouv.Text = "15" : f.txtNomPanne.Text = ""
+        Clic(f.BtnCalcul)
+        Assert.Contains("Le nom de la panne ne peut être une chaine vide.", Messages.Last())
+        Assert.Empty(Directory.GetFiles("Note_de_calcul"))
+    End Sub
+
+    <Fact>
+    Public Sub Sans_maintien_par_la_lierne_le_deversement_se_fait_sur_la_portee()
+        ' Soulèvement : semelle inférieure comprimée, longueur de déversement = portée entière.
+        Dim f As frmPanne = Fenetre()
+        Exemple(f)
+        f.chkbLierneDeversement.Checked = False
+        Clic(f.BtnCalcul)
+        Dim n As String = Note()
+        Assert.Contains("Lc = 6.000 m", n)
+        Assert.Contains("14.3", n)
+        Assert.Contains("Aucun avertissement", n)
+    End Sub
+
+    <Fact>
+    Public Sub Une_panne_trop_faible_donne_des_avertissements()
+        ' IPE 100 sur 6 m : flèche et résistance dépassées, la note les reprend en avertissements.
+        Dim f As frmPanne = Fenetre()
+        Exemple(f)
+        f.CBDim.SelectedItem = "100"
+        Clic(f.BtnCalcul)
+        Assert.Equal({"Calcul terminé !" & Environment.NewLine & "Attention: voir les avertissements."}, Messages)
+        Assert.Contains("> L/200 = 30.0 mm", Note())
+        Assert.Contains(General.Aff.msg_Avertiss, Function(a) a.StartsWith("Flèche - Combinaison ELS 1"))
+    End Sub
+
+    <Fact>
+    Public Sub Toiture_plate_sur_trois_appuis_et_deux_liernes()
+        ' Pente nulle : axe fort seul ; panne continue : M = qL²/8 et V = 0.625qL à l'appui central.
+        Dim f As frmPanne = Fenetre()
+        Exemple(f)
+        f.TextPente.Text = "0" : f.CBappui.SelectedIndex = 1 : f.CBlierne.SelectedIndex = 2
+        Clic(f.BtnCalcul)
+        Dim n As String = Note()
+        Assert.Contains("panne sur 3 appuis, k = 0.00541", n)
+        Assert.DoesNotContain("Axe faible", n)
+        Assert.Contains("1.1.qy.L/3", n)
+    End Sub
+
+    <Fact>
+    Public Sub La_rigidite_de_la_tole_se_calcule_depuis_le_menu()
+        Dossier()
+        Dim f As frmS_tole = Ouvrir(Of frmS_tole)(Menu().BtnS)
+        Messages.Clear()
+        f.Text_t.Text = "0.75" : f.Text_S.Text = "1500" : f.Texthw.Text = "40" : f.TextBroof.Text = "6000"
+        Clic(f.BtnCalcul)
+        Assert.Equal("5,643.802", f.lblS.Text)
+        f.Texthw.Text = "0"
+        Clic(f.BtnCalcul)
+        Assert.Equal({"Les données t, b_roof, s et hw doivent être strictement positives."}, Messages)
+        Assert.Equal("5,643.802", f.lblS.Text)
+    End Sub
+
+    ' Clique le bouton et, dans la boîte de fichier qu'il ouvre, tape le nom puis valide.
+    Private Sub Dialogue(fichier As String, bouton As Button)
+        Dim minuterie As New Timer With {.Interval = 100}
+        AddHandler minuterie.Tick,
+            Sub()
+                For Each b As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                    Dim d As Object = b.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(b)
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), ComboBox).Text = fichier
+                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {Nothing, EventArgs.Empty})
+                Next
+            End Sub
+        minuterie.Start()
+        Clic(bouton)
+        minuterie.Dispose()
+    End Sub
+End Class
