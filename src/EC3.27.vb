@@ -43,7 +43,8 @@ Partial Module EC3
 
         Select Case Mod_Rail  'rail sur la semelle de la pannes
             Case 1 To 7 'rails
-                Car_Rail(Mod_Rail, , h_rail, b_rail)
+                Dim dA, dIy, dkr, dr1, de1, dh2, dh3, df2, df3, db3 As Double, dVerif As Boolean = True
+                Car_Rail(Mod_Rail, dA, b_rail, h_rail, dIy, dkr, dr1, de1, dh2, dh3, df2, df3, db3, 0, dVerif)
             Case 8
                 h_rail = 40
                 b_rail = 40

@@ -366,7 +366,7 @@ Partial Module EC3
         ' and never reaches the message below.
         sr = File.OpenText(Fichier_Rail)
         Dim Ligne As String
-        Dim Champ(15) As String
+        Dim Champ(16) As String
         Try
             ' Skips Mod_rail lines, so Mod_rail = 0 reads the first line of the file.
             For i = 0 To Mod_rail - 1
@@ -399,7 +399,7 @@ Partial Module EC3
             h3 = CDbl(Champ(13))
             f2 = CDbl(Champ(14))
             f3 = CDbl(Champ(15))
-            b3 = CDbl(Champ(15))
+            b3 = CDbl(Champ(16))
         Catch Ex As Exception
             Dim Message As String = String.Empty
             Message = "Le fichier de caractéristiques des Rail ne peut être ouvert ou lu." & Environment.NewLine _
