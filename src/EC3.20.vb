@@ -62,18 +62,18 @@ Partial Module EC3
         ΣQrmax(1, 9) = ΣQrmax(1, 3)
         ΣQrmax_Acc(1, 9) = ΣQrmax_Acc(1, 3)
 
-        ' All four cases apply the same formula. For example, Vh = 0.5 gives ϕ2 = 1.05 + 0.085 =
-        ' 1.135. An HC outside 1 to 4 leaves ϕ2 at the value the caller passed in, and that value
+        ' Each class applies its own formula of Table 2.5. For example, HC1 with Vh = 0.5 gives ϕ2 =
+        ' 1.05 + 0.085 = 1.135. An HC outside 1 to 4 leaves ϕ2 at the value the caller passed in, and that value
         ' is still used below and printed. ϕ2 scales only column 1 of the Q row.
         Select Case HC
             Case 1 ' 2_5_2_4_3_1 vitesse de manutention inf à 60 m/min
                 ϕ2 = 1.05 + 0.17 * Vh
             Case 2 '20% de la CU ou en levage à vide vitesse de manutention inf à 60 m/min
-                ϕ2 = 1.05 + 0.17 * Vh '(L10)
+                ϕ2 = 1.10 + 0.34 * Vh '(L10)
             Case 3 'capacité d'utilisation sup à 50 T et vitesse de manutention sup à 60 m/min
-                ϕ2 = 1.05 + 0.17 * Vh '(L10)
+                ϕ2 = 1.15 + 0.51 * Vh '(L10)
             Case 4 ' 2_5_2_4_3_1 capacité d'utilisation jusqu'à 50 T et vitesse de manutention supérieure à 60 m/min
-                ϕ2 = 1.05 + 0.17 * Vh '(L10)
+                ϕ2 = 1.20 + 0.68 * Vh '(L10)
         End Select
         '
         ΣQrmax(2, 0) = Qh * (L - emin) / L

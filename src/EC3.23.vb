@@ -25,8 +25,9 @@ Partial Module EC3
             End If
         End If
 
-        ' The division by 2 makes HB1 a per-rail value. The "Total HB1" row doubles it back.
-        HB1 = ϕ7 * 0.7 * V1 * Math.Sqrt(ρ * Sb) / 2.0#
+        ' The division by 2 makes HB1 a per-rail value, the one by 10 turns N into daN. The "Total
+        ' HB1" row doubles it back.
+        HB1 = ϕ7 * 0.7 * V1 * Math.Sqrt(ρ * Sb) / 2.0# / 10
 
 
         ' Only Guidage 1, 2 and 3 assign HB2. For any other value, HB2 keeps whatever the caller

@@ -11,6 +11,8 @@ Public Module Outils
     Public Messages As New List(Of String)
     ''' <summary>Réponse donnée aux boîtes Oui/Non.</summary>
     Public Reponse As DialogResult = DialogResult.Yes
+    ''' <summary>Chemin donné aux boîtes Ouvrir/Enregistrer, validé aussitôt.</summary>
+    Public Fichier As String
     Private WithEvents Minuterie As Timer
 
     ''' <summary>Dossier de travail vide avec Aide.zip et Matiere.zip, devenu le répertoire courant.</summary>
@@ -24,6 +26,7 @@ Public Module Outils
         Directory.SetCurrentDirectory(d)
         Messages.Clear()
         Reponse = DialogResult.Yes
+        Fichier = Nothing
         Return d
     End Function
 
@@ -57,6 +60,14 @@ Public Module Outils
                 Dim champ As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Messages.Add(If(champ Is Nothing, f.Text, CStr(champ.GetValue(f))))
                 f.DialogResult = Reponse
+            ElseIf f.GetType().Name = "DialogForm" AndAlso Fichier IsNot Nothing Then
+                ' Boîte de fichier de Mono : nom saisi puis bouton Ouvrir/Enregistrer
+                Dim dlg As Object = f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).
+                    Select(Function(c) c.GetValue(f)).OfType(Of FileDialog)().FirstOrDefault()
+                If dlg Is Nothing Then Continue For
+                Dim drap As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+                CType(GetType(FileDialog).GetField("fileNameComboBox", drap).GetValue(dlg), ComboBox).Text = Fichier
+                GetType(FileDialog).GetMethod("OnClickOpenSaveButton", drap).Invoke(dlg, {Nothing, EventArgs.Empty})
             End If
         Next
     End Sub
