@@ -415,7 +415,7 @@ Partial Module EC3
         rtfWtr.EndCell()
         rtfWtr.DeclareCell(900, &HFF000000, 0, 10, 10, 10, 10)
         rtfWtr.BeginCell(True)
-        rtfWtr.WriteString("a")
+        rtfWtr.WriteString("aext")
         rtfWtr.EndCell()
         rtfWtr.DeclareCell(900, &HFF000000, 0, 10, 10, 10, 10)
         rtfWtr.BeginCell(True)
@@ -423,7 +423,7 @@ Partial Module EC3
         rtfWtr.EndCell()
         rtfWtr.DeclareCell(1500, &HFF000000, 0, 10, 10, 10, 10)
         rtfWtr.BeginCell(True)
-        rtfWtr.WriteString((a * 1000).ToString("#,##0"))
+        rtfWtr.WriteString((aext * 1000).ToString("#,##0"))
         rtfWtr.EndCell()
         rtfWtr.EndRow()
 

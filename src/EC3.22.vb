@@ -46,12 +46,12 @@ Partial Module EC3
                 End Select
             End If
             αf = 0.75 * x / aext
-            ' y = -1 asks for the default wear: 0.003·b for guidage 1 and 0.1·b for guidage 2 or
+            ' y = -1 asks for the default wear: 0.03·b for guidage 1 and 0.1·b for guidage 2 or
             ' 3. Any other y is used as given.
             If y = -1 Then
                 Select Case guidage
                     Case = 1
-                        y = 0.003 * b
+                        y = 0.03 * b
                     Case = 2, 3
                         y = 0.1 * b
                 End Select
