@@ -32,10 +32,18 @@ Public Class ClsProfile
     Public Property C_CompSemel As Integer
 
     Public Sub Caracteristiques_Profiles(ByRef Verif As Boolean)
-        ' Issue 3 : lecture des caractéristiques dans les tables de profilés.
+        Dim d As Double
+        EC3.Caracteristique_Geometrique(Mod_Prof, type_prof, h, b, tw, tf, r, A, Avz, PP, Iyy, Wely, Wply, iy, Izz, Welz, Wplz, iz, It, Iw, d, hw, Verif)
     End Sub
 
     Public Sub Classification_Profile(ByRef Verif As Boolean)
-        ' Issue 3 : classification suivant l'EN 1993-1-1 tableau 5.2.
+        Dim ε, c_tf, c_tw, N1, N2, N3, Nc1, Nc2, Nc3 As Double
+        Dim Semelle, Flexyy, Flexzz, Compression As Integer
+        EC3.Classification_Profile(Mod_Prof, type_prof, ε, c_tf, c_tw, N1, N2, N3, Semelle, Flexyy, Flexzz, Nc1, Nc2, Nc3, fy, Compression, Verif)
+        If Not Verif Then Exit Sub
+        C_CompSemel = Semelle
+        C_AmeFlechie = EC3.Classe_Ame_NM(0, N1, N2, N3)
+        Classe_Flexyy = Flexyy
+        Classe_Flexzz = Flexzz
     End Sub
 End Class

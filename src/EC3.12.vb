@@ -91,7 +91,7 @@ Partial Module EC3
         Dim Carac10 As Double = 0
         Dim Carac11 As Double = 0
         'poteau
-        Caracteristique_Geometrique(Serie_C, sTypeC, h_Poteau, b_Poteau, tw_Poteau, tf_Poteau, r_Poteau, A_Poteau, Carac1, d_Poteau, I_Poteau, W_Poteau, Carac2, Carac3, Carac4, Carac5, Carac6, Carac7, Carac8, Carac9, Carac10, Carac11, Verif)
+        Caracteristique_Geometrique(Serie_C, sTypeC, h_Poteau, b_Poteau, tw_Poteau, tf_Poteau, r_Poteau, A_Poteau, Carac1, Carac10, I_Poteau, W_Poteau, Carac2, Carac3, Carac4, Carac5, Carac6, Carac7, Carac8, Carac9, d_Poteau, Carac11, Verif)
 
         ' Lengths are divided by 1000 and the area by 10000 before use. I_Poteau and W_Poteau are
         ' left as returned by Caracteristique_Geometrique, which is the scale the stiffness ratio

@@ -31,12 +31,12 @@ Partial Module EC3
             Case 2, 3, 4 'profil UAP, UPN ou IPE
                 ' Rolled sections add no extra area; h1 and th stay 0, so the angle inertia I1 is
                 ' zero for them.
-                Caracteristique_Geometrique(Mod_Prof, type_prof, hpg, d, tw, tf, , , hw)
+                Caracteristique_Geometrique(Mod_Prof, type_prof, hpg, d, tw, tf, Carac_2:=hw)
                 Peff = 0
             Case 5  'profil rouleaux DLH****************
                 ' The DLH section takes its base geometry from profile family 2, then adds the two
                 ' angles of type_CAE, whose area counts twice in Peff.
-                Caracteristique_Geometrique(2, type_prof, hpg, d, tw, tf, , , hw)
+                Caracteristique_Geometrique(2, type_prof, hpg, d, tw, tf, Carac_2:=hw)
                 Caracteristique_Geometrique(5, type_CAE, h1, , th, , , A1)
                 Peff = 2 * A1
         End Select
@@ -442,7 +442,7 @@ Partial Module EC3
             Case 5 : προfil_z = 2
         End Select
 
-        Caracteristique_Geometrique(προfil_z, type_prof, hpg, bf, tw, tf, , A_prof, Hw, , , Wy, , , , Wz)
+        Caracteristique_Geometrique(προfil_z, type_prof, hpg, bf, tw, tf, , A_prof, , , , Wy, , , , Wz, Carac_2:=Hw)
 
         Dim χf As Double = 1
         Dim compteur As Integer = 0

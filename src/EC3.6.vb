@@ -255,7 +255,8 @@ Partial Module EC3
                             Dim Iw As Double = 0
                             Dim Carac_1 As Double = 0
                             Dim Carac_2 As Double = 0
-                            Call Caracteristique_Geometrique(Modele, Numero, Hauteur, Largeur, tw, tf, r_cong, A, Avz, Masse, Iy, Wely, Wply, i_y, Iz, Welz, Wplz, i_z, IT, Iw, Carac_1, Carac_2, Verif)
+                            ' Avz receives hw = h - 2tf (Carac_2): Ecriture_tableau_final prints it as hw.
+                            Call Caracteristique_Geometrique(Modele, Numero, Hauteur, Largeur, tw, tf, r_cong, A, Carac_2, Masse, Iy, Wely, Wply, i_y, Iz, Welz, Wplz, i_z, IT, Iw, Carac_1, Avz, Verif)
                         Catch MyError As Exception 'Si un problème survient lors du calcul des caractéristiques du profilé
                             Note_out = "Erreur inattendu." & Environment.NewLine & MyError.Message
                             Calcul.WriteString(Note_out)

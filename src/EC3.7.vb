@@ -332,7 +332,7 @@ Ned As Double, Ved As Double, Med As Double, ByRef VplRd As Double, ByRef MnyRd 
         Dim hs As Double = 0
         Dim ts As Double = 0
 
-        Call Caracteristique_Geometrique(Ma, Mn, Ho, e, hw, tw, bs, A, ro, Cy, Iy, Q, Wpl, G, Iz, Cz, Ieq, ex, It, Iw, hs, ts, Verif)
+        Call Caracteristique_Geometrique(Ma, Mn, Ho, e, hw, tw, bs, A, ro, Cy, Iy, Q, Wpl, G, Iz, Cz, Ieq, ex, It, Iw, hs, f, Verif)
         If Verif = False Then
             Exit Sub
         End If
