@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Pannes de toiture (frmPanne) et rigidité en cisaillement des tôles (frmS_tole), ouvertes depuis
 ''' le menu. L'exemple : panne P1, IPE 160 S235, 6 m, entraxe 2 m, pente 10 %, une lierne.
@@ -7,9 +5,7 @@ Imports System.Reflection
 Public Class Panne
     Private Function Fenetre() As frmPanne
         Dossier()
-        Dim f As frmPanne = Ouvrir(Of frmPanne)(Menu().BtnPanne)
-        Messages.Clear()
-        Return f
+        Return Ouvrir(Of frmPanne)(Menu().BtnPanne)
     End Function
 
     Private Sub Exemple(f As frmPanne)
@@ -25,6 +21,10 @@ Public Class Panne
     Private Function Note() As String
         Dim notes As String() = Directory.GetFiles("Note_de_calcul", "Ndc_Panne_*.rtf")
         Assert.Single(notes)
+        ' La note ouverte dans l'éditeur est refermée : les autres tests comptent les éditeurs ouverts.
+        For Each e As Form In Application.OpenForms.OfType(Of Editeur.frmEdit)().ToList()
+            e.Close()
+        Next
         Return File.ReadAllText(notes(0))
     End Function
 
@@ -34,13 +34,13 @@ Public Class Panne
         Exemple(f)
         Clic(f.BtnCalcul)
         Assert.Equal({"Calcul terminé !"}, Messages)
-        Dim n As String = Note()
-        For Each valeur As String In {"G : 63.30 daN/ml", "fort de la panne : 297.1", "faible : 25.2", "My = 1,337.0 daN.m",
-                                      "Mry = 2,911.7 daN.m", "w = 18.9 mm", "L/200 = 30.0 mm", "Lc = 3.000 m", "Aucun avertissement"}
-            Assert.Contains(valeur, n)
-        Next
         Dim nom As String = Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single())
         Assert.Contains(Application.OpenForms.OfType(Of Editeur.frmEdit)(), Function(e) e.Text.EndsWith(nom))
+        Dim n As String = Note()
+        For Each valeur As String In {"G : 63.30 daN/ml", "fort de la panne : 297.1", "faible : 25.2", "My = 1,337.0 daN.m",
+                                      "Mry = 2,911.7 daN.m", "w = 18.9 mm", "L/200 = 30.0 mm", "Lc = 3.000 m", "35.044", "Aucun avertissement"}
+            Assert.Contains(valeur, n)
+        Next
     End Sub
 
     <Fact>
@@ -48,14 +48,15 @@ Public Class Panne
         Dim f As frmPanne = Fenetre()
         Exemple(f)
         f.ChkbAutreChargeVariable.Checked = True : f.TxtQ.Text = "10" : f.TxtPsi0Q.Text = "0.7" : f.TxtPsi2Q.Text = "0.3"
-        Dialogue(Path.Combine(Directory.GetCurrentDirectory(), "Data", "P1.txt"), f.BtnSauvegarde)
+        Fichier = Path.Combine(Directory.GetCurrentDirectory(), "Data", "P1.txt")
+        Clic(f.BtnSauvegarde)
         ' Le dossier rendu par la boîte (/) diffère du texte de Aff.msgData (\) : confirmation demandée.
         Assert.Equal(2, Messages.Count)
         Assert.Equal("Sauvegarde réalisée avec succés", Messages.Last())
         Assert.Equal(4, Directory.GetFiles("Data").Length)
         Clic(f.BtnZero)
         Assert.Equal("", f.TextCouv.Text)
-        Dialogue(Path.Combine(Directory.GetCurrentDirectory(), "Data", "P1.txt"), f.BtnFichier)
+        Clic(f.BtnFichier)
         Assert.Equal("P1", f.txtNomPanne.Text)
         Assert.Equal({"15.00", "45.00", "60.00", "20.00", "10.00", "160", "6.00", "10.00"},
                      {f.TextCouv.Text, f.TxtSn.Text, f.TxtVsurp.Text, f.TxtVdep.Text, f.TxtQ.Text, f.CBDim.Text, f.TextL.Text, f.TextPente.Text})
@@ -87,7 +88,8 @@ Public Class Panne
         Clic(f.BtnCalcul)
         Dim n As String = Note()
         Assert.Contains("Lc = 6.000 m", n)
-        Assert.Contains("14.3", n)
+        Assert.Contains("14.310", n)
+        Assert.Contains("0.602", n)
         Assert.Contains("Aucun avertissement", n)
     End Sub
 
@@ -120,7 +122,6 @@ Public Class Panne
     Public Sub La_rigidite_de_la_tole_se_calcule_depuis_le_menu()
         Dossier()
         Dim f As frmS_tole = Ouvrir(Of frmS_tole)(Menu().BtnS)
-        Messages.Clear()
         f.Text_t.Text = "0.75" : f.Text_S.Text = "1500" : f.Texthw.Text = "40" : f.TextBroof.Text = "6000"
         Clic(f.BtnCalcul)
         Assert.Equal("5,643.802", f.lblS.Text)
@@ -128,21 +129,5 @@ Public Class Panne
         Clic(f.BtnCalcul)
         Assert.Equal({"Les données t, b_roof, s et hw doivent être strictement positives."}, Messages)
         Assert.Equal("5,643.802", f.lblS.Text)
-    End Sub
-
-    ' Clique le bouton et, dans la boîte de fichier qu'il ouvre, tape le nom puis valide.
-    Private Sub Dialogue(fichier As String, bouton As Button)
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                For Each b As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                    Dim d As Object = b.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(b)
-                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), ComboBox).Text = fichier
-                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {Nothing, EventArgs.Empty})
-                Next
-            End Sub
-        minuterie.Start()
-        Clic(bouton)
-        minuterie.Dispose()
     End Sub
 End Class
