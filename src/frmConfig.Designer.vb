@@ -100,7 +100,7 @@ Partial Class frmConfig
         'TxtRedacteur
         '
         Me.TxtRedacteur.Location = New System.Drawing.Point(190, 15)
-        Me.TxtRedacteur.Size = New System.Drawing.Size(240, 20)
+        Me.TxtRedacteur.Size = New System.Drawing.Size(220, 20)
         Me.TxtRedacteur.Name = "TxtRedacteur"
         Me.TxtRedacteur.TabIndex = 1
         Me.TabGeneral.Controls.Add(Me.TxtRedacteur)
@@ -117,7 +117,7 @@ Partial Class frmConfig
         'TxtChantier
         '
         Me.TxtChantier.Location = New System.Drawing.Point(190, 41)
-        Me.TxtChantier.Size = New System.Drawing.Size(240, 20)
+        Me.TxtChantier.Size = New System.Drawing.Size(220, 20)
         Me.TxtChantier.Name = "TxtChantier"
         Me.TxtChantier.TabIndex = 3
         Me.TabGeneral.Controls.Add(Me.TxtChantier)

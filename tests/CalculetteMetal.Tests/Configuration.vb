@@ -106,6 +106,18 @@ Public Class Configuration
     End Sub
 
     <Fact>
+    Public Sub La_notice_est_a_cote_de_l_exe_et_le_bouton_Aide_va_jusqu_a_Process_Start()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Messages.Clear()
+        Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Calculette_Metal_Notice.pdf")))
+        Clic(m.BtnAide)
+        ' Sans lecteur pdf (Mono sans xdg-open) : le message du code, avec l'exception de Process.Start.
+        Assert.StartsWith("Impossible d'afficher le manuel d'utilisation" & Environment.NewLine & "Exception: " & Environment.NewLine, Messages.Single())
+        m.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Les_modules_caches_disent_qu_ils_ne_sont_pas_disponibles()
         Dossier()
         Dim m As frmMenu = Menu()
