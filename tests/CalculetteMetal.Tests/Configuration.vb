@@ -82,26 +82,23 @@ Public Class Configuration
     End Sub
 
     <Fact>
-    Public Sub L_aide_ouvre_sa_page_et_une_page_absente_donne_le_message_du_code()
+    Public Sub Un_bouton_d_aide_de_frmPanne_ouvre_sa_page_et_une_page_absente_donne_le_message_du_code()
         Dim d As String = Dossier()
         Dim m As frmMenu = Menu()
         Assert.Equal(27, Directory.GetFiles(Path.Combine(d, "Aide"), "*.mht").Length)
+        Dim p As frmPanne = Ouvrir(Of frmPanne)(m.BtnPanne)
         Messages.Clear()
-        ' Page 14 présente : la fenêtre reste ouverte ; absente : le message du code donne son chemin.
-        Aff.FichierAide = 14
-        Dim f As New frmAide
-        f.Show()
-        Application.DoEvents()
+        ' Page présente : la fenêtre reste ouverte ; absente : le message du code donne son chemin.
+        Dim f As frmAide = Ouvrir(Of frmAide)(p.BtnHlpVent)
         Assert.False(f.IsDisposed)
         Assert.Empty(Messages)
         f.Dispose()
 
-        File.Delete(Path.Combine(d, "Aide", "Toiture.mht"))
-        f = New frmAide
-        f.Show()
-        Application.DoEvents()
-        Assert.True(f.IsDisposed)
-        Assert.Equal("Désolé, fichier d'aide introuvable à l'adresse suivante: " & Path.Combine(d, "Aide", "Toiture.mht") & ".", Messages.Single())
+        File.Delete(Path.Combine(d, "Aide", "Panne_Vent.mht"))
+        Clic(p.BtnHlpVent)
+        Assert.True(Application.OpenForms.OfType(Of frmAide)().Single().IsDisposed)
+        Assert.Equal("Désolé, fichier d'aide introuvable à l'adresse suivante: " & Path.Combine(d, "Aide", "Panne_Vent.mht") & ".", Messages.Single())
+        p.Dispose()
         m.Dispose()
     End Sub
 
