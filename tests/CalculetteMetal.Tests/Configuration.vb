@@ -10,7 +10,6 @@ Public Class Configuration
     Public Sub La_configuration_est_ecrite_puis_relue_au_demarrage_suivant()
         Dim d As String = Dossier()
         Dim m As frmMenu = Menu()
-        Messages.Clear()
         Dim f As frmConfig = Ouvrir(Of frmConfig)(m.BtnConfig)
         Assert.Equal("Bureau_Etudes", f.TxtRedacteur.Text)
         Assert.Equal("1", f.TxtGm1.Text)
@@ -38,7 +37,6 @@ Public Class Configuration
     Public Sub Une_valeur_vide_ou_negative_est_refusee_et_Defaut_remet_les_valeurs_initiales()
         Dim d As String = Dossier()
         Dim m As frmMenu = Menu()
-        Messages.Clear()
         Dim avant As String = Ini(d)
         Dim f As frmConfig = Ouvrir(Of frmConfig)(m.BtnConfig)
 
@@ -87,7 +85,6 @@ Public Class Configuration
         Dim m As frmMenu = Menu()
         Assert.Equal(27, Directory.GetFiles(Path.Combine(d, "Aide"), "*.mht").Length)
         Dim p As frmPanne = Ouvrir(Of frmPanne)(m.BtnPanne)
-        Messages.Clear()
         ' Page présente : la fenêtre reste ouverte ; absente : le message du code donne son chemin.
         Dim f As frmAide = Ouvrir(Of frmAide)(p.BtnHlpVent)
         Assert.False(f.IsDisposed)
@@ -106,7 +103,6 @@ Public Class Configuration
     Public Sub La_notice_est_a_cote_de_l_exe_et_le_bouton_Aide_va_jusqu_a_Process_Start()
         Dossier()
         Dim m As frmMenu = Menu()
-        Messages.Clear()
         Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Calculette_Metal_Notice.pdf")))
         Clic(m.BtnAide)
         ' Sans lecteur pdf (Mono sans xdg-open) : le message du code, avec l'exception de Process.Start.
