@@ -7,7 +7,7 @@ Partial Public Class frmPoteau
     ''' Mz and dz can be edited only while the distributed-load option is checked; unchecking it
     ''' also empties them, so no earlier value stays in a disabled box.
     ''' </summary>
-    Private Sub RbtnMomentQrepartieZ_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RbtnMomentQrepartieZ_CheckedChanged(sender As Object, e As EventArgs) Handles RbtnMzQrepartie.CheckedChanged
         ' effort intérieur variable suivant l'axe Z
         If RbtnMzQrepartie.Checked = True Then
             TextMz.Enabled = True
@@ -22,7 +22,7 @@ Partial Public Class frmPoteau
         End If
     End Sub
 
-    Private Sub BtnLtBeam_Click_1(sender As Object, e As EventArgs)
+    Private Sub BtnLtBeam_Click_1(sender As Object, e As EventArgs) Handles BtnLtBeam.Click
         Try
             ' The executable is resolved against the current working directory, not the program
             ' folder; the file dialogs set RestoreDirectory, so browsing in them does not move it.
@@ -382,7 +382,7 @@ Partial Public Class frmPoteau
             C2 = CDbl(word(3))
             dy = CDbl(word(4))
             dz = CDbl(word(5))
-            q = CInt(word(6))
+            q = CDbl(word(6))
             Mz = CDbl(word(7))
             Mcr = CDbl(word(8))
             Zg = CDbl(word(9))
@@ -428,7 +428,7 @@ Partial Public Class frmPoteau
     End Function
 
     ' bouton d'aide pour l'affciahge du guide utilisateur :
-    Private Sub BtnAide_Click(sender As Object, e As EventArgs)
+    Private Sub BtnAide_Click(sender As Object, e As EventArgs) Handles BtnAide.Click
         ' GUIDE EN LIGNE 
         Dim pathNotice As String = String.Empty
 
@@ -468,7 +468,241 @@ Partial Public Class frmPoteau
         End Try
     End Sub
 
-    Private Sub BtnQuitter_Click(sender As Object, e As EventArgs)
+    Private Sub BtnQuitter_Click(sender As Object, e As EventArgs) Handles BtnQuitter.Click
         Me.Close()
     End Sub
+
+    '  LECTURE DES DONNEES DE LA FENETRE
+    ''' <summary>
+    ''' Inverse d'Affichage_Page1_2 : lit la fenêtre. Une case vide ou non numérique vaut 0 ;
+    ''' Mod_Prof = index de CBMod + 1, Deversement et DiagMtZ = 0 à 4 suivant le bouton coché.
+    ''' </summary>
+    Private Sub Lecture(ByRef Lcry As Double, ByRef Lcrz As Double, ByRef Lt As Double, ByRef lc As Double, ByRef Ned As Double, ByRef MyEdh As Double, ByRef MzEdh As Double, ByRef MyEdb As Double, ByRef MzEdb As Double, ByRef VyEdh As Double, ByRef VzEdh As Double, ByRef VyEdb As Double, ByRef VzEdb As Double, ByRef C1 As Double, ByRef C2 As Double, ByRef dy As Double, ByRef dz As Double, ByRef q As Double, ByRef Mz As Double, ByRef Mcr As Double, ByRef Zg As Double, ByRef fy As Integer, ByRef Mod_Prof As Integer, ByRef type_prof As Integer, ByRef Deversement As Integer, ByRef DiagMtZ As Integer, ByRef Kcy As Double)
+        Dim Nuance() As Integer = {235, 275, 355, 420, 460}
+
+        ' profilé et acier
+        Mod_Prof = CBMod.SelectedIndex + 1
+        If IsNumeric(CBDim.Text) Then type_prof = CInt(CBDim.Text) Else type_prof = 0
+        If CBacier.SelectedIndex >= 0 Then fy = Nuance(CBacier.SelectedIndex) Else fy = 0
+
+        ' longueurs (m)
+        Lt = Valeur(TextLt)
+        Lcry = Valeur(TextLcry)
+        Lcrz = Valeur(TextLcrz)
+        lc = Valeur(TextLc)
+
+        ' efforts en tête et en pied de poteau (kN, kN.m), flèche locale (cm)
+        Ned = Valeur(TextNed)
+        MyEdh = Valeur(TextMyEdh)
+        MzEdh = Valeur(TextMzEdh)
+        VyEdh = Valeur(txtVdyH)
+        VzEdh = Valeur(txtVdzH)
+        MyEdb = Valeur(TextMyEdb)
+        MzEdb = Valeur(TextMzEdb)
+        VyEdb = Valeur(txtVdyB)
+        VzEdb = Valeur(txtVdzB)
+        dy = Valeur(Textdy)
+
+        ' déversement - allure du moment suivant Y
+        Deversement = 0
+        If RbtnMoment.Checked Then Deversement = 1
+        If RbtnTransver.Checked Then Deversement = 2
+        If RbtnMomentCharge.Checked Then Deversement = 3
+        If RbtnAutreCharge.Checked Then Deversement = 4
+        C1 = Valeur(TextC1y)
+        C2 = Valeur(TextC2y)
+        q = Valeur(Textqy)
+        Mcr = Valeur(TextMcry)
+        If Deversement = 2 Then Zg = Valeur(TextZg1y) Else Zg = Valeur(TextZg2y)
+        If Deversement = 2 Then Kcy = Valeur(txtKcy2) Else Kcy = Valeur(txtKcy4)
+
+        ' allure du moment suivant Z
+        DiagMtZ = 0
+        If RbtnMomentZ.Checked Then DiagMtZ = 1
+        If RbtnQzPonctuel.Checked Then DiagMtZ = 2
+        If RbtnQzRepartie.Checked Then DiagMtZ = 3
+        If RbtnMzQrepartie.Checked Then DiagMtZ = 4
+        Mz = Valeur(TextMz)
+        dz = Valeur(Textdz)
+    End Sub
+
+    ' valeur d'une case de saisie, 0 si elle est vide
+    Private Function Valeur(ByVal Case_Saisie As TextBox) As Double
+        If IsNumeric(Case_Saisie.Text) Then Return CDbl(Case_Saisie.Text)
+        Return 0
+    End Function
+
+    '  AFFICHAGE DES RESULTATS
+    Private Sub Affichage_Resultat(ByVal Classe As Integer, ByVal NcRd As Double, ByVal λredy As Double, ByVal Ncry As Double, ByVal λredz As Double, ByVal Ncrz As Double, ByVal λT As Double, ByVal NcrT As Double, ByVal NcrTF As Double, ByVal NbRd As Double, ByVal Eq6_61 As Double, ByVal Eq6_62 As Double, ByVal Ned As Double)
+        lblClasse.Text = "Profilé de classe " & Classe.ToString
+        lblNcrd.Text = NcRd.ToString("0")
+        lblredy.Text = λredy.ToString("0.00")
+        lblncry.Text = Ncry.ToString("0")
+        lblredz.Text = λredz.ToString("0.00")
+        lblncrz.Text = Ncrz.ToString("0")
+        lblredT.Text = λT.ToString("0.00")
+        lblncrt.Text = NcrT.ToString("0")
+        ' élancement réduit de flexion-torsion, non rendu par Calcul_Poteau
+        lblredTF.Text = Math.Sqrt(NcRd / NcrTF).ToString("0.00")
+        lblNcrTF.Text = NcrTF.ToString("0")
+        lblnbrd.Text = NbRd.ToString("0")
+
+        If NbRd > Ned Then
+            lblNed.Text = "> Ned valeur de l'effort de compression "
+            lblNed.BackColor = Color.LawnGreen
+        Else
+            lblNed.Text = "< Ned valeur de l'effort de compression "
+            lblNed.BackColor = Color.OrangeRed
+        End If
+
+        ' compression simple : pas d'équations 6.61 et 6.62
+        Dim Flexion As Boolean = Not (Eq6_61 = 0 And Eq6_62 = 0)
+        lblPoteauEquation.Visible = Flexion
+        lblEq661.Visible = Flexion
+        Label63.Visible = Flexion
+        lblResult661.Visible = Flexion
+        lblResult662.Visible = Flexion
+        Affichage_Equation(lblResult661, "6.61", Eq6_61)
+        Affichage_Equation(lblResult662, "6.62", Eq6_62)
+
+        lblValidationPoteau.Visible = (Ned >= NcRd Or Ned >= NbRd Or Eq6_61 > 1 Or Eq6_62 > 1)
+    End Sub
+
+    Private Sub Affichage_Equation(ByVal Etiquette As Label, ByVal Equation As String, ByVal Valeur As Double)
+        If Valeur <= 1 Then
+            Etiquette.Text = "L'équation " & Equation & " est égal à " & Valeur.ToString("0.00") & " <1 : equation " & Equation & " OK "
+            Etiquette.BackColor = Color.LawnGreen
+        Else
+            Etiquette.Text = "L'équation " & Equation & " est égal à " & Valeur.ToString("0.00") & " >1 : equation " & Equation & " NON VERIFIEE"
+            Etiquette.BackColor = Color.OrangeRed
+        End If
+    End Sub
+
+    '  AFFICHAGE DES DONNEES LUES DANS UN FICHIER
+    ''' <summary>
+    ''' Inverse de Lecture : CBMod d'abord (son gestionnaire remplit CBDim), puis CBDim, l'acier, les
+    ''' boutons (leurs gestionnaires ouvrent les cases) et enfin les cases.
+    ''' </summary>
+    Private Sub Affichage_Page1_2(ByVal Lt As Double, ByVal Lcry As Double, ByVal Lcrz As Double, ByVal lc As Double, ByVal Ned As Double, ByVal MyEdh As Double, ByVal MzEdh As Double, ByVal MyEdb As Double, ByVal MzEdb As Double, ByVal VyEdh As Double, ByVal VzEdh As Double, ByVal VyEdb As Double, ByVal VzEdb As Double, ByVal dy As Double, ByVal Deversement As Integer, ByVal C1 As Double, ByVal C2 As Double, ByVal Zg As Double, ByVal q As Double, ByVal Mcr As Double, ByVal DiagMtZ As Integer, ByVal Mz As Double, ByVal dz As Double, ByVal Mod_Prof As Integer, ByVal type_prof As Integer, ByVal fy As Integer, ByVal Kcy As Double)
+        Dim Nuance() As Integer = {235, 275, 355, 420, 460}
+
+        CBMod.SelectedIndex = Mod_Prof - 1
+        CBDim.Text = type_prof.ToString
+        CBacier.SelectedIndex = Array.IndexOf(Nuance, fy)
+
+        Select Case Deversement
+            Case 0 : RbtnNodevers.Checked = True
+            Case 1 : RbtnMoment.Checked = True
+            Case 2 : RbtnTransver.Checked = True
+            Case 3 : RbtnMomentCharge.Checked = True
+            Case 4 : RbtnAutreCharge.Checked = True
+        End Select
+        Select Case DiagMtZ
+            Case 0 : RbtnNoInterZ.Checked = True
+            Case 1 : RbtnMomentZ.Checked = True
+            Case 2 : RbtnQzPonctuel.Checked = True
+            Case 3 : RbtnQzRepartie.Checked = True
+            Case 4 : RbtnMzQrepartie.Checked = True
+        End Select
+
+        TextLt.Text = Lt.ToString
+        TextLcry.Text = Lcry.ToString
+        TextLcrz.Text = Lcrz.ToString
+        TextLc.Text = lc.ToString
+        TextNed.Text = Ned.ToString
+        TextMyEdh.Text = MyEdh.ToString
+        TextMzEdh.Text = MzEdh.ToString
+        txtVdyH.Text = VyEdh.ToString
+        txtVdzH.Text = VzEdh.ToString
+        TextMyEdb.Text = MyEdb.ToString
+        TextMzEdb.Text = MzEdb.ToString
+        txtVdyB.Text = VyEdb.ToString
+        txtVdzB.Text = VzEdb.ToString
+
+        ' seules les cases ouvertes par le bouton coché reçoivent une valeur
+        Select Case Deversement
+            Case 2
+                TextC1y.Text = C1.ToString
+                TextC2y.Text = C2.ToString
+                TextZg1y.Text = Zg.ToString
+                txtKcy2.Text = Kcy.ToString
+            Case 3
+                Textqy.Text = q.ToString
+                TextZg2y.Text = Zg.ToString
+                Textdy.Text = dy.ToString
+            Case 4
+                TextMcry.Text = Mcr.ToString
+                txtKcy4.Text = Kcy.ToString
+                Textdy.Text = dy.ToString
+        End Select
+        If DiagMtZ = 4 Then
+            TextMz.Text = Mz.ToString
+            Textdz.Text = dz.ToString
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Allure du moment suivant Y : chaque cas n'ouvre que ses cases (C1, C2, Zg, Kc pour les charges
+    ''' transversales types ; q et Zg pour la charge répartie ; Mcr et Kc pour les autres charges ;
+    ''' la flèche dy pour les deux derniers). Les cases refermées sont vidées, comme suivant Z.
+    ''' </summary>
+    Private Sub RbtnDeversementY_CheckedChanged(sender As Object, e As EventArgs) Handles RbtnNodevers.CheckedChanged, RbtnMoment.CheckedChanged, RbtnTransver.CheckedChanged, RbtnMomentCharge.CheckedChanged, RbtnAutreCharge.CheckedChanged
+        Activation_Cases({TextC1y, TextC2y, TextZg1y, txtKcy2}, RbtnTransver.Checked)
+        Activation_Cases({Textqy, TextZg2y}, RbtnMomentCharge.Checked)
+        Activation_Cases({TextMcry, txtKcy4}, RbtnAutreCharge.Checked)
+        Activation_Cases({Textdy}, RbtnMomentCharge.Checked Or RbtnAutreCharge.Checked)
+    End Sub
+
+    Private Sub Activation_Cases(ByVal Cases() As TextBox, ByVal Actif As Boolean)
+        For Each Case_Saisie As TextBox In Cases
+            If Not Actif Then Case_Saisie.Text = ""
+            Case_Saisie.Enabled = Actif
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Le modèle choisi (IPN, IPE, HEA, HEB) remplit la liste des tailles de la série.
+    ''' </summary>
+    Private Sub CBMod_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBMod.SelectedIndexChanged
+        Dim Idx As Integer
+
+        CBDim.Items.Clear()
+        Select Case CBMod.SelectedIndex
+            Case 0
+                Dim a() As Integer = {80, 100, 120, 140, 160, 180, 200, 220, 240, 260, 280, 300, 320, 340, 360, 380, 400, 450, 500, 550, 600}
+                For Idx = 0 To a.GetUpperBound(0)
+                    CBDim.Items.Add(CStr(a(Idx)))
+                Next
+            Case 1
+                Dim a() As Integer = {80, 100, 120, 140, 160, 180, 200, 220, 240, 270, 300, 330, 360, 400, 450, 500, 550, 600}
+                For Idx = 0 To a.GetUpperBound(0)
+                    CBDim.Items.Add(CStr(a(Idx)))
+                Next
+            Case 2, 3
+                Dim a() As Integer = {100, 120, 140, 160, 180, 200, 220, 240, 260, 280, 300, 320, 340, 360, 400, 450, 500, 550, 600, 650, 700, 800, 900, 1000}
+                For Idx = 0 To a.GetUpperBound(0)
+                    CBDim.Items.Add(CStr(a(Idx)))
+                Next
+        End Select
+    End Sub
+
+#Region "Evènements masques de saisie"
+    ' Enter et Click sélectionnent tout le texte : la frappe remplace la valeur
+    Private Sub TextSaisie_Enter(sender As Object, e As System.EventArgs) Handles TextLc.Enter, TextLc.Click, TextLcry.Enter, TextLcry.Click, TextLcrz.Enter, TextLcrz.Click, TextLt.Enter, TextLt.Click,
+            TextMyEdb.Enter, TextMyEdb.Click, TextMyEdh.Enter, TextMyEdh.Click, TextMzEdb.Enter, TextMzEdb.Click, TextMzEdh.Enter, TextMzEdh.Click, TextNed.Enter, TextNed.Click, Textdy.Enter, Textdy.Click
+        Dim Case_Saisie As TextBox = CType(sender, TextBox)
+        Case_Saisie.SelectionStart = 0
+        Case_Saisie.SelectionLength = Case_Saisie.Text.Length
+    End Sub
+
+    ' longueurs, effort normal et flèche : valeurs positives
+    Private Sub TextPositif_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextLc.KeyPress, TextLcry.KeyPress, TextLcrz.KeyPress, TextLt.KeyPress, TextNed.KeyPress, Textdy.KeyPress
+        Call Gestion_Keypress(e, CType(sender, TextBox), True, False)
+    End Sub
+
+    ' moments : le signe donne l'allure du diagramme (ψ)
+    Private Sub TextMoment_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextMyEdb.KeyPress, TextMyEdh.KeyPress, TextMzEdb.KeyPress, TextMzEdh.KeyPress
+        Call Gestion_Keypress(e, CType(sender, TextBox), False, False)
+    End Sub
+#End Region
 End Class
