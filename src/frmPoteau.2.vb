@@ -48,52 +48,52 @@ Partial Public Class frmPoteau
         ' Each help button differs only in the page number written to FichierAide before Show; the
         ' numbers 1 to 10 are each used by exactly one button.
         Dim Fenetre_aide = New frmAide
-        FichierAide = 2
+        Aff.FichierAide = 2
         Fenetre_aide.Show()
     End Sub
     Private Sub BtnHlpNoDevers1_Click(sender As Object, e As EventArgs)
         Dim Fenetre_aide = New frmAide
-        FichierAide = 6
+        Aff.FichierAide = 6
         Fenetre_aide.Show()
     End Sub
     Private Sub BtnHlpMtExtremite_Click_1(sender As Object, e As EventArgs)
         Dim Fenetre_aide = New frmAide
-        FichierAide = 1
+        Aff.FichierAide = 1
         Fenetre_aide.Show()
     End Sub
     Private Sub BtnHlpMtExtremite1_Click(sender As Object, e As EventArgs)
         Dim Fenetre_aide = New frmAide
-        FichierAide = 7
+        Aff.FichierAide = 7
         Fenetre_aide.Show()
     End Sub
     Private Sub BtnHlpChargeTransDevers_Click(sender As Object, e As EventArgs)
         Dim Fenetre_aide = New frmAide
-        FichierAide = 3
+        Aff.FichierAide = 3
         Fenetre_aide.Show()
     End Sub
     Private Sub BtnHlpDeversMtQ_Click(sender As Object, e As EventArgs)
         Dim Fenetre_aide = New frmAide
-        FichierAide = 4
+        Aff.FichierAide = 4
         Fenetre_aide.Show()
     End Sub
     Private Sub BtnHlpLTBeam_Click(sender As Object, e As EventArgs)
         Dim Fenetre_aide = New frmAide
-        FichierAide = 5
+        Aff.FichierAide = 5
         Fenetre_aide.Show()
     End Sub
     Private Sub BtnHlpChargeTransPonct1_Click(sender As Object, e As EventArgs)
         Dim Fenetre_aide = New frmAide
-        FichierAide = 8
+        Aff.FichierAide = 8
         Fenetre_aide.Show()
     End Sub
     Private Sub BtnHlpChargeTransPonct2_Click(sender As Object, e As EventArgs)
         Dim Fenetre_aide = New frmAide
-        FichierAide = 9
+        Aff.FichierAide = 9
         Fenetre_aide.Show()
     End Sub
     Private Sub BtnHlpDeversMtQ1_Click(sender As Object, e As EventArgs)
         Dim Fenetre_aide = New frmAide
-        FichierAide = 10
+        Aff.FichierAide = 10
         Fenetre_aide.Show()
     End Sub
 
