@@ -31,19 +31,20 @@ Partial Module EC3
             Case 2, 3, 4 'profil UAP, UPN ou IPE
                 ' Rolled sections add no extra area; h1 and th stay 0, so the angle inertia I1 is
                 ' zero for them.
-                Caracteristique_Geometrique(Mod_Prof, type_prof, hpg, d, tw, tf, , , hw)
+                Caracteristique_Geometrique(Mod_Prof, type_prof, hpg, d, tw, tf, Carac_2:=hw)
                 Peff = 0
             Case 5  'profil rouleaux DLH****************
                 ' The DLH section takes its base geometry from profile family 2, then adds the two
                 ' angles of type_CAE, whose area counts twice in Peff.
-                Caracteristique_Geometrique(2, type_prof, hpg, d, tw, tf, , , hw)
+                Caracteristique_Geometrique(2, type_prof, hpg, d, tw, tf, Carac_2:=hw)
                 Caracteristique_Geometrique(5, type_CAE, h1, , th, , , A1)
                 Peff = 2 * A1
         End Select
 
         Select Case Mod_Rail  'rail sur la semelle de la pannes
             Case 1 To 7 'rails
-                Car_Rail(Mod_Rail, , h_rail, b_rail)
+                Dim dA, dIy, dkr, dr1, de1, dh2, dh3, df2, df3, db3 As Double, dVerif As Boolean = True
+                Car_Rail(Mod_Rail, dA, b_rail, h_rail, dIy, dkr, dr1, de1, dh2, dh3, df2, df3, db3, 0, dVerif)
             Case 8
                 h_rail = 40
                 b_rail = 40
@@ -442,7 +443,7 @@ Partial Module EC3
             Case 5 : προfil_z = 2
         End Select
 
-        Caracteristique_Geometrique(προfil_z, type_prof, hpg, bf, tw, tf, , A_prof, Hw, , , Wy, , , , Wz)
+        Caracteristique_Geometrique(προfil_z, type_prof, hpg, bf, tw, tf, , A_prof, , , , Wy, , , , Wz, Carac_2:=Hw)
 
         Dim χf As Double = 1
         Dim compteur As Integer = 0
