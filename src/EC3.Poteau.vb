@@ -11,9 +11,9 @@ Partial Module EC3
     Private Sub Elancement_Torsion(ByRef NcrTF As Double, ByRef NcrT As Double, ByRef λT As Double, Lt As Double, Lcry As Double, Lcrz As Double, fy As Integer, Mod_prof As Integer, Type_prof As Integer, ByRef Verif As Boolean)
         Dim E As Integer = 210000
         Dim G As Integer = 80770
-        Dim h, b, tw, tf, r, A, hw, d, Iy, Wely, Wply, i_y, Iz, Welz, Wplz, i_z, It, Iw As Double
+        Dim h, b, tw, tf, r, A, Avz, Masse, Iy, Wely, Wply, i_y, Iz, Welz, Wplz, i_z, It, Iw As Double
 
-        Call Caracteristique_Geometrique(Mod_prof, Type_prof, h, b, tw, tf, r, A, hw, d, Iy, Wely, Wply, i_y, Iz, Welz, Wplz, i_z, It, Iw, 0, 0, Verif)
+        Call Caracteristique_Geometrique(Mod_prof, Type_prof, h, b, tw, tf, r, A, Avz, Masse, Iy, Wely, Wply, i_y, Iz, Welz, Wplz, i_z, It, Iw, 0, 0, Verif)
         If Verif = False Then
             Exit Sub
         End If

@@ -73,10 +73,10 @@ Public Class Poteau
         Exemple(f)
         f.RbtnNodevers.Checked = True
         Clic(f.BtnCalcul)
-        ' χLT = 1 : seul Cmy change (moments d'extrémité 30 / 0)
+        ' χLT = 1 et Cmy = Cmy,0 = 0.782 (moments d'extrémité 30 / 0) : kyy 0.81, kzy 0.42
         Assert.Empty(Messages)
-        Assert.StartsWith("L'équation 6.61 est égal à 0.49 <1", f.lblResult661.Text)
-        Assert.StartsWith("L'équation 6.62 est égal à 0.53 <1", f.lblResult662.Text)
+        Assert.StartsWith("L'équation 6.61 est égal à 0.47 <1", f.lblResult661.Text)
+        Assert.StartsWith("L'équation 6.62 est égal à 0.51 <1", f.lblResult662.Text)
     End Sub
 
     <Fact>
