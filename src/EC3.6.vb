@@ -617,7 +617,12 @@ Partial Module EC3
         Calcul.NewLine()
         Calcul.WriteEndGroup()
 
-        Call Elancement_reduit_Deversement(Classe, Mod_prof, Type_prof, fy, Lc, Deversement, MyEdh, MyEdb, C1, C2, q, Mcr, Zg, Verif, χLT, λLT, Kcy, Calcul)
+        If Deversement = 0 Then
+            ' Sans objet - pas de risque de déversement : χLT = 1 et λLT = 0
+            χLT = 1
+        Else
+            Call Elancement_reduit_Deversement(Classe, Mod_prof, Type_prof, fy, Lc, Deversement, MyEdh, MyEdb, C1, C2, q, Mcr, Zg, Verif, χLT, λLT, Kcy, Calcul)
+        End If
 
         'Calcul du moment résistant au déversement simple:
         'Calcul des vérifications à appliquer
@@ -680,14 +685,14 @@ Partial Module EC3
 
         If aLT < 0 Then aLT = 0
 
-        Mpl_y = Wply * fy * 0.000001 / ɣm0
-        Mpl_z = Wplz * fy * 0.000001 / ɣm0
+        Mpl_y = Wply * fy * 0.001 / ɣm0
+        Mpl_z = Wplz * fy * 0.001 / ɣm0
         ' This threshold uses NcrTF, even when the simple torsional load NcrT governed the
         ' buckling choice.
         faibLT = 0.2 * C1 ^ 0.5 * ((1 - Ned / Ncrz) * (1 - Ned / NcrTF)) ^ 0.25
 
         Select Case Deversement
-            Case 1
+            Case 0, 1
                 If Math.Abs(MyEdh) > Math.Abs(MyEdb) Then
                     M_max = MyEdh
                     M_min = MyEdb
@@ -710,7 +715,7 @@ Partial Module EC3
                     M_max = Math.Abs(MyEdb)
                 End If
                 ' Deversement values 3 and 4 derive Ky from dy and the largest absolute head or
-                ' foot moment. A Deversement value outside 1 to 4 leaves Ky at 0.
+                ' foot moment. A Deversement value outside 0 to 4 leaves Ky at 0.
                 Ky = 1 + (Math.PI ^ 2 * E * Iy * Math.Abs(dy) * 0.00001 / (Lcry ^ 2 * M_max) - 1) * (Ned / Ncry)
         End Select
 
@@ -777,13 +782,13 @@ Partial Module EC3
                 npl = Ned / (NRk / ɣm1)
                 Cyy = 1 + (wy - 1) * ((2 - 1.6 / wy * Cmy ^ 2 * λmax - 1.6 / wy * Cmy ^ 2 * λmax ^ 2) * npl - bLT)
                 If Cyy < Wely / Wply Then Cyy = Wely / Wply
-                cLT = 10 * aLT * (λLT ^ 2 * MyEdh) / (5 + λredz ^ 4 * Cmy * χLT * Mpl_y)
+                cLT = 10 * aLT * λLT ^ 2 / (5 + λredz ^ 4) * MyEdh / (Cmy * χLT * Mpl_y)
                 Cyz = 1 + (wz - 1) * ((2 - 14 * Cmz ^ 2 * λmax ^ 2 / wz ^ 5) * npl - cLT)
                 If Cyz < 0.6 * Math.Sqrt(wz / wy) * Welz / Wplz Then Cyz = 0.6 * Math.Sqrt(wz / wy) * Welz / Wplz
-                dLT = 2 * aLT * (λLT * MyEdh * MzEdh) / (0.1 + λredz ^ 4 * Cmy * χLT * Mpl_y * Cmz * Mpl_z)
+                If Cmz = 0 Then dLT = 0 Else dLT = 2 * aLT * λLT / (0.1 + λredz ^ 4) * MyEdh * MzEdh / (Cmy * χLT * Mpl_y * Cmz * Mpl_z)
                 Czy = 1 + (wy - 1) * ((2 - 14 * Cmy ^ 2 * λmax ^ 2 / wy ^ 5) * npl - dLT)
                 If Czy < 0.6 * Math.Sqrt(wy / wz) * Wely / Wply Then Czy = 0.6 * Math.Sqrt(wy / wz) * Wely / Wply
-                eLT = 1.7 * aLT * λLT * MyEdh / (0.1 + λredz ^ 4 * Cmy * χLT * Mpl_y)
+                eLT = 1.7 * aLT * λLT / (0.1 + λredz ^ 4) * MyEdh / (Cmy * χLT * Mpl_y)
                 Czz = 1 + (wz - 1) * ((2 - 1.6 / wz * Cmz ^ 2 * λmax - 1.6 / wz * Cmz ^ 2 * λmax ^ 2) * npl - eLT)
                 If Czz < Welz / Wplz Then Czz = Welz / Wplz
                 kyy = Cmy * CmLT * (μy / (1 - Ned / Ncry)) * (1 / Cyy)

@@ -41,7 +41,9 @@ Public Class Poteau
         Dim note As String = Directory.GetFiles("Note_de_calcul", "Ndc_Poteau_*.rtf").Single()
         Assert.Contains("rification d'un poteau", File.ReadAllText(note))
         Clic(f.BtnNoteCalcul)
-        Assert.Contains("Ndc_Poteau_", Application.OpenForms.OfType(Of Editeur.frmEdit)().Single().Text)
+        Dim editeur As Editeur.frmEdit = Application.OpenForms.OfType(Of Editeur.frmEdit)().Last()
+        Assert.Contains(Path.GetFileName(note), editeur.Text)
+        editeur.Close()
     End Sub
 
     <Fact>
@@ -68,15 +70,23 @@ Public Class Poteau
     End Sub
 
     <Fact>
-    Public Sub Sans_risque_de_deversement_le_moment_reste_dans_les_equations()
+    Public Sub Les_equations_6_61_et_6_62_suivent_l_annexe_A_avec_ou_sans_deversement()
         Dim f As frmPoteau = Fenetre()
         Exemple(f)
+        ' sans risque de déversement : χLT = 1 et Cmy = Cmy,0 = 0.782 (moments 30 / 0)
         f.RbtnNodevers.Checked = True
         Clic(f.BtnCalcul)
-        ' χLT = 1 et Cmy = Cmy,0 = 0.782 (moments d'extrémité 30 / 0) : kyy 0.81, kzy 0.42
-        Assert.Empty(Messages)
         Assert.StartsWith("L'équation 6.61 est égal à 0.47 <1", f.lblResult661.Text)
         Assert.StartsWith("L'équation 6.62 est égal à 0.51 <1", f.lblResult662.Text)
+
+        ' flexion déviée, Mz 5 kN.m en tête : bLT, cLT, dLT, eLT du tableau A.1 (Mpl en kN.m)
+        f.RbtnMoment.Checked = True
+        f.RbtnMomentZ.Checked = True
+        f.TextMzEdh.Text = "5"
+        Clic(f.BtnCalcul)
+        Assert.Empty(Messages)
+        Assert.StartsWith("L'équation 6.61 est égal à 0.53 <1", f.lblResult661.Text)
+        Assert.StartsWith("L'équation 6.62 est égal à 0.59 <1", f.lblResult662.Text)
     End Sub
 
     <Fact>
