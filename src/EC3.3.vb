@@ -114,7 +114,7 @@ Partial Module EC3
                         Else
                             ' Terms are in mm³, and the division by 1000 on the next line brings
                             ' Sz to cm³.
-                            Sz = .b * .tw * (.h / 2 - .tf / 2) + .hw / 2 * .tw * .hw / 4     'cm3
+                            Sz = .b * .tf * (.h / 2 - .tf / 2) + .hw / 2 * .tw * .hw / 4     'cm3
                             Sz = Sz / 1000
                             TauEd = (10 * Vedz * Sz) / (.Iyy * .tw * 0.1)
                             rtf.WriteString(" Af < 0,6.Aw -  τed calculé par la formule générale, au milieu de la hauteur de l'âme.")

@@ -150,15 +150,15 @@ Partial Module EC3
                 ' ratios.
                 If Cyy < Pan.Prof.Wely / Pan.Prof.Wply Then Cyy = Pan.Prof.Wely / Pan.Prof.Wply
 
-                cLT = 10 * k_y * λ0 ^ 2 * MyEd / (5 + λredz ^ 4 * LLT * χLT * Mply_Rd)
+                cLT = 10 * k_y * λ0 ^ 2 / (5 + λredz ^ 4) * MyEd / (LLT * χLT * Mply_Rd)
                 Cyz = 1 + (wz - 1) * (-cLT)
                 If Cyz < 0.6 * Math.Sqrt(wz / wy) * Pan.Prof.Welz / Pan.Prof.Wplz Then Cyz = 0.6 * Math.Sqrt(wz / wy) * Pan.Prof.Welz / Pan.Prof.Wplz
 
-                dLT = 2 * k_y * λ0 * MyEd * MzEd / (0.1 + λredz ^ 4 * LLT * χLT * Mply_Rd * KKL * Mplz_Rd)
+                dLT = 2 * k_y * λ0 / (0.1 + λredz ^ 4) * MyEd * MzEd / (LLT * χLT * Mply_Rd * KKL * Mplz_Rd)
                 Czy = 1 + (wy - 1) * (-dLT)
                 If Czy < 0.6 * Math.Sqrt(wy / wz) * Pan.Prof.Wely / Pan.Prof.Wply Then Czy = 0.6 * Math.Sqrt(wy / wz) * Pan.Prof.Wely / Pan.Prof.Wply
 
-                eLT = 1.7 * k_y * λ0 * MyEd / (0.1 + λredz ^ 4 * LLT * χLT * Mply_Rd)
+                eLT = 1.7 * k_y * λ0 / (0.1 + λredz ^ 4) * MyEd / (LLT * χLT * Mply_Rd)
                 Czz = 1 + (wz - 1) * (-eLT)
                 If Czz < Pan.Prof.Welz / Pan.Prof.Wplz Then Czz = Pan.Prof.Welz / Pan.Prof.Wplz
 
