@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Vérification d'un poteau (frmPoteau, ouverte par le bouton caché BtnPoteau du menu).
 ''' Exemple : HEB 200 S235, Lt = Lcry = Lcrz = Lc = 4 m, tête Ned 500 kN, My 30 kN.m, Vz 10 kN.
@@ -55,13 +53,13 @@ Public Class Poteau
         f.Textqy.Text = "2.5"
         f.TextZg2y.Text = "0.1"
         f.Textdy.Text = "1.2"
-        Dim fichier As String = Path.GetFullPath(Path.Combine("Data", "poteau.txt"))
-        Dialogue(fichier, f.BtnSauvegarde)
+        Fichier = Path.GetFullPath(Path.Combine("Data", "poteau.txt"))
+        Clic(f.BtnSauvegarde)
         Assert.Equal({"4 200 235", "4 4 4 4", "500 30 0 0 10", "0 0 0 0", "3 0 0 1.2 0 2.5 0 0 0.1 0 0"},
-                     File.ReadAllLines(fichier).Skip(1))
+                     File.ReadAllLines(Fichier).Skip(1))
 
         Dim g As frmPoteau = Ouvrir(Of frmPoteau)(Application.OpenForms.OfType(Of frmMenu)().Last().BtnPoteau)
-        Dialogue(fichier, g.BtnFichier)
+        Clic(g.BtnFichier)
         Assert.Empty(Messages)
         Assert.Equal({"HEB", "200", "Nuance d'acier S 235"}, {g.CBMod.Text, g.CBDim.Text, g.CBacier.Text})
         Assert.Equal({"4", "500", "30", "10", "2.5", "0.1", "1.2"},
@@ -98,22 +96,5 @@ Public Class Poteau
         Assert.Equal({"Longueur de flambement suivant YY non renseigné"}, Messages)
         Assert.Same(f.TabPage1, f.TC1.SelectedTab)
         Assert.Empty(Directory.GetFiles("Note_de_calcul"))
-    End Sub
-
-    ' Clique le bouton et, dans la boîte de fichier qu'il ouvre, tape le nom puis valide.
-    Private Sub Dialogue(fichier As String, bouton As Button)
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                For Each b As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                    Dim d As Object = b.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(b)
-                    Dim champ As FieldInfo = GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    CType(champ.GetValue(d), ComboBox).Text = fichier
-                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {Nothing, EventArgs.Empty})
-                Next
-            End Sub
-        minuterie.Start()
-        Clic(bouton)
-        minuterie.Dispose()
     End Sub
 End Class
