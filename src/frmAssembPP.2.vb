@@ -624,4 +624,296 @@ Partial Public Class frmAssembPP
         End If
     End Sub
 
+    ''' <summary>
+    ''' Lit la fiche, écrit l'en-tête puis le calcul de l'assemblage poteau-poutre dans une note RTF
+    ''' enregistrée dans Aff.msgResult et affichée par l'éditeur. Seul le cas d'une poutre à droite
+    ''' (RbtnPPD, Assemblage = 2) est proposé sur la fiche.
+    ''' </summary>
+    Private Sub BtnCalcul_Click(sender As Object, e As EventArgs) Handles BtnCalcul.Click
+        Dim Verif As Boolean = True
+        Dim Raide, Traversant, Soudure_AutoG, Soudure_AutoD As Boolean
+        Dim Assemblage, Cat_Cisaill, Cat_Tract, Mod_Prof, type_prof, fyC, Mod_Prof_PG, type_prof_PG, fyPG, Mod_Prof_PD, type_prof_PD, fyPD, kb, fyPlG, fyPlD, fyS, nbRG, nbRD As Integer
+        Dim thu, thd, Ar, lc, LbG, LbD, LjarG, LjarD, αG, αD As Double
+        Dim hpG, bpG, tpG, epuG, epdG, abstG, abwG, abscG As Double
+        Dim hpD, bpD, tpD, epuD, epdD, abstD, abwD, abscD As Double
+        Dim Nb1, Nb2, Nc1, Nc2, Vb1, Vb2, Vc1, Vc2, Mb1, Mb2, Mc1, Mc2, Nb1S, Nb2S, Vb1S, Vb2S As Double
+        Dim classeG, DiamG, e1G, e2G, classeD, DiamD, e1D, e2D, Ks, µ As Double
+        Dim YG(1) As Double
+        Dim YD(1) As Double
+        Dim strFichRtf, strFichDBreel As String
+
+        'Lecture des données écran
+        Lecture(Raide, Assemblage, Traversant, Cat_Cisaill, Cat_Tract, Mod_Prof, type_prof, thu, thd, Ar, fyC, lc, Mod_Prof_PG, type_prof_PG, fyPG, Mod_Prof_PD, type_prof_PD, fyPD, LbG, LbD, kb, LjarG, LjarD, αG, αD, hpG, bpG, tpG, epuG, epdG, fyPlG, abstG, abwG, abscG, Soudure_AutoG, hpD, bpD, tpD, epuD, epdD, fyPlD, abstD, abwD, abscD, Soudure_AutoD, fyS, Nb1, Nb2, Nc1, Nc2, Vb1, Vb2, Vc1, Vc2, Mb1, Mb2, Mc1, Mc2, Nb1S, Nb2S, Vb1S, Vb2S, classeG, DiamG, nbRG, e1G, e2G, YG, classeD, DiamD, nbRD, e1D, e2D, YD, Ks, µ, Verif)
+        If Verif = False Then Exit Sub
+
+        ' La grille donne les pas entre rangées : n pas font n + 1 rangées de boulons, Y(1..n)
+        ' restant les pas (Lecture a dimensionné Y à n + 2 éléments).
+        nbRG = nbRG + 1
+        nbRD = nbRD + 1
+
+        'Note de calcul
+        Dim WriterRtf As New StringWriter
+        Dim ReportRtf As New To_Rtf.RtfAnsiTextWriter(WriterRtf, New Font(FontFamily.GenericSerif, 12, FontStyle.Regular))
+        Entete_Assemblage_Poteau_Poutre(ReportRtf)
+        ' Arguments nommés : l'ordre du calcul diffère de celui d'Affichage (lc avant fyC, kb après
+        ' LbD, catégories à la fin).
+        Assemblage_Poteau_Poutre_Precontraint(Assemblage:=Assemblage, Traversant:=Traversant, Raide:=Raide, Mod_Prof:=Mod_Prof, type_prof:=type_prof, thu:=thu, thd:=thd, Ar:=Ar, lc:=lc, fyC:=fyC,
+                                              Mod_Prof_PG:=Mod_Prof_PG, type_prof_PG:=type_prof_PG, lbg:=LbG, fyPG:=fyPG, Mod_Prof_PD:=Mod_Prof_PD, type_prof_PD:=type_prof_PD, lbd:=LbD, kb:=kb, fyPD:=fyPD,
+                                              LjarG:=LjarG, LjarD:=LjarD, αG:=αG, αD:=αD, hpG:=hpG, bpG:=bpG, tpG:=tpG, epuG:=epuG, epdG:=epdG, fyPlG:=fyPlG, abstG:=abstG, abwG:=abwG, abscG:=abscG, Soudure_AutoG:=Soudure_AutoG,
+                                              hpD:=hpD, bpD:=bpD, tpD:=tpD, epuD:=epuD, epdD:=epdD, fyPlD:=fyPlD, abstD:=abstD, abwD:=abwD, abscD:=abscD, Soudure_AutoD:=Soudure_AutoD, fyS:=fyS,
+                                              Nb1:=Nb1, Nb2:=Nb2, Nc1:=Nc1, Nc2:=Nc2, Vb1:=Vb1, Vb2:=Vb2, Vc1:=Vc1, Vc2:=Vc2, Mb1:=Mb1, Mb2:=Mb2, Mc1:=Mc1, Mc2:=Mc2, Nb1S:=Nb1S, Nb2S:=Nb2S, Vb1S:=Vb1S, Vb2S:=Vb2S,
+                                              classeG:=classeG, DiamG:=DiamG, nbRG:=nbRG, e1G:=e1G, e2G:=e2G, yG:=YG, classeD:=classeD, DiamD:=DiamD, nbRD:=nbRD, e1D:=e1D, e2D:=e2D, yD:=YD,
+                                              Ks:=Ks, µ:=µ, Cat_Cisaill:=Cat_Cisaill, Cat_Tract:=Cat_Tract, Verif:=Verif, rtf:=ReportRtf)
+        ' Le calcul s'arrête en chemin (semelle de poutre de classe 4 par exemple) : la note
+        ' partielle est tout de même écrite et ouverte.
+        If Verif = False Then
+            MessageBox.Show("Le calcul n'a pu être mené à bout!" & Environment.NewLine &
+                            "Voir détail dans la note de calcul.",
+                            "Calculette Métal - module Assemblage : note de calcul", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+
+        ReportRtf.Generate()
+        strFichRtf = "Ndc_Assemblage_PP_" & Mise_en_Forme_date(CStr(Date.Now)) & ".rtf"
+        strFichDBreel = Aff.msgResult & "\" & strFichRtf
+        File.WriteAllText(strFichDBreel, WriterRtf.ToString())
+        Dim fEditeur As New Editeur.frmEdit
+        fEditeur.Affichage_frmEdit(strFichDBreel)
+    End Sub
+
+
+    ''' <summary>
+    ''' Inverse d'Affichage : lit la fiche dans les valeurs passées ByRef, dans le même ordre
+    ''' qu'Initialisation, plus Verif. Longueurs saisies en mm rendues en m (division par 1000 :
+    ''' les routines de calcul comparent diam*1000 exactement), angles en degrés rendus en radians,
+    ''' portées et hauteur d'étage déjà en m. Une valeur obligatoire du côté actif manquante ou non
+    ''' numérique est marquée par EP1 et met Verif à False ; les zones vides facultatives valent 0.
+    ''' </summary>
+    Private Sub Lecture(ByRef Raide As Boolean, ByRef Assemblage As Integer, ByRef Traversant As Boolean, ByRef Cat_Cisaill As Integer, ByRef Cat_Tract As Integer, ByRef Mod_Prof As Integer, ByRef type_prof As Integer, ByRef thu As Double, ByRef thd As Double, ByRef Ar As Double, ByRef fyC As Integer, ByRef lc As Double, ByRef Mod_Prof_PG As Integer, ByRef type_prof_PG As Integer, ByRef fyPG As Integer, ByRef Mod_Prof_PD As Integer, ByRef type_prof_PD As Integer, ByRef fyPD As Integer, ByRef LbG As Double, ByRef LbD As Double, ByRef kb As Integer, ByRef LjarG As Double, ByRef LjarD As Double, ByRef αG As Double, ByRef αD As Double, ByRef hpG As Double, ByRef bpG As Double, ByRef tpG As Double, ByRef epuG As Double, ByRef epdG As Double, ByRef fyPlG As Integer, ByRef abstG As Double, ByRef abwG As Double, ByRef abscG As Double, ByRef Soudure_AutoG As Boolean, ByRef hpD As Double, ByRef bpD As Double, ByRef tpD As Double, ByRef epuD As Double, ByRef epdD As Double, ByRef fyPlD As Integer, ByRef abstD As Double, ByRef abwD As Double, ByRef abscD As Double, ByRef Soudure_AutoD As Boolean, ByRef fyS As Integer, ByRef Nb1 As Double, ByRef Nb2 As Double, ByRef Nc1 As Double, ByRef Nc2 As Double, ByRef Vb1 As Double, ByRef Vb2 As Double, ByRef Vc1 As Double, ByRef Vc2 As Double, ByRef Mb1 As Double, ByRef Mb2 As Double, ByRef Mc1 As Double, ByRef Mc2 As Double, ByRef Nb1S As Double, ByRef Nb2S As Double, ByRef Vb1S As Double, ByRef Vb2S As Double, ByRef classeG As Double, ByRef DiamG As Double, ByRef nbRG As Integer, ByRef e1G As Double, ByRef e2G As Double, ByRef YG() As Double, ByRef classeD As Double, ByRef DiamD As Double, ByRef nbRD As Integer, ByRef e1D As Double, ByRef e2D As Double, ByRef YD() As Double, ByRef Ks As Double, ByRef µ As Double, ByRef Verif As Boolean)
+        Dim Message As String = String.Empty
+        ' Nuances des listes d'acier, dans l'ordre des éléments (S 235 à S 460).
+        Dim Nuances() As Integer = {235, 275, 355, 420, 460}
+        Dim CoteG, CoteD As Boolean
+
+        Try
+            'Type d'assemblage
+            If RbtnPPG.Checked Then Assemblage = 1
+            If RbtnPPD.Checked Then Assemblage = 2
+            If RbtnPPbi.Checked Then Assemblage = 3
+            ' Seules les valeurs du ou des côtés affichés sont obligatoires.
+            CoteG = (Assemblage = 1 Or Assemblage = 3)
+            CoteD = (Assemblage = 2 Or Assemblage = 3)
+            Traversant = RbtnTraversant.Checked
+            Raide = RbtnRaidie.Checked
+            ' Catégories A, B, C = 1, 2, 3 et D, E = 1, 2, comme les attend le calcul.
+            Cat_Cisaill = CbAttachCisaill.SelectedIndex + 1
+            Cat_Tract = CbAttachTendue.SelectedIndex + 1
+
+            'Poteau
+            Mod_Prof = CBMod.SelectedIndex + 1
+            If gestionderreurCB(CBDim, EP1) Then
+                type_prof = CInt(CBDim.Text)
+            Else
+                Message = Message + "Défaut de lecture : profilé du poteau" + Environment.NewLine
+                Verif = False
+            End If
+            fyC = Nuances(Math.Max(CBacierC.SelectedIndex, 0))
+            lc = Lecture_Zone(txtEtage, False, "hauteur d'étage", Message, Verif)
+            If Raide Then
+                thu = Lecture_Zone(TxtThu, True, "épaisseur du raidisseur haut", Message, Verif, 1000)
+                thd = Lecture_Zone(TxtThd, True, "épaisseur du raidisseur bas", Message, Verif, 1000)
+                Ar = Lecture_Zone(txtAr, False, "soudure des raidisseurs", Message, Verif, 1000)
+            Else
+                thu = 0
+                thd = 0
+                Ar = 0
+            End If
+
+            'Poutres : modèle 0 = pas de poutre, 1 = IPE, 2 = HEA, 3 = HEB
+            Mod_Prof_PG = Math.Max(CBModPG.SelectedIndex, 0)
+            type_prof_PG = CInt(Val(CBDimPG.Text))
+            If CoteG And (Mod_Prof_PG = 0 Or type_prof_PG = 0) Then
+                EP1.SetError(CBDimPG, "le champ n'a pas été renseigné!!")
+                Message = Message + "Défaut de lecture : profilé de la poutre gauche" + Environment.NewLine
+                Verif = False
+            Else
+                EP1.SetError(CBDimPG, "")
+            End If
+            fyPG = Nuances(Math.Max(CbAcierPG.SelectedIndex, 0))
+            LbG = Lecture_Zone(TxtLbG, False, "portée de la poutre gauche", Message, Verif)
+            LjarG = Lecture_Zone(txtLjarG, False, "longueur du jarret gauche", Message, Verif, 1000)
+            αG = Lecture_Zone(txtAlphaG, False, "angle du jarret gauche", Message, Verif) * Math.PI / 180
+
+            Mod_Prof_PD = Math.Max(CBModPD.SelectedIndex, 0)
+            type_prof_PD = CInt(Val(CBDimPD.Text))
+            If CoteD And (Mod_Prof_PD = 0 Or type_prof_PD = 0) Then
+                EP1.SetError(CBDimPD, "le champ n'a pas été renseigné!!")
+                Message = Message + "Défaut de lecture : profilé de la poutre droite" + Environment.NewLine
+                Verif = False
+            Else
+                EP1.SetError(CBDimPD, "")
+            End If
+            fyPD = Nuances(Math.Max(CbAcierPD.SelectedIndex, 0))
+            LbD = Lecture_Zone(TxtLbD, False, "portée de la poutre droite", Message, Verif)
+            LjarD = Lecture_Zone(txtLjarD, False, "longueur du jarret droit", Message, Verif, 1000)
+            αD = Lecture_Zone(txtAlphaD, False, "angle du jarret droit", Message, Verif) * Math.PI / 180
+
+            If RbtnRig8.Checked Then
+                kb = 8
+            Else
+                kb = 25
+            End If
+
+            'Platine gauche
+            hpG = Lecture_Zone(txtHpg, CoteG, "hauteur de la platine gauche", Message, Verif, 1000)
+            bpG = Lecture_Zone(txtbpG, CoteG, "largeur de la platine gauche", Message, Verif, 1000)
+            tpG = Lecture_Zone(TxttpG, CoteG, "épaisseur de la platine gauche", Message, Verif, 1000)
+            epuG = Lecture_Zone(txtEpuG, False, "débord haut de la platine gauche", Message, Verif, 1000)
+            epdG = Lecture_Zone(txtEpdG, False, "débord bas de la platine gauche", Message, Verif, 1000)
+            fyPlG = Nuances(Math.Max(cbacierPlG.SelectedIndex, 0))
+            Soudure_AutoG = chkbSoudAutoG.Checked
+            If Soudure_AutoG Then
+                abstG = 0
+                abwG = 0
+                abscG = 0
+            Else
+                abstG = Lecture_Zone(txtabStG, CoteG, "soudure de la semelle tendue gauche", Message, Verif, 1000)
+                abwG = Lecture_Zone(txtabwG, CoteG, "soudure de l'âme gauche", Message, Verif, 1000)
+                abscG = Lecture_Zone(txtabScG, CoteG, "soudure de la semelle comprimée gauche", Message, Verif, 1000)
+            End If
+
+            'Platine droite
+            hpD = Lecture_Zone(txtHpD, CoteD, "hauteur de la platine droite", Message, Verif, 1000)
+            bpD = Lecture_Zone(txtbpD, CoteD, "largeur de la platine droite", Message, Verif, 1000)
+            tpD = Lecture_Zone(txttpD, CoteD, "épaisseur de la platine droite", Message, Verif, 1000)
+            epuD = Lecture_Zone(txtEpuD, False, "débord haut de la platine droite", Message, Verif, 1000)
+            epdD = Lecture_Zone(txtEpdD, False, "débord bas de la platine droite", Message, Verif, 1000)
+            fyPlD = Nuances(Math.Max(cbacierPlD.SelectedIndex, 0))
+            Soudure_AutoD = chkbSoudAutoD.Checked
+            If Soudure_AutoD Then
+                abstD = 0
+                abwD = 0
+                abscD = 0
+            Else
+                abstD = Lecture_Zone(txtabStD, CoteD, "soudure de la semelle tendue droite", Message, Verif, 1000)
+                abwD = Lecture_Zone(txtabwD, CoteD, "soudure de l'âme droite", Message, Verif, 1000)
+                abscD = Lecture_Zone(txtabScD, CoteD, "soudure de la semelle comprimée droite", Message, Verif, 1000)
+            End If
+            fyS = Nuances(Math.Max(CBacierS.SelectedIndex, 0))
+
+            'Efforts (daN, daN.m), signés
+            Nb1 = Lecture_Effort(txtNb1, Message, Verif)
+            Vb1 = Lecture_Effort(TxtVb1, Message, Verif)
+            Mb1 = Lecture_Effort(txtMb1, Message, Verif)
+            Nb1S = Lecture_Effort(txtNb1S, Message, Verif)
+            Vb1S = Lecture_Effort(txtVb1S, Message, Verif)
+            Nb2 = Lecture_Effort(txtNb2, Message, Verif)
+            Vb2 = Lecture_Effort(TxtVb2, Message, Verif)
+            Mb2 = Lecture_Effort(txtMb2, Message, Verif)
+            Nb2S = Lecture_Effort(txtNb2S, Message, Verif)
+            Vb2S = Lecture_Effort(txtVb2S, Message, Verif)
+            Nc1 = Lecture_Effort(TxtNc1, Message, Verif)
+            Vc1 = Lecture_Effort(txtVc1, Message, Verif)
+            Mc1 = Lecture_Effort(TxtMc1, Message, Verif)
+            Nc2 = Lecture_Effort(TxtNc2, Message, Verif)
+            Vc2 = Lecture_Effort(txtVc2, Message, Verif)
+            Mc2 = Lecture_Effort(TxtMc2, Message, Verif)
+
+            'Boulons
+            Lecture_Boulons(CoteG, CbClasseG, CbBoulonG, txte1G, txte2G, DVG1, "gauche", classeG, DiamG, e1G, e2G, nbRG, YG, Message, Verif)
+            Lecture_Boulons(CoteD, CbClasseD, CbBoulonD, txte1D, txte2D, DVG2, "droite", classeD, DiamD, e1D, e2D, nbRD, YD, Message, Verif)
+            Ks = Lecture_Zone(txtKs, False, "coefficient Ks", Message, Verif)
+            µ = Lecture_Zone(txtMu, False, "coefficient de frottement µ", Message, Verif)
+
+            ' Un seul message rassemble les défauts de lecture.
+            If Verif = False Then
+                MessageBox.Show(Message, "Calculette Métal - module Assemblage : module Lecture données", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
+
+        Catch ex As Exception
+            Message = "Impossible de lire les données de la fiche." + Environment.NewLine +
+                      "Erreur: " + Environment.NewLine +
+                      ex.Message + Environment.NewLine +
+                      ex.StackTrace
+            MessageBox.Show(Message, "Assemblage : Lecture données", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Verif = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lit une zone numérique positive par gestionderreur (marque EP1 ; une zone facultative vide
+    ''' devient "0") et la divise par Echelle (1000 pour les mm rendus en m).
+    ''' </summary>
+    Private Function Lecture_Zone(ByVal Zone As TextBox, ByVal Obligatoire As Boolean, ByVal Libelle As String, ByRef Message As String, ByRef Verif As Boolean, Optional ByVal Echelle As Double = 1) As Double
+        If gestionderreur(EP1, Zone, True, False, Obligatoire) Then
+            Return CDbl(Zone.Text) / Echelle
+        End If
+        Message = Message + "Défaut de lecture : " + Libelle + Environment.NewLine
+        Verif = False
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Lit un effort signé ; vide vaut 0. Affichage écrit les efforts avec séparateur de milliers
+    ''' ("#,##0.0"), d'où le test par IsNumeric de la fiche plutôt que par gestionderreur.
+    ''' </summary>
+    Private Function Lecture_Effort(ByVal Zone As TextBox, ByRef Message As String, ByRef Verif As Boolean) As Double
+        If Zone.Text = "" Then Return 0
+        If IsNumeric(Zone.Text) Then
+            EP1.SetError(Zone, "")
+            Return CDbl(Zone.Text)
+        End If
+        EP1.SetError(Zone, "le champ n'est pas une valeur numérique !!")
+        Message = Message + "Défaut de lecture : effort " + Zone.Name + Environment.NewLine
+        Verif = False
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Boulons d'une platine : classe ("HR 10.9" donne 10.9), diamètre ("M 20" donne 0.020 m),
+    ''' pinces e1 et e2 (mm en m) et pas de la grille (nbR = nombre de lignes de la grille, Y(1..nbR)
+    ''' en m, tableau de nbR + 2 éléments comme à la lecture du fichier).
+    ''' </summary>
+    Private Sub Lecture_Boulons(ByVal Obligatoire As Boolean, ByVal CbClasse As ComboBox, ByVal CbBoulon As ComboBox, ByVal Txte1 As TextBox, ByVal Txte2 As TextBox, ByVal Grille As DataGridView, ByVal Cote As String,
+                                ByRef classe As Double, ByRef Diam As Double, ByRef e1 As Double, ByRef e2 As Double, ByRef nbR As Integer, ByRef Y() As Double, ByRef Message As String, ByRef Verif As Boolean)
+        Dim i As Integer
+        classe = 0
+        Diam = 0
+        If CbClasse.Text <> "" Then
+            classe = CDbl(CbClasse.Text.Replace("HR", "").Trim())
+            EP1.SetError(CbClasse, "")
+        ElseIf Obligatoire Then
+            EP1.SetError(CbClasse, "le champ n'a pas été renseigné!!")
+            Message = Message + "Défaut de lecture : classe des boulons " + Cote + Environment.NewLine
+            Verif = False
+        End If
+        If CbBoulon.Text <> "" Then
+            Diam = CDbl(CbBoulon.Text.Replace("M", "").Trim()) / 1000
+            EP1.SetError(CbBoulon, "")
+        ElseIf Obligatoire Then
+            EP1.SetError(CbBoulon, "le champ n'a pas été renseigné!!")
+            Message = Message + "Défaut de lecture : diamètre des boulons " + Cote + Environment.NewLine
+            Verif = False
+        End If
+        e1 = Lecture_Zone(Txte1, Obligatoire, "pince e1 " + Cote, Message, Verif, 1000)
+        e2 = Lecture_Zone(Txte2, Obligatoire, "pince e2 " + Cote, Message, Verif, 1000)
+
+        nbR = Grille.RowCount
+        ReDim Y(nbR + 1)
+        EP1.SetError(Grille, "")
+        If Obligatoire And nbR = 0 Then
+            EP1.SetError(Grille, "le champ n'a pas été renseigné!!")
+            Message = Message + "Défaut de lecture : au moins un pas de boulons " + Cote + Environment.NewLine
+            Verif = False
+        End If
+        For i = 1 To nbR
+            If IsNumeric(Grille.Item(1, i - 1).Value) Then
+                Y(i) = CDbl(Grille.Item(1, i - 1).Value) / 1000
+            ElseIf Obligatoire Then
+                EP1.SetError(Grille, "le champ n'est pas une valeur numérique !!")
+                Message = Message + "Défaut de lecture : pas Y" + i.ToString + " des boulons " + Cote + Environment.NewLine
+                Verif = False
+            End If
+        Next
+    End Sub
+
 End Class

@@ -97,7 +97,7 @@ Partial Public Class frmAssembPP
 #End Region
 
 #Region "<<<<<<<<<<<<<<<<<<<<<<<<<<<<< Méthodes générales & événements <<<<<<<<<<<<<<<<<<<<<<<<<<<<<<"
-    Private Sub chkbSoudAutoG_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkbSoudAutoG_CheckedChanged(sender As Object, e As EventArgs) Handles chkbSoudAutoG.CheckedChanged
         ' When automatic welding is checked, the manual weld sizes are emptied and locked.
         ' Unchecking only unlocks them, so the cleared values are not restored.
         If chkbSoudAutoG.Checked = True Then
@@ -117,7 +117,7 @@ Partial Public Class frmAssembPP
 
     End Sub
 
-    Private Sub chkbSoudAutoD_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkbSoudAutoD_CheckedChanged(sender As Object, e As EventArgs) Handles chkbSoudAutoD.CheckedChanged
         ' This is the right-hand counterpart of chkbSoudAutoG, with the same clear-and-lock rule.
         If chkbSoudAutoD.Checked = True Then
             txtabStD.Enabled = False
@@ -154,11 +154,11 @@ Partial Public Class frmAssembPP
 
     End Function
 
-    Private Sub BtnQuitter_Click(sender As Object, e As EventArgs)
+    Private Sub BtnQuitter_Click(sender As Object, e As EventArgs) Handles BtnQuitter.Click
         Me.Close()
     End Sub
 
-    Private Sub BtnAide_Click(sender As Object, e As EventArgs)
+    Private Sub BtnAide_Click(sender As Object, e As EventArgs) Handles BtnAide.Click
 
         Dim Acropat As String = String.Empty
 
@@ -199,7 +199,7 @@ Partial Public Class frmAssembPP
         End Try
     End Sub
 
-    Private Sub BtnHlpOng1e1_Click(sender As Object, e As EventArgs)
+    Private Sub BtnHlpOng1e1_Click(sender As Object, e As EventArgs) Handles BtnHlpOng1e1.Click
         Dim aide As New frmAide()
         ' The page index is set before Show, so it is already in place when the help form opens.
         Aff.FichierAide = 25
@@ -207,7 +207,7 @@ Partial Public Class frmAssembPP
 
     End Sub
 
-    Private Sub BtnHlpCategorieAttache_Click(sender As Object, e As EventArgs)
+    Private Sub BtnHlpCategorieAttache_Click(sender As Object, e As EventArgs) Handles BtnHlpCategorieAttache.Click
         Dim aide As New frmAide()
         Aff.FichierAide = 26
         aide.Show()
@@ -278,6 +278,58 @@ Partial Public Class frmAssembPP
 
     End Sub
 
+
+    '-------------------------------------------------------------------------------
+    'Listes des hauteurs de profilés suivant le modèle choisi (mêmes listes qu'Affichage)
+    '-------------------------------------------------------------------------------
+    Private Sub CBMod_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBMod.SelectedIndexChanged
+        ' CBMod compte depuis 0 (IPE) alors que le modèle d'Affichage compte depuis 1.
+        Liste_Dimensions(CBMod.SelectedIndex + 1, CBDim)
+    End Sub
+
+    Private Sub CBModPD_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBModPD.SelectedIndexChanged
+        Liste_Dimensions(CBModPD.SelectedIndex, CBDimPD)
+    End Sub
+
+    Private Sub CBModPG_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBModPG.SelectedIndexChanged
+        Liste_Dimensions(CBModPG.SelectedIndex, CBDimPG)
+    End Sub
+
+    ''' <summary>
+    ''' Modèle 1 (IPE) : hauteurs 80 à 600 ; modèles 2 et 3 (HEA, HEB) : 100 à 1000 ; tout autre
+    ''' modèle (0 = pas de poutre) laisse la liste vide.
+    ''' </summary>
+    Private Sub Liste_Dimensions(ByVal Modele As Integer, ByVal CbDimension As ComboBox)
+        Dim A As Integer
+        CbDimension.Items.Clear()
+        CbDimension.Text = ""
+        Select Case Modele
+            Case 1
+                Dim Dim_prof() As Integer = {80, 100, 120, 140, 160, 180, 200, 220, 240, 270, 300, 330, 360, 400, 450, 500, 550, 600}
+                For A = 0 To Dim_prof.GetUpperBound(0)
+                    CbDimension.Items.Add(CStr(Dim_prof(A)))
+                Next
+            Case 2, 3
+                Dim Dim_prof() As Integer = {100, 120, 140, 160, 180, 200, 220, 240, 260, 280, 300, 320, 340, 360, 400, 450, 500, 550, 600, 650, 700, 800, 900, 1000}
+                For A = 0 To Dim_prof.GetUpperBound(0)
+                    CbDimension.Items.Add(CStr(Dim_prof(A)))
+                Next
+        End Select
+    End Sub
+
+    '-------------------------------------------------------------------------------
+    'Zones de saisie des efforts : tout sélectionner à l'entrée, valeurs signées
+    '-------------------------------------------------------------------------------
+    Private Sub TxtEfforts_Enter(sender As Object, e As EventArgs) Handles TxtVb1.Enter, TxtVb2.Enter, txtMb1.Enter, txtMb2.Enter, txtNb1.Enter, txtNb2.Enter
+        Dim Zone As TextBox = CType(sender, TextBox)
+        Zone.SelectionStart = 0
+        Zone.SelectionLength = Zone.Text.Length
+    End Sub
+
+    Private Sub TxtEfforts_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtVb1.KeyPress, TxtVb2.KeyPress, txtMb1.KeyPress, txtMb2.KeyPress, txtNb1.KeyPress, txtNb2.KeyPress
+        ' Les efforts sont signés (N < 0 en traction, Mb2 négatif) et décimaux.
+        Call Gestion_Keypress(e, CType(sender, TextBox), False, False)
+    End Sub
 
 #End Region
 

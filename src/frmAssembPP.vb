@@ -19,7 +19,7 @@ Partial Public Class frmAssembPP
     ''' Affichage, then hides the column-only inputs. Affichage receives the values Initialisation
     ''' has just written, so the two calls cannot be swapped.
     ''' </summary>
-    Private Sub frmAssembPP_Load(sender As Object, e As EventArgs)
+    Private Sub frmAssembPP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 #Region "Variables"
         Dim Raide, Traversant, Soudure_AutoG, Soudure_AutoD As Boolean
