@@ -73,4 +73,58 @@ Public Class AssembPP
         Assert.Contains("semi-rigide", note)
         Assert.True(Application.OpenForms.OfType(Of Editeur.frmEdit)().Any())
     End Sub
+
+    <Fact>
+    Public Sub L_enregistrement_puis_l_ouverture_restituent_la_fiche()
+        Dim f As frmAssembPP = Fiche()
+        f.CbAttachTendue.SelectedIndex = 1
+        f.cbacierPlD.SelectedIndex = 2
+        Clic(f.btnDVG2Plus)
+        f.DVG2.Item(1, 1).Value = "90"
+        NomFichier = Path.Combine(Directory.GetCurrentDirectory(), "Data", "assemblage.txt")
+        Dialogue.Start()
+        Clic(f.BtnSauvegarde)
+        Assert.True(File.Exists(NomFichier))
+        Clic(f.BtnZero)
+        Assert.Equal("0", f.txttpD.Text)
+        Clic(f.BtnFichier)
+        Dialogue.Stop()
+        Assert.Equal("HEA", f.CBMod.Text)
+        Assert.Equal("300", f.CBDim.Text)
+        Assert.Equal("IPE", f.CBModPD.Text)
+        Assert.Equal("360", f.CBDimPD.Text)
+        Assert.Equal("20", f.txttpD.Text)
+        Assert.Equal("3.500", f.txtEtage.Text)
+        Assert.Equal(1, f.CbAttachTendue.SelectedIndex)
+        Assert.Equal(2, f.cbacierPlD.SelectedIndex)
+        Assert.Equal("HR 10.9", f.CbClasseD.Text)
+        Assert.Equal("M 20", f.CbBoulonD.Text)
+        Assert.Equal(2, f.DVG2.RowCount)
+        Assert.Equal("90", f.DVG2.Item(1, 1).Value)
+        Assert.Equal("8,000.0", f.txtMb1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Une_saisie_manquante_est_marquee_et_arrete_le_calcul()
+        Dim f As frmAssembPP = Fiche()
+        f.txttpD.Text = ""
+        f.DVG2.Item(1, 0).Value = Nothing
+        Clic(f.BtnCalcul)
+        Assert.Equal("le champ n'a pas été renseigné!!", f.EP1.GetError(f.txttpD))
+        Assert.Equal("le champ n'est pas une valeur numérique !!", f.EP1.GetError(f.DVG2))
+        Assert.Contains("épaisseur de la platine droite", Messages.Last())
+        Assert.Contains("pas Y1", Messages.Last())
+        Assert.Empty(Directory.GetFiles(Path.Combine(Directory.GetCurrentDirectory(), "Note_de_calcul")))
+    End Sub
+
+    ''' <summary>Valide la boîte Enregistrer/Ouvrir de Mono avec NomFichier.</summary>
+    Private Sub Dialogue_Tick(sender As Object, e As EventArgs) Handles Dialogue.Tick
+        For Each d As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If d.GetType().Name <> "DialogForm" Then Continue For
+            Dim boite As Object = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+            Dim t As Type = GetType(FileDialog)
+            CType(t.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite), ComboBox).Text = NomFichier
+            t.GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(boite, {Nothing, EventArgs.Empty})
+        Next
+    End Sub
 End Class
