@@ -235,7 +235,7 @@ Partial Module EC3
                 rtf.NewLine()
                 rtf.WriteEndGroup()
                 'Résistance de la semelle de la poutre en compression
-                Compression_Semelle_Poutre(h_Poutre, b_Poutre, tf_Poutre, tw_Poutre, r_Poutre, A_Poutre, W2_Poutre, W1_Poutre, hpD, epuD, epdD, Mod_Prof_PD, type_prof_PD, fyPD, gamMo, Vb1, Mb1, FcfbRd, Verif, rtf)
+                Compression_Semelle_Poutre(h_Poutre, b_Poutre, tf_Poutre, tw_Poutre, r_Poutre, A_Poutre, W2_Poutre, W1_Poutre, hpD, epuD, epdD, Serie_PD, type_prof_PD, fyPD, gamMo, Vb1, Mb1, FcfbRd, Verif, rtf)
                 'possibilité de sortir à cet endroit du programme si compression semelle poutre non satisfaisante
                 If Verif = False Then
                     Exit Sub
@@ -257,6 +257,9 @@ Partial Module EC3
                     Else
                         Compression_Ame_Poutre(Mod_Prof_PD, LjarD, αD, h_Poutre, b_Poutre, tf_Poutre, tw_Poutre, r_Poutre, A_Poutre, fyPD, hpD, epuD, epdD, ac_Auto, gamMo, gamM1, FcwbRd, rtf)
                     End If
+                Else
+                    ' Sans jarret, l'âme de la poutre comprimée ne limite pas au-delà de FcfbRd [6.2.6.7(1)].
+                    FcwbRd = FcfbRd
                 End If
                 rtf.WriteStartGroup()
                 rtf.FontSize = 12
@@ -860,7 +863,7 @@ Partial Module EC3
                 rtf.NewLine()
                 Dim NplRd As Double
 
-                NplRd = A_Poutre * fyPD / gamMo
+                NplRd = A_Poutre * fyPD / gamMo * 100000
                 rtf.WriteString("Valeur de calcul de Résistance à la traction de la section de poutre: NplRd = " + NplRd.ToString + " daN")
                 rtf.NewLine()
                 ' A negative Nb1 is read as tension in the beam. The combined check applies only
@@ -1037,6 +1040,8 @@ Partial Module EC3
                 rtf.FontSize = 12
                 rtf.FontSize = 9
                 rtf.NewLine()
+                ' Les limites divisent par la portée de la poutre et la hauteur d'étage (zones facultatives).
+                If lbd > 0 And lc > 0 Then
                 ' Only kb = 8 and kb = 25 set Lim_Rigide; for any other value it stays at its
                 ' default of 0.
                 Select Case kb
@@ -1093,6 +1098,10 @@ Partial Module EC3
                 rtf.NewLine()
                 rtf.WriteString("Suivant les limites indiquées ci-avant, l'assemblage est considéré comme " + chaine)
                 rtf.NewLine()
+                Else
+                    rtf.WriteString("Portée de la poutre ou hauteur d'étage non renseignée : pas de classification de la rigidité de l'assemblage (§5.2.2.5).")
+                    rtf.NewLine()
+                End If
                 rtf.WriteEndGroup()
             Case 3
         End Select

@@ -489,7 +489,7 @@ Partial Module EC3
 
     ''' <summary>
     ''' BpRd is the lesser of the column-flange and end-plate punching resistances. fyc and fypl
-    ''' must each be 235, 275, 355 or 450, otherwise that resistance is 0.
+    ''' must each be 235, 275, 355, 420, 450 or 460, otherwise that resistance is 0.
     ''' </summary>
     Private Sub Resistance_poinçonnement_boulon(ByVal γm2 As Double, ByVal tfc As Double, ByVal fyc As Integer, _
                                           ByVal tp As Double, ByVal fypl As Integer, ByVal Diam As Double, _
@@ -505,7 +505,9 @@ Partial Module EC3
                 fu = 430.0
             Case 355
                 fu = 510.0
-            Case 450
+            Case 420
+                fu = 510.0
+            Case 450, 460
                 fu = 550.0
         End Select
         Select Case (Diam * 1000)
@@ -537,7 +539,9 @@ Partial Module EC3
                 fu = 430.0
             Case 355
                 fu = 510.0
-            Case 450
+            Case 420
+                fu = 510.0
+            Case 450, 460
                 fu = 550.0
         End Select
         Bp2Rd = 0.6 * Math.PI * dm * tp * fu / γm2

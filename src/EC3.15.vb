@@ -787,7 +787,7 @@ Partial Module EC3
         ' Shear on the gross area π·d²/4 with αv = 0.6, multiplied by the number of bolts nbTige.
         FvRd = βlg * nbTige * αv * fub * A * 100000 / γm2
 
-        If (diam = 12 Or diam = 14) And (Classe = 4.8 Or Classe = 5.8 Or Classe = 6.8 Or Classe = 8.8 Or Classe = 10.9) Then
+        If (diam * 1000 = 12 Or diam * 1000 = 14) And (Classe = 4.8 Or Classe = 5.8 Or Classe = 6.8 Or Classe = 8.8 Or Classe = 10.9) Then
             FvRd = 0.85 * FvRd
         End If
 
@@ -825,7 +825,9 @@ Partial Module EC3
                 fup = 430
             Case 355
                 fup = 510
-            Case 450
+            Case 420
+                fup = 510
+            Case 450, 460
                 fup = 550
         End Select
 

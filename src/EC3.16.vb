@@ -147,10 +147,6 @@ Partial Module EC3
         rtf.FontSize = 12
         rtf.FontSize = 9
 
-        ' Ks is forced to 1 whatever the caller passes. It is ByVal, so the caller's variable is
-        ' not changed.
-        Ks = 1
-
         n = 1
 
         Select Case Classe

@@ -194,7 +194,7 @@ Partial Module EC3
             End If
         End If
 
-        ' Only these four yield grades set fupl. Any other value leaves fupl at 0, which also
+        ' Only these yield grades set fupl. Any other value leaves fupl at 0, which also
         ' gives BpRd = 0.
         Select Case (fypl)
 
@@ -204,7 +204,9 @@ Partial Module EC3
                 fupl = 430
             Case 355
                 fupl = 510
-            Case 450
+            Case 420
+                fupl = 510
+            Case 450, 460
                 fupl = 550
         End Select
 

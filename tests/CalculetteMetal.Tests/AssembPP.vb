@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Text.RegularExpressions
 
 ''' <summary>
@@ -7,9 +6,15 @@ Imports System.Text.RegularExpressions
 ''' des données, le jarret, les erreurs de saisie et quelques règles du calcul.
 ''' </summary>
 Public Class AssembPP
-    ''' <summary>Nom de fichier donné à la prochaine boîte Enregistrer/Ouvrir (validée par la minuterie).</summary>
-    Private Shared NomFichier As String
-    Private WithEvents Dialogue As New Timer With {.Interval = 100}
+    Implements IDisposable
+
+    ''' <summary>Ferme la fiche, les notes ouvertes et le menu laissés par le test.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf f Is frmAssembPP OrElse TypeOf f Is Editeur.frmEdit Then f.Close()
+            If TypeOf f Is frmMenu Then f.Dispose()
+        Next
+    End Sub
 
     ''' <summary>Exemple de l'issue : HEA 300 traversant, IPE 360 sans jarret, platine 400×200×20, HR 10.9 M20.</summary>
     Private Shared Function Fiche() As frmAssembPP
@@ -65,11 +70,14 @@ Public Class AssembPP
         Dim note As String = Calcul(f)
         Assert.Empty(Messages)
         Assert.Contains("Note de calcul d'assemblage boulonn", note)
-        Dim MjRd As Double = Valeur(note, "MjRd =")
-        Assert.InRange(MjRd, 9500, 10900)
-        Assert.Contains("(6.24)= 0.7", note)
-        Assert.InRange(Valeur(note, "VjRd ="), 16500, 18000)
-        Assert.Contains("OK", note)
+        ' Sans jarret : pas de vérification de l'âme de poutre comprimée, FcwbRd = FcfbRd.
+        Assert.DoesNotContain("1-2 - V", note)
+        Assert.Equal(Valeur(note, "FcfbRd ="), Valeur(note, "FcwbRd ="))
+        Assert.InRange(Valeur(note, "MjRd ="), 10100, 10300)
+        Assert.Contains("(6.24)= 0.78 <1 -> OK", note)
+        Assert.InRange(Valeur(note, "VjRd ="), 17100, 17400)
+        Assert.Contains("Ved/VjRd = 0.58 <1 -> OK", note)
+        Assert.InRange(Valeur(note, "Sj,ini ="), 21500, 21900)
         Assert.Contains("semi-rigide", note)
         Assert.True(Application.OpenForms.OfType(Of Editeur.frmEdit)().Any())
     End Sub
@@ -81,14 +89,12 @@ Public Class AssembPP
         f.cbacierPlD.SelectedIndex = 2
         Clic(f.btnDVG2Plus)
         f.DVG2.Item(1, 1).Value = "90"
-        NomFichier = Path.Combine(Directory.GetCurrentDirectory(), "Data", "assemblage.txt")
-        Dialogue.Start()
+        Fichier = Path.Combine(Directory.GetCurrentDirectory(), "Data", "assemblage.txt")
         Clic(f.BtnSauvegarde)
-        Assert.True(File.Exists(NomFichier))
+        Assert.True(File.Exists(Fichier))
         Clic(f.BtnZero)
         Assert.Equal("0", f.txttpD.Text)
         Clic(f.BtnFichier)
-        Dialogue.Stop()
         Assert.Equal("HEA", f.CBMod.Text)
         Assert.Equal("300", f.CBDim.Text)
         Assert.Equal("IPE", f.CBModPD.Text)
@@ -117,14 +123,30 @@ Public Class AssembPP
         Assert.Empty(Directory.GetFiles(Path.Combine(Directory.GetCurrentDirectory(), "Note_de_calcul")))
     End Sub
 
-    ''' <summary>Valide la boîte Enregistrer/Ouvrir de Mono avec NomFichier.</summary>
-    Private Sub Dialogue_Tick(sender As Object, e As EventArgs) Handles Dialogue.Tick
-        For Each d As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If d.GetType().Name <> "DialogForm" Then Continue For
-            Dim boite As Object = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
-            Dim t As Type = GetType(FileDialog)
-            CType(t.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite), ComboBox).Text = NomFichier
-            t.GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(boite, {Nothing, EventArgs.Empty})
-        Next
+    <Fact>
+    Public Sub Traction_categorie_C_acier_S460_M14_et_portee_vide_suivent_les_regles()
+        Dim f As frmAssembPP = Fiche()
+        f.txtNb1.Text = "-20000"
+        f.CbAttachCisaill.SelectedIndex = 2
+        f.txtKs.Text = "0.85"
+        f.CBacierC.SelectedIndex = 4
+        f.cbacierPlD.SelectedIndex = 4
+        f.CbBoulonD.SelectedItem = "M 14"
+        f.TxtLbD.Text = ""
+        Dim note As String = Calcul(f)
+        ' NplRd en daN : la traction de 20 000 daN dépasse 5 % de NplRd, (6.24) combine N et M.
+        Assert.InRange(Valeur(note, "NplRd ="), 170000, 172000)
+        Assert.Contains("cette valeur exc\'e8de 5% de Nplrd", note)
+        ' Catégorie C : le Ks saisi est gardé.
+        Assert.Contains(" ks = 0.85", note)
+        ' Poteau et platine S460 : fu connu, poinçonnement et pressions diamétrales non nuls.
+        Assert.InRange(Valeur(note, "FbcRd ="), 1, 1000000)
+        Assert.InRange(Valeur(note, "FbpRd ="), 1, 1000000)
+        Assert.InRange(Valeur(note, "BpRd ="), 1, 1000000)
+        ' M14 10.9 : FvRd = 0.85 x 2 x 0.6 x 1000 x 153.9 mm² / 1.25 = 12 561 daN.
+        Assert.InRange(Valeur(note, "FvRd ="), 12500, 12600)
+        ' Sans portée de poutre, pas de classification de la rigidité.
+        Assert.DoesNotContain("articul\'e9.", note)
+        Assert.Contains("pas de classification", note)
     End Sub
 End Class
