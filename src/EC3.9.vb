@@ -68,7 +68,7 @@ Partial Module EC3
 
         'coefficient de sécurité
         Dim gm0 As Double = 1.0
-        Dim gammaM0 As Double
+        Dim gammaM0 As Double = 1.25 ' γM2 des soudures
 
         'Aire de cisaillement de la bèche
         Dim Av As Double
@@ -243,12 +243,12 @@ Partial Module EC3
             cmt = "VedMax = " & VedMax.ToString("#,##0.0") & " KN > 50% de Vplrd = " & (0.5 * VplRd).ToString("#,##0.0") & " KN -> Non satisfaisant"
             rtf.WriteString(cmt)
             rtf.NewLine()
-            y_axe_yy = hb - 2 * twb
-            z_axe_yy = y_axe_yy * twb * 0.01
+            y_axe_yy = hb - 2 * tfb
+            z_axe_yy = y_axe_yy * twb * 10000 ' Aw en cm²
             'Coefficient de pondération, extrait de EC3§6.2.8(3)
             rho = ((2 * VedMax) / VplRd - 1) ^ 2
             rtf.WriteString("Réduction de la limite d'élasticité de " & (rho * 100).ToString("#0.00") & "% pour l'aire de cisaillement Av (§6.2.8(3) et §6.2.10(3)")
-            MplRd = (Wplb - rho * z_axe_yy ^ 2 / (4 * twb / 10)) * fyb * 10 / gm0
+            MplRd = (Wplb - rho * z_axe_yy ^ 2 / (4 * twb * 100)) * fyb / gm0 / 1000
             rtf.WriteString("Diminution du moment résistant plastique de la bèche.")
             rtf.NewLine()
         Else
@@ -440,6 +440,12 @@ Partial Module EC3
                 beta_w = 0.9
             Case Is = 450
                 fud = 550
+                beta_w = 1.0
+            Case Is = 420
+                fud = 520
+                beta_w = 1.0
+            Case Is = 460
+                fud = 540
                 beta_w = 1.0
         End Select
         wnb = Sqrt(2) * beta_w * gammaM0 * NsecEd / (fud * 1000 * (2 * bb - twb))

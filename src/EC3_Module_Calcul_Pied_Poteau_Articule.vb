@@ -787,8 +787,7 @@ Partial Module EC3
         Else
             fy = fyc
         End If
-        ' Only 235, 275, 355 and 450 set fu and βw. For any other value, such as 420 or 460 from
-        ' the plate sizing, both stay at zero.
+        ' fu and βw of EN 1993-1-8 Table 4.1 for every grade the plate sizing can reach.
         Select Case fy
             Case 235
                 limite_traction_d_Acier = 360.0 ' En N/mm²
@@ -801,6 +800,12 @@ Partial Module EC3
                 beta_w = 0.9 ' EN 1993-1-8 Tableau 4.1
             Case 450
                 limite_traction_d_Acier = 550.0 ' En N/mm²
+                beta_w = 1.0 ' EN 1993-1-8 Tableau 4.1
+            Case 420
+                limite_traction_d_Acier = 520.0 ' En N/mm²
+                beta_w = 1.0 ' EN 1993-1-8 Tableau 4.1
+            Case 460
+                limite_traction_d_Acier = 540.0 ' En N/mm²
                 beta_w = 1.0 ' EN 1993-1-8 Tableau 4.1
         End Select
 
@@ -955,9 +960,11 @@ Partial Module EC3
         ' Phi here comes from the anchorage table, not from the sizing loop.
         r.WriteString("Tiges d'ancrage: nombre de tiges= " + Nbtige.ToString + " M" + Phi.ToString + " classe " + Cl_Fub.ToString)
         r.NewLine()
-        ' Mod_Prof_beche 2 gives IPE and 4 gives HEB. Any other value keeps HEA.
+        ' Mod_Prof_beche 1 gives IPN, 2 IPE and 4 HEB. Any other value keeps HEA.
         Tx_HEA = "HEA"
         Select Case Mod_Prof_beche
+            Case 1
+                Tx_HEA = "IPN"
             Case 2
                 Tx_HEA = "IPE"
             Case 4

@@ -36,4 +36,103 @@ Public Class PiedArticule
         Assert.Single(Application.OpenForms.OfType(Of Editeur.frmEdit)())
         m.Dispose()
     End Sub
+    <Fact>
+    Public Sub Sauvegarde_puis_ouverture_restaure_la_fenetre()
+        Dim d As String = Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        Dim fichier As String = Path.Combine(d, "Data", "articule.txt")
+        Dialogue(fichier, f.BtnSauvegarde)
+        Dim g As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Dialogue(fichier, g.BtnFichier)
+        Assert.Empty(Messages)
+        For Each c As Control In {g.TextNced, g.TextNted, g.Textteta, g.CBMod, g.CBDim, g.CBacier, g.Textfck, g.TextHcal, g.Texthp, g.TextBp, g.Texttp, g.Textawc, g.CbModelBoulon, g.CbNuance, g.TextEtige}
+            Assert.Equal(CType(f.Controls.Find(c.Name, True).Single(), Control).Text, c.Text)
+        Next
+        Assert.True(g.rbtnIPHE.Checked And g.RbtnMortIdBeton.Checked And g.RbtnFondAuto.Checked And g.ChkbAutoBeche.Checked And g.ChkbAvertiss.Checked)
+        Assert.False(g.ChkbAutoPlatine.Checked Or g.ChkbAutoTige.Checked Or g.Texthf.Enabled)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub La_platine_automatique_est_dimensionnee_a_la_compression()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        f.ChkbAutoPlatine.Checked = True
+        Assert.False(f.Texthp.Enabled Or f.CbfyPlatine.Enabled)
+        Clic(f.BtnCalcul)
+        Assert.Equal("Dimensions de la platine: Hp = 210 mm, Bp = 220 mm, tp = 10 mm, S235", f.LblPlatine.Text)
+        Assert.Equal(626, CDbl(f.lblNcrd.Text), 0)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Un_fck_vide_porte_la_marque_d_erreur_et_rien_n_est_calcule()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        f.Textfck.Text = ""
+        Clic(f.BtnCalcul)
+        Assert.Equal("le champ n'a pas été renseigné!!", f.ErrorProvider1.GetError(f.Textfck))
+        Assert.Contains("Défaut de lecture : fck", Messages.Single())
+        Assert.Empty(Directory.GetFiles("Note_de_calcul"))
+        Assert.False(f.btnNotedeCalcul.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Les_soudures_connaissent_S420_et_S460()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        For Each nuance As Integer In {3, 4}
+            f.CBacier.SelectedIndex = nuance : f.CbfyPlatine.SelectedIndex = 4
+            Clic(f.BtnCalcul)
+            Assert.Equal("6", f.lblGpoteau.Text)
+        Next
+        Assert.Empty(Messages)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Beche_IPN_sous_fort_effort_tranchant()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        f.TextVedMax.Text = "100"
+        f.ChkbAutoBeche.Checked = False
+        f.CbModBeche.SelectedIndex = 0 : f.CbTypeBeche.Text = "140" : f.CbfyBeche.SelectedIndex = 0 : f.Textdn.Text = "200"
+        Clic(f.BtnCalcul)
+        ' VEd > 50 % VplRd : (Wpl - ρ.Aw²/4tw).fy (EN 1993-1-1 §6.2.8(5)) = 19,4 KN.m, sous Wpl.fy = 22,4 KN.m
+        Assert.Equal(19.4, CDbl(f.lblMnPlRd.Text), 1)
+        Assert.StartsWith("Ved>50%", f.Label120.Text)
+        ' Gorges de la bèche calculées avec γM2 = 1,25
+        Assert.Equal("4", f.lblGbeche.Text)
+        Assert.Contains("B\'e8che IPN 140,", Note())
+        m.Dispose()
+    End Sub
 End Class
+
+Friend Module Fichiers
+    ' Clique le bouton et, dans la boîte de fichier qu'il ouvre (Mono), tape le nom puis valide.
+    Friend Sub Dialogue(fichier As String, bouton As Button)
+        Dim drap As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim minuterie As New Timer With {.Interval = 100}
+        AddHandler minuterie.Tick,
+            Sub()
+                For Each b As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                    Dim d As Object = b.GetType().GetField("owner", drap).GetValue(b)
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", drap).GetValue(d), ComboBox).Text = fichier
+                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", drap).Invoke(d, {Nothing, EventArgs.Empty})
+                Next
+            End Sub
+        minuterie.Start()
+        Clic(bouton)
+        minuterie.Dispose()
+    End Sub
+End Module
