@@ -15,7 +15,7 @@ Partial Module EC3
     ''' </summary>
     Public Sub Calcul_Pied_Poteau_Encastre(ByVal fck As Integer, ByVal bc As Double, ByVal hc As Double, ByVal hwc As Double, ByVal tfc As Double, ByVal twc As Double, ByVal Fyc As Integer, ByVal SAc As Double, ByVal Wel As Double, ByVal Wpl As Double, ByVal Iyy As Double, ByVal Mod_prof As Integer, ByVal Type_prof As Integer, ByVal hcal As Double, ByVal fcmort As Integer, ByVal Hf As Double,
                                            ByVal hp As Double, ByVal bp As Double, ByVal tp As Double, ByVal fyp As Integer, ByVal dim_auto_Platine As Boolean, ByVal Avertiss As Boolean, ByVal dim_auto_tige As Boolean, ByRef Ars As Double, ByVal Cl_Fub As Double, ByVal nbTige As Integer, ByVal extige As Double, ByVal mtige As Double, ByVal E_Tige As Double, ByVal awc As Double, ByVal dim_auto_beche As Boolean, ByVal ossature As Integer, ByVal Lc As Double,
-                                           ByRef fyb As Integer, ByRef dn As Double, ByRef Mod_Prof_beche As Integer, ByRef type_prof_beche As Integer, ByVal MEd As Double(), ByVal NEd As Double(), ByVal VEd As Double(), ByRef NcRd As Double, ByRef Hf1 As Double, ByRef lbeq As Double, ByVal Vrd As Double, ByRef VplRd As Double, ByRef MnEd As Double, ByRef MplRd As Double, ByRef NsecEd As Double, ByRef NtfRd As Double, ByRef P_local_Ame As Double, ByRef a_beche As Double, ByRef a_sem As Double, ByRef Note_de_calcul As String)
+                                           ByRef fyb As Integer, ByRef dn As Double, ByRef Mod_Prof_beche As Integer, ByRef type_prof_beche As Integer, ByVal MEd As Double(), ByVal NEd As Double(), ByVal VEd As Double(), ByRef NcRd As Double, ByRef Hf1 As Double, ByRef lbeq As Double, ByRef Vrd As Double, ByRef VplRd As Double, ByRef MnEd As Double, ByRef MplRd As Double, ByRef NsecEd As Double, ByRef NtfRd As Double, ByRef P_local_Ame As Double, ByRef a_beche As Double, ByRef a_sem As Double, ByRef Note_de_calcul As String)
         '----------------------------------------------------------------------------------------------
         ' dimensionnement ou vérification d'un assemblage en pied de poteau encastré
         '---------------------generation de la note de calcul----------------------------------------------------------------------------
@@ -210,7 +210,7 @@ Partial Module EC3
             ' Avertiss set to True suppresses every dialog; the warning is still written into the
             ' note below.
             If Avertiss = False Then
-                rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                 If rep = vbNo Then
                     ' Every early exit writes the note generated so far under the same
                     ' date-stamped name before returning, so an aborted run still leaves a file.
@@ -243,7 +243,7 @@ Partial Module EC3
                       "du calcul." + Environment.NewLine + _
                       "Voulez-vous continuer le calcul? (Oui/Non)"
                 If Avertiss = False Then
-                    rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                     If rep = vbNo Then
                         Note_de_calcul = "Ndc_Pied_Encastre_" + General.Mise_en_Forme_date(Now) + ".rtf"
                         rtf.Generate()
@@ -684,7 +684,7 @@ Partial Module EC3
                 rtf.WriteString("Effort résistant FtRd = " + Ft3Rd.ToString("#,##0.0") + " KN < Effort de soulèvement Fted = " + Ft_max.ToString("#,##0.0") + " KN -> Non satisfaisant")
                 rtf.NewLine()
                 If Avertiss = False Then
-                    rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                     If rep = vbNo Then
                         Note_de_calcul = "Ndc_Pied_Encastre_" + General.Mise_en_Forme_date(Now) + ".rtf"
                         rtf.Generate()
@@ -741,7 +741,7 @@ Partial Module EC3
                   "exercés sur la platine ont une limite d'élasticité égale à " + fyb_tige.ToString + " MPa." + Environment.NewLine + _
                   "Voulez-vous continuer le calcul? (Oui/Non)"
             If Avertiss = False Then
-                rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                 If rep = vbNo Then
                     Note_de_calcul = "Ndc_Pied_Encastre_" + General.Mise_en_Forme_date(Now) + ".rtf"
                     rtf.Generate()
@@ -1149,7 +1149,7 @@ Partial Module EC3
             ' eccentricity falls relative to zt or -Zc. The smaller of the two moments is kept.
             If NEd(i_comb) > 0 And e_1 > zt Then
                 m_Rd1 = FtRd * z_lev / (Zc / e_1 + 1)
-                m_Rd2 = -Nc_Rd * z_lev / (zt / e_1 + 1)
+                m_Rd2 = -Nc_Rd * z_lev / (zt / e_1 - 1)
             ElseIf NEd(i_comb) > 0 And e_1 >= 0 Then
                 m_Rd1 = FtRd * z_lev / (zt / e_1 + 1)
                 m_Rd2 = FtRd * z_lev / (zt / e_1 - 1)
@@ -1159,6 +1159,10 @@ Partial Module EC3
             ElseIf NEd(i_comb) < 0 And e_1 < 0 Then
                 m_Rd1 = -Nc_Rd * z_lev / (Zc / e_1 + 1)
                 m_Rd2 = -Nc_Rd * z_lev / (Zc / e_1 - 1)
+            ElseIf NEd(i_comb) = 0 Then
+                ' Flexion seule (e infini) : limites des deux premières lignes du tableau 6.7
+                m_Rd1 = FtRd * z_lev
+                m_Rd2 = Nc_Rd * z_lev
             End If
 
             rtf.WriteString("ZC: " + Zc.ToString("#,##0.00") + ", ZT: " + zt.ToString("#,##0.00") + ", Z: " + z_lev.ToString("#,##0.00") + ", e1: " + e_1.ToString("#,##0.00") + ", e2: " + e_2.ToString("#,##0.00"))
@@ -1176,7 +1180,7 @@ Partial Module EC3
                 eps = "Le moment résistant de la platine MRd = " + m_Rd.ToString("#,##0.0") + " KN.m < Moment sollicitant MEd = " + MEd(i_comb).ToString("#,##0.0") + " KN.m" + Environment.NewLine + _
                       "Voulez-vous continuer le calcul? (Oui/Non)"
                 If Avertiss = False Then
-                    rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    rep = MessageBox.Show(eps, "EC3 : Module Calcul_Pied_Poteau_Encastre", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
                     If rep = vbNo Then
                         Note_de_calcul = "Ndc_Pied_Encastre_" + General.Mise_en_Forme_date(Now) + ".rtf"
                         rtf.Generate()
@@ -1200,7 +1204,7 @@ Partial Module EC3
 
                 ' on calcule la rigidité de l'assemblage.
                 Evc = 210000
-                Ncr = Math.PI * Evc * Iyy / Math.Pow(Lc, 2)
+                Ncr = Math.PI ^ 2 * Evc * Iyy / Math.Pow(Lc, 2)
                 Select Case Classe_Section
                     ' Class 4 has already left the method, so lambda_mc is always set here.
                     Case 1, 2, 3
@@ -1281,6 +1285,12 @@ Partial Module EC3
                     beta_w = 0.9
                 Case 450
                     fu = 550
+                    beta_w = 1
+                Case 420
+                    fu = 520
+                    beta_w = 1
+                Case 460
+                    fu = 540
                     beta_w = 1
             End Select
             rtf.NewLine()

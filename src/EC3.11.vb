@@ -83,7 +83,7 @@ Partial Module EC3
 
         'Calcul de la rigidité de la platine Sjlim selon l'EC3-1-8 5.1.1(7) et EC3 Tableau 6.1
 
-        Fm = Math.PI * E * Iyy / (Lc ^ 2)
+        Fm = Math.PI ^ 2 * E * Iyy / (Lc ^ 2)
 
         rtf.WriteString("4 - vérification des conditions de rigidité de l'assemblage en pied de poteau:")
         rtf.NewLine()

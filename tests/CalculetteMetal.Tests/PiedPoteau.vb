@@ -118,6 +118,125 @@ Public Class PiedArticule
     End Sub
 End Class
 
+Public Class PiedEncastre
+    ' Exemple de l'issue : HEB 300 S235, quatre combinaisons (N, V, M) saisies compression positive,
+    ' béton 25, calage 30, platine 500 x 400 x 30 S235, 2 M30 4.6 par côté, w 200, ex 50, bèche auto,
+    ' autre cas, étage 5000 mm.
+    Private Sub Exemple(f As frmPiedEnc)
+        Dim efforts(,) As String = {{"600", "30", "80"}, {"-100", "20", "40"}, {"400", "50", "70"}, {"450", "40", "110"}}
+        Dim zones(,) As TextBox = {{f.TextNced, f.TextVed1, f.TextMed1}, {f.TextNted, f.TextVed2, f.TextMed2}, {f.TextNed3, f.TextVedMax, f.TextMed3}, {f.TextNed4, f.TextVed4, f.TextMed4}}
+        For i As Integer = 0 To 3
+            For j As Integer = 0 To 2
+                zones(i, j).Text = efforts(i, j)
+            Next
+        Next
+        f.CBMod.SelectedIndex = 3 : f.CBDim.Text = "300" : f.CBacier.SelectedIndex = 0
+        f.Textfck.Text = "25" : f.TextHcal.Text = "30"
+        f.Texthp.Text = "500" : f.TextBp.Text = "400" : f.Texttp.Text = "30" : f.CbfyPlatine.SelectedIndex = 0 : f.Textawc.Text = "6"
+        f.CbnbTige.SelectedIndex = 0 : f.CbModelBoulon.SelectedIndex = 8 : f.CbNuance.SelectedIndex = 0
+        f.TextEtige.Text = "200" : f.Textex.Text = "50"
+        f.chkbautobeche.Checked = True : f.TextLc.Text = "5000" : f.ChkbAvertiss.Checked = True
+    End Sub
+
+    Private Function Note() As String
+        Return File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single())
+    End Function
+
+    ' Moments résistants MRd des quatre combinaisons, lus dans la note
+    Private Function MRd() As Double()
+        Return Text.RegularExpressions.Regex.Matches(Note(), "soit moment r\\'e9sistant retenu de la platine MRd = (-?[\d,.]+) KN").
+            Cast(Of Text.RegularExpressions.Match)().Select(Function(x) CDbl(x.Groups(1).Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub L_exemple_remplit_les_resultats_et_la_note_s_ouvre()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Assert.True(f.rbtnIPHE.Checked And f.RbtnFondAuto.Checked And f.RbtnMortIdBeton.Checked And f.RbtnRigiditeAutreCas.Checked)
+        Assert.False(f.BtnNotedeCalcul.Visible Or f.lblNcEd.Visible)
+        Exemple(f)
+        Clic(f.BtnCalcul)
+        Assert.Empty(Messages)
+        Dim valeurs() As Double = MRd()
+        Assert.Equal(4, valeurs.Length)
+        For i As Integer = 0 To 3
+            Assert.Equal({242, 82, 240, 283}(i), valeurs(i), 0)
+        Next
+        Assert.StartsWith("Profilé HEA 120 ", f.lblProfilBeche.Text)
+        Assert.Equal("7", f.lblGpoteau.Text)
+        Assert.Same(f.TbResult1, f.TC1.SelectedTab)
+        Clic(f.BtnNotedeCalcul)
+        Assert.Single(Application.OpenForms.OfType(Of Editeur.frmEdit)())
+        m.Dispose()
+    End Sub
+    <Fact>
+    Public Sub Sauvegarde_puis_ouverture_restaure_la_fenetre()
+        Dim d As String = Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.CbnbTige.SelectedIndex = 1 : f.Textm.Text = "80" : f.RbtnRigiditeContrevente.Checked = True
+        Dim fichier As String = Path.Combine(d, "Data", "encastre.txt")
+        Dialogue(fichier, f.BtnSauvegarde)
+        Dim g As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Dialogue(fichier, g.BtnFichier)
+        Assert.Empty(Messages)
+        For Each c As Control In {g.TextNted, g.TextMed4, g.TextVedMax, g.CBMod, g.CBDim, g.Textfck, g.Texthp, g.Texttp, g.CbnbTige, g.Textm, g.CbModelBoulon, g.TextEtige, g.Textex, g.TextLc}
+            Assert.Equal(CType(f.Controls.Find(c.Name, True).Single(), Control).Text, c.Text)
+        Next
+        Assert.True(g.RbtnRigiditeContrevente.Checked And g.chkbautobeche.Checked And g.ChkbAvertiss.Checked And g.Textm.Enabled)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub La_compression_saisie_positive_est_passee_negative_au_calcul()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.TextNced.Text = "0"
+        Clic(f.BtnCalcul)
+        Dim n As String = Note()
+        Assert.Contains("Combinaison pour traction maximale:     Ned:100.00 KN", n)
+        Assert.Contains("Combinaison pour effort tranchant maximal:     Ned:-400.00 KN", n)
+        ' NEd = 0 : flexion seule, MRd = min(FtRd ; FcRd).z
+        Dim valeurs() As Double = MRd()
+        Assert.Equal(4, valeurs.Length)
+        Assert.True(valeurs.All(Function(x) x > 0))
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Un_moment_trop_fort_demande_s_il_faut_continuer_et_Non_arrete()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.ChkbAvertiss.Checked = False
+        f.TextMed1.Text = "800"
+        Reponse = DialogResult.No
+        Clic(f.BtnCalcul)
+        Assert.EndsWith("Voulez-vous continuer le calcul? (Oui/Non)", Messages.Single())
+        Assert.Single(MRd())
+        Assert.DoesNotContain("Combinaison 2", Note())
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Un_champ_vide_porte_la_marque_d_erreur_et_rien_n_est_calcule()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.TextLc.Text = ""
+        Clic(f.BtnCalcul)
+        Assert.Equal("le champ n'a pas été renseigné!!", f.ErrorProvider1.GetError(f.TextLc))
+        Assert.Empty(Directory.GetFiles("Note_de_calcul"))
+        m.Dispose()
+    End Sub
+End Class
+
 Friend Module Fichiers
     ' Clique le bouton et, dans la boîte de fichier qu'il ouvre (Mono), tape le nom puis valide.
     Friend Sub Dialogue(fichier As String, bouton As Button)
