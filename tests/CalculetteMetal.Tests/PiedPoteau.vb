@@ -33,7 +33,9 @@ Public Class PiedArticule
         Assert.Same(f.TbResult1, f.TC1.SelectedTab)
         Assert.Contains("Le poteau est donc consid\'e9r\'e9 comme articul\'e9", Note())
         Clic(f.btnNotedeCalcul)
-        Assert.Single(Application.OpenForms.OfType(Of Editeur.frmEdit)())
+        Dim editeur As Form = Application.OpenForms.OfType(Of Editeur.frmEdit)().Last()
+        Assert.Contains(Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single()), editeur.Text)
+        editeur.Close()
         m.Dispose()
     End Sub
     <Fact>
@@ -167,7 +169,9 @@ Public Class PiedEncastre
         Assert.Equal("7", f.lblGpoteau.Text)
         Assert.Same(f.TbResult1, f.TC1.SelectedTab)
         Clic(f.BtnNotedeCalcul)
-        Assert.Single(Application.OpenForms.OfType(Of Editeur.frmEdit)())
+        Dim editeur As Form = Application.OpenForms.OfType(Of Editeur.frmEdit)().Last()
+        Assert.Contains(Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single()), editeur.Text)
+        editeur.Close()
         m.Dispose()
     End Sub
     <Fact>
