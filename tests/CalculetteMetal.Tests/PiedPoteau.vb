@@ -1,0 +1,261 @@
+Imports System.Reflection
+
+Public Class PiedArticule
+    ' Exemple de l'issue : HEA 200 S235, béton 25, calage 30, platine 300 x 250 x 20 S235, 2 M20 4.6 à 120, bèche auto.
+    Private Sub Exemple(f As frmPiedArti)
+        f.TextNced.Text = "400" : f.TextVed1.Text = "20" : f.TextNted.Text = "50" : f.TextVed2.Text = "15"
+        f.TextNed3.Text = "300" : f.TextVedMax.Text = "20" : f.TextNels.Text = "250" : f.Textteta.Text = "0.005"
+        f.rbtnIPHE.Checked = True : f.CBMod.SelectedIndex = 2 : f.CBDim.Text = "200" : f.CBacier.SelectedIndex = 0
+        f.Textfck.Text = "25" : f.RbtnMortIdBeton.Checked = True : f.TextHcal.Text = "30" : f.RbtnFondAuto.Checked = True
+        f.Texthp.Text = "300" : f.TextBp.Text = "250" : f.Texttp.Text = "20" : f.CbfyPlatine.SelectedIndex = 0 : f.Textawc.Text = "4"
+        f.CbnbTige.SelectedIndex = 0 : f.CbModelBoulon.SelectedIndex = 4 : f.CbNuance.SelectedIndex = 0 : f.TextEtige.Text = "120"
+        f.ChkbAutoBeche.Checked = True : f.ChkbAvertiss.Checked = True
+    End Sub
+
+    Private Function Note() As String
+        Return File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single())
+    End Function
+
+    <Fact>
+    Public Sub L_exemple_remplit_les_resultats_et_la_note_s_ouvre()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        Clic(f.BtnCalcul)
+        Assert.Empty(Messages)
+        Assert.Equal(1375, CDbl(f.lblNcrd.Text), 0)
+        Assert.Equal(261, CDbl(f.lblFT12RD.Text), 0)
+        Assert.Equal(141, CDbl(f.lblFt3Rd.Text), 0)
+        Assert.StartsWith("Profilé IPE 80 ", f.lblProfilBeche.Text)
+        Assert.True(f.Pb1.Visible And f.Pb3.Visible And f.Pb4.Visible And f.Pb5.Visible)
+        Assert.False(f.LblRig3.Visible)
+        Assert.Same(f.TbResult1, f.TC1.SelectedTab)
+        Assert.Contains("Le poteau est donc consid\'e9r\'e9 comme articul\'e9", Note())
+        Clic(f.btnNotedeCalcul)
+        Dim editeur As Form = Application.OpenForms.OfType(Of Editeur.frmEdit)().Last()
+        Assert.Contains(Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single()), editeur.Text)
+        editeur.Close()
+        m.Dispose()
+    End Sub
+    <Fact>
+    Public Sub Sauvegarde_puis_ouverture_restaure_la_fenetre()
+        Dim d As String = Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        Dim fichier As String = Path.Combine(d, "Data", "articule.txt")
+        Dialogue(fichier, f.BtnSauvegarde)
+        Dim g As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Dialogue(fichier, g.BtnFichier)
+        Assert.Empty(Messages)
+        For Each c As Control In {g.TextNced, g.TextNted, g.Textteta, g.CBMod, g.CBDim, g.CBacier, g.Textfck, g.TextHcal, g.Texthp, g.TextBp, g.Texttp, g.Textawc, g.CbModelBoulon, g.CbNuance, g.TextEtige}
+            Assert.Equal(CType(f.Controls.Find(c.Name, True).Single(), Control).Text, c.Text)
+        Next
+        Assert.True(g.rbtnIPHE.Checked And g.RbtnMortIdBeton.Checked And g.RbtnFondAuto.Checked And g.ChkbAutoBeche.Checked And g.ChkbAvertiss.Checked)
+        Assert.False(g.ChkbAutoPlatine.Checked Or g.ChkbAutoTige.Checked Or g.Texthf.Enabled)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub La_platine_automatique_est_dimensionnee_a_la_compression()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        f.ChkbAutoPlatine.Checked = True
+        Assert.False(f.Texthp.Enabled Or f.CbfyPlatine.Enabled)
+        Clic(f.BtnCalcul)
+        Assert.Equal("Dimensions de la platine: Hp = 210 mm, Bp = 220 mm, tp = 10 mm, S235", f.LblPlatine.Text)
+        Assert.Equal(626, CDbl(f.lblNcrd.Text), 0)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Un_fck_vide_porte_la_marque_d_erreur_et_rien_n_est_calcule()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        f.Textfck.Text = ""
+        Clic(f.BtnCalcul)
+        Assert.Equal("le champ n'a pas été renseigné!!", f.ErrorProvider1.GetError(f.Textfck))
+        Assert.Contains("Défaut de lecture : fck", Messages.Single())
+        Assert.Empty(Directory.GetFiles("Note_de_calcul"))
+        Assert.False(f.btnNotedeCalcul.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Les_soudures_connaissent_S420_et_S460()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        For Each nuance As Integer In {3, 4}
+            f.CBacier.SelectedIndex = nuance : f.CbfyPlatine.SelectedIndex = 4
+            Clic(f.BtnCalcul)
+            Assert.Equal("6", f.lblGpoteau.Text)
+        Next
+        Assert.Empty(Messages)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Beche_IPN_sous_fort_effort_tranchant()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        f.TextVedMax.Text = "100"
+        f.ChkbAutoBeche.Checked = False
+        f.CbModBeche.SelectedIndex = 0 : f.CbTypeBeche.Text = "140" : f.CbfyBeche.SelectedIndex = 0 : f.Textdn.Text = "200"
+        Clic(f.BtnCalcul)
+        ' VEd > 50 % VplRd : (Wpl - ρ.Aw²/4tw).fy (EN 1993-1-1 §6.2.8(5)) = 19,4 KN.m, sous Wpl.fy = 22,4 KN.m
+        Assert.Equal(19.4, CDbl(f.lblMnPlRd.Text), 1)
+        Assert.StartsWith("Ved>50%", f.Label120.Text)
+        ' Gorges de la bèche calculées avec γM2 = 1,25
+        Assert.Equal("4", f.lblGbeche.Text)
+        Assert.Contains("B\'e8che IPN 140,", Note())
+        m.Dispose()
+    End Sub
+End Class
+
+Public Class PiedEncastre
+    ' Exemple de l'issue : HEB 300 S235, quatre combinaisons (N, V, M) saisies compression positive,
+    ' béton 25, calage 30, platine 500 x 400 x 30 S235, 2 M30 4.6 par côté, w 200, ex 50, bèche auto,
+    ' autre cas, étage 5000 mm.
+    Private Sub Exemple(f As frmPiedEnc)
+        Dim efforts(,) As String = {{"600", "30", "80"}, {"-100", "20", "40"}, {"400", "50", "70"}, {"450", "40", "110"}}
+        Dim zones(,) As TextBox = {{f.TextNced, f.TextVed1, f.TextMed1}, {f.TextNted, f.TextVed2, f.TextMed2}, {f.TextNed3, f.TextVedMax, f.TextMed3}, {f.TextNed4, f.TextVed4, f.TextMed4}}
+        For i As Integer = 0 To 3
+            For j As Integer = 0 To 2
+                zones(i, j).Text = efforts(i, j)
+            Next
+        Next
+        f.CBMod.SelectedIndex = 3 : f.CBDim.Text = "300" : f.CBacier.SelectedIndex = 0
+        f.Textfck.Text = "25" : f.TextHcal.Text = "30"
+        f.Texthp.Text = "500" : f.TextBp.Text = "400" : f.Texttp.Text = "30" : f.CbfyPlatine.SelectedIndex = 0 : f.Textawc.Text = "6"
+        f.CbnbTige.SelectedIndex = 0 : f.CbModelBoulon.SelectedIndex = 8 : f.CbNuance.SelectedIndex = 0
+        f.TextEtige.Text = "200" : f.Textex.Text = "50"
+        f.chkbautobeche.Checked = True : f.TextLc.Text = "5000" : f.ChkbAvertiss.Checked = True
+    End Sub
+
+    Private Function Note() As String
+        Return File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single())
+    End Function
+
+    ' Moments résistants MRd des quatre combinaisons, lus dans la note
+    Private Function MRd() As Double()
+        Return Text.RegularExpressions.Regex.Matches(Note(), "soit moment r\\'e9sistant retenu de la platine MRd = (-?[\d,.]+) KN").
+            Cast(Of Text.RegularExpressions.Match)().Select(Function(x) CDbl(x.Groups(1).Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub L_exemple_remplit_les_resultats_et_la_note_s_ouvre()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Assert.True(f.rbtnIPHE.Checked And f.RbtnFondAuto.Checked And f.RbtnMortIdBeton.Checked And f.RbtnRigiditeAutreCas.Checked)
+        Assert.False(f.BtnNotedeCalcul.Visible Or f.lblNcEd.Visible)
+        Exemple(f)
+        Clic(f.BtnCalcul)
+        Assert.Empty(Messages)
+        Dim valeurs() As Double = MRd()
+        Assert.Equal(4, valeurs.Length)
+        For i As Integer = 0 To 3
+            Assert.Equal({242, 82, 240, 283}(i), valeurs(i), 0)
+        Next
+        Assert.StartsWith("Profilé HEA 120 ", f.lblProfilBeche.Text)
+        Assert.Equal("7", f.lblGpoteau.Text)
+        Assert.Same(f.TbResult1, f.TC1.SelectedTab)
+        Clic(f.BtnNotedeCalcul)
+        Dim editeur As Form = Application.OpenForms.OfType(Of Editeur.frmEdit)().Last()
+        Assert.Contains(Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single()), editeur.Text)
+        editeur.Close()
+        m.Dispose()
+    End Sub
+    <Fact>
+    Public Sub Sauvegarde_puis_ouverture_restaure_la_fenetre()
+        Dim d As String = Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.CbnbTige.SelectedIndex = 1 : f.Textm.Text = "80" : f.RbtnRigiditeContrevente.Checked = True
+        Dim fichier As String = Path.Combine(d, "Data", "encastre.txt")
+        Dialogue(fichier, f.BtnSauvegarde)
+        Dim g As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Dialogue(fichier, g.BtnFichier)
+        Assert.Empty(Messages)
+        For Each c As Control In {g.TextNted, g.TextMed4, g.TextVedMax, g.CBMod, g.CBDim, g.Textfck, g.Texthp, g.Texttp, g.CbnbTige, g.Textm, g.CbModelBoulon, g.TextEtige, g.Textex, g.TextLc}
+            Assert.Equal(CType(f.Controls.Find(c.Name, True).Single(), Control).Text, c.Text)
+        Next
+        Assert.True(g.RbtnRigiditeContrevente.Checked And g.chkbautobeche.Checked And g.ChkbAvertiss.Checked And g.Textm.Enabled)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub La_compression_saisie_positive_est_passee_negative_au_calcul()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.TextNced.Text = "0"
+        Clic(f.BtnCalcul)
+        Dim n As String = Note()
+        Assert.Contains("Combinaison pour traction maximale:     Ned:100.00 KN", n)
+        Assert.Contains("Combinaison pour effort tranchant maximal:     Ned:-400.00 KN", n)
+        ' NEd = 0 : flexion seule, MRd = min(FtRd ; FcRd).z
+        Dim valeurs() As Double = MRd()
+        Assert.Equal(4, valeurs.Length)
+        Assert.True(valeurs.All(Function(x) x > 0))
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Un_moment_trop_fort_demande_s_il_faut_continuer_et_Non_arrete()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.ChkbAvertiss.Checked = False
+        f.TextMed1.Text = "800"
+        Reponse = DialogResult.No
+        Clic(f.BtnCalcul)
+        Assert.EndsWith("Voulez-vous continuer le calcul? (Oui/Non)", Messages.Single())
+        Assert.Single(MRd())
+        Assert.DoesNotContain("Combinaison 2", Note())
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Un_champ_vide_porte_la_marque_d_erreur_et_rien_n_est_calcule()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.TextLc.Text = ""
+        Clic(f.BtnCalcul)
+        Assert.Equal("le champ n'a pas été renseigné!!", f.ErrorProvider1.GetError(f.TextLc))
+        Assert.Empty(Directory.GetFiles("Note_de_calcul"))
+        m.Dispose()
+    End Sub
+End Class
+
+Friend Module Fichiers
+    ' Clique le bouton et, dans la boîte de fichier qu'il ouvre (Mono), tape le nom puis valide.
+    Friend Sub Dialogue(fichier As String, bouton As Button)
+        Dim drap As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim minuterie As New Timer With {.Interval = 100}
+        AddHandler minuterie.Tick,
+            Sub()
+                For Each b As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                    Dim d As Object = b.GetType().GetField("owner", drap).GetValue(b)
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", drap).GetValue(d), ComboBox).Text = fichier
+                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", drap).Invoke(d, {Nothing, EventArgs.Empty})
+                Next
+            End Sub
+        minuterie.Start()
+        Clic(bouton)
+        minuterie.Dispose()
+    End Sub
+End Module
