@@ -58,6 +58,17 @@ Public Class ClsPoutre
     End Property
 
     Private _Mcr_Choix As Integer = 1 '-> Mcr_Choix
+    Public Property Mcr_Choix As Integer
+        Get
+            Return _Mcr_Choix
+        End Get
+        Set(value As Integer)
+            If IsNumeric(value) = False Then Throw New ArgumentException("Le choix du moment critique de déversement n'est pas numérique.")
+            ' Only 1 (computed) or 2 (given by the user) are accepted.
+            If value <> 1 And value <> 2 Then Throw New ArgumentException("Le choix du moment critique de déversement ne répond pas aux valeurs attendues.")
+            _Mcr_Choix = value
+        End Set
+    End Property
     Public Property Prof As New ClsProfile  ' -> Prof
     Public Property Chge As New ClsCharge   ' -> Chge
 
