@@ -54,22 +54,6 @@ Public Module Outils
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    ''' <summary>Clique le bouton et, dans la boîte de fichier qu'il ouvre, tape le nom puis valide.</summary>
-    Public Sub Dialogue(fichier As String, bouton As Control)
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                For Each b As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                    Dim d As Object = b.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(b)
-                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), ComboBox).Text = fichier
-                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, {Nothing, EventArgs.Empty})
-                Next
-            End Sub
-        minuterie.Start()
-        Clic(bouton)
-        minuterie.Dispose()
-    End Sub
-
     Private Sub Minuterie_Tick(sender As Object, e As EventArgs) Handles Minuterie.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name.Contains("MessageBox") Then

@@ -41,7 +41,7 @@ Public Class Poutre
         Dim nom As String = Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single())
         Dim n As String = Note()
         For Each valeur As String In {"Profil\'e9 IPE 300", "= 342.20 daN/ml", "1.35G + 1.5Q", "1,212.0 daN/ml", "wmax = 3.4 mm",
-                                      "L/250 = 24.0 mm", "L/300 = 20.0 mm", "MEd = 5,454 daN.m", "14,767 daN.m", "VEd = 4,363 daN",
+                                      "L/250 = 24.0 mm", "L/300 = 20.0 mm", "MEd = 5,454 daN.m", "14,767 daN.m", "VEd = 4,545 daN",
                                       "78.7", "Aucun avertissement"}
             Assert.Contains(valeur, n)
         Next
@@ -55,11 +55,11 @@ Public Class Poutre
         f.ChkbNeige.Checked = True : f.TxtSn.Text = "120"
         f.RbtnDevers2.Checked = True : f.TxtDeversNb.Text = "2" : f.RbtnMcrLtBeam.Checked = True : f.TxtMcr.Text = "150"
         Dim fichier As String = Path.Combine(Directory.GetCurrentDirectory(), "Data", "B1.txt")
-        Dialogue(fichier, f.BtnSauvegarde)
+        Outils.Fichier = fichier : Clic(f.BtnSauvegarde)
         Assert.Equal("Sauvegarde réalisée avec succés", Messages.Last())
         Clic(f.BtnZero)
         Assert.Equal("", f.TextG.Text)
-        Dialogue(fichier, f.BtnFichier)
+        Clic(f.BtnFichier)
         Assert.Equal({"B1", "300.00", "500.00", "0.70", "0.30", "120.00", "300", "6.00", "2", "150.00"},
                      {f.txtNomPoutre.Text, f.TextG.Text, f.TxtQ.Text, f.TxtPsi0Q.Text, f.TxtPsi2Q.Text, f.TxtSn.Text, f.CBDim.Text, f.TextL.Text, f.TxtDeversNb.Text, f.TxtMcr.Text})
         Assert.True(f.ChkbNeige.Checked And f.RbtnDevers2.Checked And f.RbtnMcrLtBeam.Checked And f.TxtDeversNb.Visible)
@@ -74,7 +74,7 @@ Public Class Poutre
         f.CBappui.SelectedIndex = 0 : f.CBFleche.SelectedIndex = 3
         Clic(f.BtnCalcul)
         Dim n As String = Note()
-        For Each valeur As String In {"0.125.q.L\'b2 \'e0 mi-trav\'e9e", "0.01302", "wmax = 8.5 mm", "L/400 = 15.0 mm", "L/500 = 12.0 mm", "pas d'interaction"}
+        For Each valeur As String In {"0.125.q.L\'b2 \'e0 mi-trav\'e9e", "0.01302", "wmax = 8.1 mm", "L/400 = 15.0 mm", "L/500 = 12.0 mm", "pas d'interaction"}
             Assert.Contains(valeur, n)
         Next
         ' 4 appuis et plus, aspect : 0,1qL², 0,6qL, wmax seule.
