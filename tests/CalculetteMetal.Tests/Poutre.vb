@@ -24,6 +24,9 @@ Public Class Poutre
         Dim notes As String() = Directory.GetFiles("Note_de_calcul", "Ndc_Poutre_*.rtf")
         Dim n As String = File.ReadAllText(notes.Single())
         File.Delete(notes(0))
+        For Each e As Editeur.frmEdit In Application.OpenForms.OfType(Of Editeur.frmEdit)().ToList()
+            e.Close()
+        Next
         Return n
     End Function
 
@@ -33,19 +36,19 @@ Public Class Poutre
         Dim m As frmMenu = Menu()
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, {New KeyEventArgs(Keys.F1)})
         Application.DoEvents()
-        Dim f As frmPoutre = Application.OpenForms.OfType(Of frmPoutre)().Single()
+        Dim f As frmPoutre = Application.OpenForms.OfType(Of frmPoutre)().Last()
         Messages.Clear()
         Exemple(f)
         Clic(f.BtnCalcul)
         Assert.Equal({"Calcul terminé !"}, Messages)
         Dim nom As String = Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single())
+        Assert.Contains(Application.OpenForms.OfType(Of Editeur.frmEdit)(), Function(e) e.Text.EndsWith(nom))
         Dim n As String = Note()
         For Each valeur As String In {"Profil\'e9 IPE 300", "= 342.20 daN/ml", "1.35G + 1.5Q", "1,212.0 daN/ml", "wmax = 3.4 mm",
                                       "L/250 = 24.0 mm", "L/300 = 20.0 mm", "MEd = 5,454 daN.m", "14,767 daN.m", "VEd = 4,545 daN",
-                                      "78.7", "Aucun avertissement"}
+                                      "78.750", "0.839", "Aucun avertissement"}
             Assert.Contains(valeur, n)
         Next
-        Assert.Contains(Application.OpenForms.OfType(Of Editeur.frmEdit)(), Function(e) e.Text.EndsWith(nom))
     End Sub
 
     <Fact>
@@ -102,7 +105,7 @@ Public Class Poutre
         ' Deux maintiens intermédiaires : espacement 2 m comparé à Lc du §6.3.2.4.
         f.RbtnDevers2.Checked = True : f.TxtDeversNb.Text = "2"
         Clic(f.BtnCalcul)
-        Assert.Contains("L/(n+1) = 2.000 m", Note())
+        Assert.Contains("L/(n+1) = 2.000 m {\u8804?} Lc = 3.648 m", Note())
         ' Mcr donné par l'utilisateur.
         f.RbtnDevers0.Checked = True : f.RbtnMcrLtBeam.Checked = True : f.TxtMcr.Text = "150"
         Clic(f.BtnCalcul)
