@@ -25,18 +25,14 @@ Partial Module EC3
             .Chge.Sn = .Chge.Sn_s
             .Chge.Q = .Chge.Q_s
 
-            ' Poutre continue à travées égales, toutes les travées chargées : 2 appuis travée isostatique,
-            ' 3 appuis deux travées (appui central), 4 appuis et plus valeurs de la poutre à trois travées.
+            ' Coefficients des travées égales toutes chargées (routines de la panne) : 2 appuis travée
+            ' isostatique, 3 appuis appui central, 4 appuis et plus premier appui intermédiaire.
+            Efforts_Travee(1, 1, .Appui, kM, kV)
+            kF = Coef_Fleche(.Appui)
             Select Case .Appui
-                Case 2
-                    kM = 1 / 8 : kV = 0.5 : kF = 5 / 384
-                    Lieu = "à mi-travée"
-                Case 3
-                    kM = 1 / 8 : kV = 0.625 : kF = 1 / 185
-                    Lieu = "sur l'appui intermédiaire"
-                Case Else
-                    kM = 0.1 : kV = 0.6 : kF = 0.0069
-                    Lieu = "sur le premier appui intermédiaire"
+                Case 2 : Lieu = "à mi-travée"
+                Case 3 : Lieu = "sur l'appui intermédiaire"
+                Case Else : Lieu = "sur le premier appui intermédiaire"
             End Select
 
             rtf.WriteStartGroup()
@@ -135,7 +131,6 @@ Partial Module EC3
             rtf.Bold = False
             rtf.Underline = False
             rtf.NewLine()
-            ' w en mm avec q en daN/ml, L en m, E en MPa et Iyy en cm⁴ : w = k.q.L⁴.10⁶/(E.Iyy).
             rtf.WriteString("Flèche maximale de la poutre : w = " & kF.ToString("0.00000") & ".q.L⁴/(E.Iy) - Poutre sur " & .Appui.ToString & " appuis" & If(.Appui = 4, " (ou plus)", "") & ".")
             rtf.NewLine()
             Dim w, w3, Limite_max, Limite_3 As Double
@@ -148,8 +143,8 @@ Partial Module EC3
                 Case 4 : Limite_max = 250 : Limite_3 = 0 : Cas_Fleche = "cas où la flèche peut nuire à l'aspect du bâtiment"
             End Select
             For i = 1 To General.CombELS_CarZ.Count
-                w = kF * General.CombELS_CarZ(i - 1).Charge_Pondere * .L ^ 4 * 10 ^ 6 / (Steel.Ey * .Prof.Iyy)
-                w3 = kF * (General.CombELS_CarZ(i - 1).Charge_Pondere - .Chge.Gtot) * .L ^ 4 * 10 ^ 6 / (Steel.Ey * .Prof.Iyy)
+                w = Fleche_Travee(General.CombELS_CarZ(i - 1).Charge_Pondere, .L, .Prof.Iyy, .Appui)
+                w3 = Fleche_Travee(General.CombELS_CarZ(i - 1).Charge_Pondere - .Chge.Gtot, .L, .Prof.Iyy, .Appui)
                 rtf.WriteString("Combinaison ELS " & i.ToString("#0") & " : flèche totale wmax = " & w.ToString("#0.0") & " mm - flèche sous charges variables w3 = " & w3.ToString("#0.0") & " mm")
                 rtf.NewLine()
                 If .Fl > 0 Then
@@ -220,8 +215,7 @@ Partial Module EC3
             rtf.WriteString("Vpl,Rd = Av.(fy/√3)/γM0 avec Av = " & Av.ToString("#0.00") & " cm² : Vpl,Rd = " & VplRd.ToString("#,##0") & " daN (§6.2.6)")
             rtf.NewLine()
             For i = 1 To General.CombELU_StrZ.Count
-                MEd = kM * General.CombELU_StrZ(i - 1).Charge_Pondere * .L ^ 2
-                VEd = kV * General.CombELU_StrZ(i - 1).Charge_Pondere * .L
+                Efforts_Travee(General.CombELU_StrZ(i - 1).Charge_Pondere, .L, .Appui, MEd, VEd)
                 rtf.NewLine()
                 rtf.Bold = True
                 rtf.WriteString("Combinaison ELU n°" & i.ToString("#0"))
@@ -282,7 +276,7 @@ Partial Module EC3
                         Tableau_Mcr_Barre(Lc, C1, C2, Zg, Mcr, 1, 0, 0, rtf)
                     End If
                     For i = 1 To General.CombELU_StrZ.Count
-                        MEd = kM * General.CombELU_StrZ(i - 1).Charge_Pondere * .L ^ 2
+                        Efforts_Travee(General.CombELU_StrZ(i - 1).Charge_Pondere, .L, .Appui, MEd, VEd)
                         Ecriture_Texte_Poutre("Combinaison ELU n°" & i.ToString("#0") & " : MEd = " & MEd.ToString("#,##0") & " daN.m", rtf)
                         If .devers = 2 Then
                             ' Espacement des maintiens ponctuels comparé à la longueur Lc maximale du §6.3.2.4.
