@@ -4,6 +4,9 @@ Imports System.Xml.Serialization
 
 
 Module General
+    ' Nuances d'acier (fy en MPa) des listes d'acier des fenêtres, dans l'ordre des éléments
+    ' (S 235 à S 460).
+    Public ReadOnly Nuances() As Integer = {235, 275, 355, 420, 460}
     Public FichierAide As Integer
 
     Public Aff As New ClsAffaire
@@ -182,6 +185,41 @@ Module General
         If ee.KeyChar = "9" Then Exit Function
         CheckUnicode = 0
     End Function
+
+    ''' <summary>
+    ''' Ouvre dans l'éditeur la note de calcul Nom, rangée dans le dossier des résultats.
+    ''' </summary>
+    Public Sub Ouvrir_Note(ByVal Nom As String)
+        Dim Afficher As New Editeur.frmEdit
+        Afficher.Affichage_frmEdit(Aff.msgResult + "\" + Nom)
+    End Sub
+
+    ''' <summary>
+    ''' Message d'un calcul interrompu par une exception (texte et pile), sous le titre de la fenêtre.
+    ''' </summary>
+    Public Sub Message_Calcul_Non_Execute(ByVal ex As Exception, ByVal Titre As String)
+        Dim strError As String = "Calcul non exécuté" + Environment.NewLine +
+                   "Exception: " + Environment.NewLine +
+                   ex.Message + Environment.NewLine + ex.StackTrace
+        MessageBox.Show(strError, Titre, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+    End Sub
+
+    ''' <summary>
+    ''' Tailles proposées pour une série de profilés, codes de Caracteristique_Geometrique : 1 IPN
+    ''' (80 à 600), 2 IPE (80 à 600), 3 HEA et 4 HEB (100 à 1000). La liste est vidée d'abord ;
+    ''' tout autre code la laisse vide.
+    ''' </summary>
+    Public Sub Liste_Dimensions(ByVal Serie As Integer, ByVal CbDimension As ComboBox)
+        CbDimension.Items.Clear()
+        Select Case Serie
+            Case 1
+                CbDimension.Items.AddRange(New Object() {"80", "100", "120", "140", "160", "180", "200", "220", "240", "260", "280", "300", "320", "340", "360", "380", "400", "450", "500", "550", "600"})
+            Case 2
+                CbDimension.Items.AddRange(New Object() {"80", "100", "120", "140", "160", "180", "200", "220", "240", "270", "300", "330", "360", "400", "450", "500", "550", "600"})
+            Case 3, 4
+                CbDimension.Items.AddRange(New Object() {"100", "120", "140", "160", "180", "200", "220", "240", "260", "280", "300", "320", "340", "360", "400", "450", "500", "550", "600", "650", "700", "800", "900", "1000"})
+        End Select
+    End Sub
 
     ''' <summary>
     ''' KeyPress filter for numeric TextBoxes on a French AZERTY keyboard. The unshifted top-row

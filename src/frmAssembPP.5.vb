@@ -296,25 +296,14 @@ Partial Public Class frmAssembPP
     End Sub
 
     ''' <summary>
-    ''' Modèle 1 (IPE) : hauteurs 80 à 600 ; modèles 2 et 3 (HEA, HEB) : 100 à 1000 ; tout autre
-    ''' modèle (0 = pas de poutre) laisse la liste vide.
+    ''' Modèle 1 (IPE) : hauteurs 80 à 600 ; modèles 2 et 3 (HEA, HEB) : 100 à 1000, soit les séries
+    ''' 2 à 4 de General.Liste_Dimensions ; tout autre modèle (0 = pas de poutre) laisse la liste
+    ''' vide. La saisie en cours est effacée.
     ''' </summary>
     Private Sub Liste_Dimensions(ByVal Modele As Integer, ByVal CbDimension As ComboBox)
-        Dim A As Integer
         CbDimension.Items.Clear()
         CbDimension.Text = ""
-        Select Case Modele
-            Case 1
-                Dim Dim_prof() As Integer = {80, 100, 120, 140, 160, 180, 200, 220, 240, 270, 300, 330, 360, 400, 450, 500, 550, 600}
-                For A = 0 To Dim_prof.GetUpperBound(0)
-                    CbDimension.Items.Add(CStr(Dim_prof(A)))
-                Next
-            Case 2, 3
-                Dim Dim_prof() As Integer = {100, 120, 140, 160, 180, 200, 220, 240, 260, 280, 300, 320, 340, 360, 400, 450, 500, 550, 600, 650, 700, 800, 900, 1000}
-                For A = 0 To Dim_prof.GetUpperBound(0)
-                    CbDimension.Items.Add(CStr(Dim_prof(A)))
-                Next
-        End Select
+        If Modele >= 1 And Modele <= 3 Then General.Liste_Dimensions(Modele + 1, CbDimension)
     End Sub
 
     '-------------------------------------------------------------------------------

@@ -8,23 +8,17 @@ Public Class frmCarProfil
         Choix_Profil()
     End Sub
 
-    '-Tailles proposées pour la série choisie (les mêmes listes que les autres fenêtres).
+    '-Tailles proposées pour la série choisie (les mêmes listes que les autres fenêtres) ; la
+    ' cornière (5e choix, série 5) n'a pas de liste commune : la sienne est ajoutée à la liste vide.
     Private Sub CBMod_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBMod.SelectedIndexChanged
-        CBDim.Items.Clear()
-        Select Case CBMod.SelectedIndex
-            Case 0
-                CBDim.Items.AddRange(New Object() {"80", "100", "120", "140", "160", "180", "200", "220", "240", "260", "280", "300", "320", "340", "360", "380", "400", "450", "500", "550", "600"})
-            Case 1
-                CBDim.Items.AddRange(New Object() {"80", "100", "120", "140", "160", "180", "200", "220", "240", "270", "300", "330", "360", "400", "450", "500", "550", "600"})
-            Case 2, 3
-                CBDim.Items.AddRange(New Object() {"100", "120", "140", "160", "180", "200", "220", "240", "260", "280", "300", "320", "340", "360", "400", "450", "500", "550", "600", "650", "700", "800", "900", "1000"})
-            Case 4
-                'Dans l'ordre des lignes de Corniere_L_egale.txt (numéro = rang + 1)
-                CBDim.Items.AddRange(New Object() {"L 20x3", "L 25x3", "L 25x4", "L 30x3", "L 30x4", "L 35x4", "L 40x4", "L 40x5", "L 45x4.5",
-                    "L 50x4", "L 50x5", "L 50x6", "L 60x5", "L 60x6", "L 60x8", "L 65x7", "L 70x6", "L 70x7", "L 75x6", "L 75x8",
-                    "L 80x8", "L 80x10", "L 90x7", "L 90x8", "L 90x9", "L 90x10", "L 100x8", "L 100x10", "L 100x12", "L 120x10",
-                    "L 120x12", "L 150x10", "L 150x12", "L 150x15", "L 200x16", "L 200x20"})
-        End Select
+        Liste_Dimensions(CBMod.SelectedIndex + 1, CBDim)
+        If CBMod.SelectedIndex = 4 Then
+            'Dans l'ordre des lignes de Corniere_L_egale.txt (numéro = rang + 1)
+            CBDim.Items.AddRange(New Object() {"L 20x3", "L 25x3", "L 25x4", "L 30x3", "L 30x4", "L 35x4", "L 40x4", "L 40x5", "L 45x4.5",
+                "L 50x4", "L 50x5", "L 50x6", "L 60x5", "L 60x6", "L 60x8", "L 65x7", "L 70x6", "L 70x7", "L 75x6", "L 75x8",
+                "L 80x8", "L 80x10", "L 90x7", "L 90x8", "L 90x9", "L 90x10", "L 100x8", "L 100x10", "L 100x12", "L 120x10",
+                "L 120x12", "L 150x10", "L 150x12", "L 150x15", "L 200x16", "L 200x20"})
+        End If
         LblNomCarac1.Text = If(CBMod.SelectedIndex = 4, "e :", "d :")
     End Sub
 

@@ -11,15 +11,7 @@ Public Class frmClassification
 
     '-Tailles proposées pour la série choisie (les mêmes listes que les autres fenêtres).
     Private Sub CBMod_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBMod.SelectedIndexChanged
-        CBDim.Items.Clear()
-        Select Case CBMod.SelectedIndex
-            Case 0
-                CBDim.Items.AddRange(New Object() {"80", "100", "120", "140", "160", "180", "200", "220", "240", "260", "280", "300", "320", "340", "360", "380", "400", "450", "500", "550", "600"})
-            Case 1
-                CBDim.Items.AddRange(New Object() {"80", "100", "120", "140", "160", "180", "200", "220", "240", "270", "300", "330", "360", "400", "450", "500", "550", "600"})
-            Case 2, 3
-                CBDim.Items.AddRange(New Object() {"100", "120", "140", "160", "180", "200", "220", "240", "260", "280", "300", "320", "340", "360", "400", "450", "500", "550", "600", "650", "700", "800", "900", "1000"})
-        End Select
+        Liste_Dimensions(CBMod.SelectedIndex + 1, CBDim)
     End Sub
 
     Private Sub Rbtn_CheckedChanged(sender As Object, e As EventArgs) Handles RbtnCompression.CheckedChanged, RbtnFlexion.CheckedChanged, RbtnFlexComp.CheckedChanged
@@ -32,7 +24,6 @@ Public Class frmClassification
 
     Private Sub BtnCalcul_Click(sender As Object, e As EventArgs) Handles BtnCalcul.Click
         Dim Verif As Boolean = True
-        Dim fy() As Integer = {235, 275, 355, 420, 460}
         Dim NEd As Double = 0
         Dim ε, c_tf, c_tw, N1, N2, N3, Nc1, Nc2, Nc3 As Double
         Dim Semelle, Flexion_y, Flexion_z, Compression, Ame As Integer
@@ -46,7 +37,7 @@ Public Class frmClassification
         End If
 
         EC3.Classification_Profile(CBMod.SelectedIndex + 1, CInt(CDbl(CBDim.Text.Replace(",", "."))), ε, c_tf, c_tw, N1, N2, N3,
-                                   Semelle, Flexion_y, Flexion_z, Nc1, Nc2, Nc3, fy(CBacier.SelectedIndex), Compression, Verif)
+                                   Semelle, Flexion_y, Flexion_z, Nc1, Nc2, Nc3, Nuances(CBacier.SelectedIndex), Compression, Verif)
         If Not Verif Then Exit Sub
 
         'L'âme sous N + M n'est jamais de classe plus élevée qu'en compression simple.

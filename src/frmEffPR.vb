@@ -272,10 +272,7 @@ Partial Public Class frmEffPR
             MessageBox.Show("Calcul terminé", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch ex As Exception
-            Dim strError As String = "Calcul non exécuté" + Environment.NewLine +
-                       "Exception: " + Environment.NewLine +
-                       ex.Message + Environment.NewLine + ex.StackTrace
-            MessageBox.Show(strError, "Calculette Métal :  Efforts pont roulant", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Message_Calcul_Non_Execute(ex, "Calculette Métal :  Efforts pont roulant")
         End Try
     End Sub
 
@@ -328,8 +325,7 @@ Partial Public Class frmEffPR
             MessageBox.Show("Aucune note de calcul : veuillez d'abord lancer le calcul.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        Dim Afficher As New Editeur.frmEdit
-        Afficher.Affichage_frmEdit(Aff.msgResult + "\" + Note_de_Calcul)
+        Ouvrir_Note(Note_de_Calcul)
     End Sub
 
     '---------------------------------------------- PAIRES DE GALETS ----------------------------------------------

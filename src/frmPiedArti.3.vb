@@ -52,12 +52,6 @@ Partial Public Class frmPiedArti
     ' Nom de la note de calcul rendue par Calcul_Pied_Poteau_Articule
     Private Note_de_calcul As String
 
-    ' Nuances d'acier des listes (même ordre partout), aires résistantes des tiges M12 à M30 (m²)
-    ' et classes de tiges, dans l'ordre des listes CbModelBoulon et CbNuance.
-    Private ReadOnly Nuances() As Integer = {235, 275, 355, 420, 460}
-    Private ReadOnly Aires_Tiges() As Double = {0.0000843, 0.000115, 0.000157, 0.000192, 0.000245, 0.000303, 0.000353, 0.000459, 0.000561}
-    Private ReadOnly Classes_Tiges() As Double = {4.6, 4.8, 5.6, 5.8, 6.8, 8.8, 10.9}
-
     '------------------------------------------------
     '                CALCUL
     '------------------------------------------------
@@ -203,41 +197,22 @@ Partial Public Class frmPiedArti
             TC1.SelectTab(TbResult1)
 
         Catch ex As Exception
-            ' Local error variable:
-            Dim strError As String = String.Empty
-            ' Error messages:
-            strError = "Calcul non exécuté" + Environment.NewLine +
-                       "Exception: " + Environment.NewLine +
-                       ex.Message + Environment.NewLine + ex.StackTrace
-            MessageBox.Show(strError, "Calculette Métal :  Calcul pied de poteau articulé", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Message_Calcul_Non_Execute(ex, "Calculette Métal :  Calcul pied de poteau articulé")
         End Try
     End Sub
 
     'Note de calcul 
     Private Sub btnNotedeCalcul_Click(sender As Object, e As EventArgs) Handles btnNotedeCalcul.Click
-        Dim Afficher As New Editeur.frmEdit
-        Afficher.Affichage_frmEdit(Aff.msgResult + "\" + Note_de_calcul)
+        Ouvrir_Note(Note_de_calcul)
     End Sub
 
     '------------------------------------------------
     '                CHOIX DE LA SAISIE
     '------------------------------------------------
-    ' Tailles des séries IPN, IPE, HEA/HEB (index 0 à 3 des listes de modèles)
-    Private Sub Liste_Tailles(Serie As Integer, Liste As ComboBox)
-        Liste.Items.Clear()
-        Select Case Serie
-            Case 0
-                Liste.Items.AddRange(New Object() {"80", "100", "120", "140", "160", "180", "200", "220", "240", "260", "280", "300", "320", "340", "360", "380", "400", "450", "500", "550", "600"})
-            Case 1
-                Liste.Items.AddRange(New Object() {"80", "100", "120", "140", "160", "180", "200", "220", "240", "270", "300", "330", "360", "400", "450", "500", "550", "600"})
-            Case 2, 3
-                Liste.Items.AddRange(New Object() {"100", "120", "140", "160", "180", "200", "220", "240", "260", "280", "300", "320", "340", "360", "400", "450", "500", "550", "600", "650", "700", "800", "900", "1000"})
-        End Select
-    End Sub
-
+    ' Tailles des séries IPN, IPE, HEA/HEB (index 0 à 3 des listes de modèles, série = index + 1)
     Private Sub CBMod_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBMod.SelectedIndexChanged
         Mod_Prof = CBMod.SelectedIndex + 1
-        Liste_Tailles(CBMod.SelectedIndex, CBDim)
+        Liste_Dimensions(Mod_Prof, CBDim)
     End Sub
 
     Private Sub CBDim_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBDim.SelectedIndexChanged
@@ -246,7 +221,7 @@ Partial Public Class frmPiedArti
     End Sub
 
     Private Sub CbModBeche_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbModBeche.SelectedIndexChanged
-        Liste_Tailles(CbModBeche.SelectedIndex, CbTypeBeche)
+        Liste_Dimensions(CbModBeche.SelectedIndex + 1, CbTypeBeche)
     End Sub
 
     ' Profilé normalisé ou PRS : seules les zones du choix fait restent actives
@@ -312,44 +287,25 @@ Partial Public Class frmPiedArti
     '       ENREGISTREMENT ET LECTURE DES DONNEES
     '------------------------------------------------
     Private Sub BtnSauvegarde_Click(sender As Object, e As EventArgs) Handles BtnSauvegarde.Click
-        Dim SauveguardeFenetre As New SaveFileDialog()
-        Try
-            SauveguardeFenetre.Title = "Enregistrer le projet sous ..."
-            SauveguardeFenetre.InitialDirectory = Aff.msgData
-            SauveguardeFenetre.Filter = "Fichiers textes (*.txt)|*.txt|Tous les fichiers (*.*)|*.*"
-            SauveguardeFenetre.FilterIndex = 1
-            SauveguardeFenetre.RestoreDirectory = True
-            SauveguardeFenetre.ShowDialog()
-            If SauveguardeFenetre.FileName <> "" Then
-                Ecriture_fichier(SauveguardeFenetre.FileName)
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Le fichier n'a pas pu être écrit." + Environment.NewLine + "Exception: " + Environment.NewLine + ex.Message, "Module Sauvegarde", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-        End Try
+        Enregistrer_Projet(AddressOf Ecriture_fichier)
     End Sub
-
-    ' Valeur d'une zone de saisie, 0 si elle est vide
-    Private Function Valeur(Zone As Control) As Double
-        If Zone.Text = "" Then Return 0
-        Return CDbl(Zone.Text)
-    End Function
 
     ''' <summary>
     ''' Une ligne d'en-tête puis sept lignes de nombres séparés par des espaces : efforts, poteau,
     ''' fondation, platine, tiges, bèche, avertissements. Les choix sont écrits 0/1 et les listes
-    ''' par leur index ; Lecture_chaine les relit dans le même ordre.
+    ''' par leur index ; BtnFichier les relit dans le même ordre.
     ''' </summary>
     Private Sub Ecriture_fichier(filename As String)
         Dim sw As StreamWriter = Nothing
         Try
             sw = File.CreateText(filename)
             sw.WriteLine("Fichier de sauvegarde de données pour le calcul de pied de poteau articulé")
-            sw.WriteLine(Valeur(TextNced) & " " & Valeur(TextVed1) & " " & Valeur(TextNted) & " " & Valeur(TextVed2) & " " & Valeur(TextNed3) & " " & Valeur(TextVedMax) & " " & Valeur(TextNels) & " " & Valeur(Textteta))
-            sw.WriteLine(-CInt(RbtnPRS.Checked) & " " & CBMod.SelectedIndex & " " & Valeur(CBDim) & " " & CBacier.SelectedIndex & " " & Valeur(Texth) & " " & Valeur(Textb) & " " & Valeur(Texttf) & " " & Valeur(Texttw) & " " & CbAcierPRS.SelectedIndex)
-            sw.WriteLine(Valeur(Textfck) & " " & -CInt(RbtnMortFc.Checked) & " " & Valeur(Textfcmort) & " " & Valeur(TextHcal) & " " & -CInt(RbtnHf.Checked) & " " & Valeur(Texthf))
-            sw.WriteLine(-CInt(ChkbAutoPlatine.Checked) & " " & Valeur(Texthp) & " " & Valeur(TextBp) & " " & Valeur(Texttp) & " " & CbfyPlatine.SelectedIndex & " " & Valeur(Textawc))
-            sw.WriteLine(-CInt(ChkbAutoTige.Checked) & " " & CbnbTige.SelectedIndex & " " & CbModelBoulon.SelectedIndex & " " & CbNuance.SelectedIndex & " " & Valeur(TextEtige))
-            sw.WriteLine(-CInt(ChkbAutoBeche.Checked) & " " & CbModBeche.SelectedIndex & " " & Valeur(CbTypeBeche) & " " & CbfyBeche.SelectedIndex & " " & Valeur(Textdn))
+            sw.WriteLine(Valeur_Zone(TextNced) & " " & Valeur_Zone(TextVed1) & " " & Valeur_Zone(TextNted) & " " & Valeur_Zone(TextVed2) & " " & Valeur_Zone(TextNed3) & " " & Valeur_Zone(TextVedMax) & " " & Valeur_Zone(TextNels) & " " & Valeur_Zone(Textteta))
+            sw.WriteLine(-CInt(RbtnPRS.Checked) & " " & CBMod.SelectedIndex & " " & Valeur_Zone(CBDim) & " " & CBacier.SelectedIndex & " " & Valeur_Zone(Texth) & " " & Valeur_Zone(Textb) & " " & Valeur_Zone(Texttf) & " " & Valeur_Zone(Texttw) & " " & CbAcierPRS.SelectedIndex)
+            sw.WriteLine(Valeur_Zone(Textfck) & " " & -CInt(RbtnMortFc.Checked) & " " & Valeur_Zone(Textfcmort) & " " & Valeur_Zone(TextHcal) & " " & -CInt(RbtnHf.Checked) & " " & Valeur_Zone(Texthf))
+            sw.WriteLine(-CInt(ChkbAutoPlatine.Checked) & " " & Valeur_Zone(Texthp) & " " & Valeur_Zone(TextBp) & " " & Valeur_Zone(Texttp) & " " & CbfyPlatine.SelectedIndex & " " & Valeur_Zone(Textawc))
+            sw.WriteLine(-CInt(ChkbAutoTige.Checked) & " " & CbnbTige.SelectedIndex & " " & CbModelBoulon.SelectedIndex & " " & CbNuance.SelectedIndex & " " & Valeur_Zone(TextEtige))
+            sw.WriteLine(-CInt(ChkbAutoBeche.Checked) & " " & CbModBeche.SelectedIndex & " " & Valeur_Zone(CbTypeBeche) & " " & CbfyBeche.SelectedIndex & " " & Valeur_Zone(Textdn))
             sw.WriteLine(-CInt(ChkbAvertiss.Checked))
             sw.Flush()
         Catch ex As Exception
@@ -359,57 +315,9 @@ Partial Public Class frmPiedArti
         End Try
     End Sub
 
-    ' ON OUVRE UN FICHIER 
+    ' ON OUVRE UN FICHIER : les sept lignes écrites par Ecriture_fichier (nombre de valeurs de chacune)
     Private Sub BtnFichier_Click(sender As Object, e As EventArgs) Handles BtnFichier.Click
-        Dim verif As Boolean = True
-        Dim Lignes(7)() As Double
-        Try
-            OpenFileDialog1.Title = "Ouvrir le projet"
-            OpenFileDialog1.InitialDirectory = Aff.msgData
-            OpenFileDialog1.Filter = "Fichiers textes (*.txt)|*.txt|Tous les fichiers (*.*)|*.*"
-            OpenFileDialog1.FilterIndex = 1
-            OpenFileDialog1.RestoreDirectory = True
-            OpenFileDialog1.ShowDialog()
-            If OpenFileDialog1.FileName <> "" Then
-                Lecture_chaine(OpenFileDialog1.FileName, Lignes, verif)
-                If verif = False Then
-                    Exit Sub
-                End If
-                Affichage(Lignes)
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Le fichier n'a pas pu être ouvert ou lu." + Environment.NewLine + "Exception: " + Environment.NewLine + ex.Message, "Module d'appel au module de lecture", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        End Try
-    End Sub
-
-    ' Relit les sept lignes écrites par Ecriture_fichier : Lignes(k)(i) est la valeur i (1..) de la ligne k
-    Private Sub Lecture_chaine(filename As String, ByRef Lignes()() As Double, ByRef Verif As Boolean)
-        Dim sr As StreamReader = Nothing
-        Dim s As String
-        Dim NbValeurs() As Integer = {0, 8, 9, 6, 6, 5, 5, 1}
-        Dim word(0 To 20) As String
-        Verif = True
-        Try
-            sr = File.OpenText(filename)
-            s = sr.ReadLine()
-            For k As Integer = 1 To 7
-                s = sr.ReadLine()
-                Lecture_Gen(s, word, Verif, NbValeurs(k), True)
-                If Verif = False Then
-                    MessageBox.Show("Défaut de lecture sur la ligne " + s, "EC3 - Module Pied de poteau articulé : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Exit Sub
-                End If
-                ReDim Lignes(k)(NbValeurs(k))
-                For i As Integer = 1 To NbValeurs(k)
-                    Lignes(k)(i) = CDbl(word(i))
-                Next
-            Next
-        Catch ex As Exception
-            MessageBox.Show("Le fichier n'a pas pu être ouvert ou lu." + Environment.NewLine + "Exception: " + Environment.NewLine + ex.Message, "Module d'appel au module lecture_chaine", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            Verif = False
-        Finally
-            If sr IsNot Nothing Then sr.Close()
-        End Try
+        Ouvrir_Projet(OpenFileDialog1, {0, 8, 9, 6, 6, 5, 5, 1}, "articulé", AddressOf Affichage)
     End Sub
 
     ' Remplit la fenêtre : les choix d'abord (leurs gestionnaires vident les zones), puis les valeurs

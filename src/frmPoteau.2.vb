@@ -478,12 +478,11 @@ Partial Public Class frmPoteau
     ''' Mod_Prof = index de CBMod + 1, Deversement et DiagMtZ = 0 à 4 suivant le bouton coché.
     ''' </summary>
     Private Sub Lecture(ByRef Lcry As Double, ByRef Lcrz As Double, ByRef Lt As Double, ByRef lc As Double, ByRef Ned As Double, ByRef MyEdh As Double, ByRef MzEdh As Double, ByRef MyEdb As Double, ByRef MzEdb As Double, ByRef VyEdh As Double, ByRef VzEdh As Double, ByRef VyEdb As Double, ByRef VzEdb As Double, ByRef C1 As Double, ByRef C2 As Double, ByRef dy As Double, ByRef dz As Double, ByRef q As Double, ByRef Mz As Double, ByRef Mcr As Double, ByRef Zg As Double, ByRef fy As Integer, ByRef Mod_Prof As Integer, ByRef type_prof As Integer, ByRef Deversement As Integer, ByRef DiagMtZ As Integer, ByRef Kcy As Double)
-        Dim Nuance() As Integer = {235, 275, 355, 420, 460}
 
         ' profilé et acier
         Mod_Prof = CBMod.SelectedIndex + 1
         If IsNumeric(CBDim.Text) Then type_prof = CInt(CBDim.Text) Else type_prof = 0
-        If CBacier.SelectedIndex >= 0 Then fy = Nuance(CBacier.SelectedIndex) Else fy = 0
+        If CBacier.SelectedIndex >= 0 Then fy = Nuances(CBacier.SelectedIndex) Else fy = 0
 
         ' longueurs (m)
         Lt = Valeur(TextLt)
@@ -584,11 +583,10 @@ Partial Public Class frmPoteau
     ''' boutons (leurs gestionnaires ouvrent les cases) et enfin les cases.
     ''' </summary>
     Private Sub Affichage_Page1_2(ByVal Lt As Double, ByVal Lcry As Double, ByVal Lcrz As Double, ByVal lc As Double, ByVal Ned As Double, ByVal MyEdh As Double, ByVal MzEdh As Double, ByVal MyEdb As Double, ByVal MzEdb As Double, ByVal VyEdh As Double, ByVal VzEdh As Double, ByVal VyEdb As Double, ByVal VzEdb As Double, ByVal dy As Double, ByVal Deversement As Integer, ByVal C1 As Double, ByVal C2 As Double, ByVal Zg As Double, ByVal q As Double, ByVal Mcr As Double, ByVal DiagMtZ As Integer, ByVal Mz As Double, ByVal dz As Double, ByVal Mod_Prof As Integer, ByVal type_prof As Integer, ByVal fy As Integer, ByVal Kcy As Double)
-        Dim Nuance() As Integer = {235, 275, 355, 420, 460}
 
         CBMod.SelectedIndex = Mod_Prof - 1
         CBDim.Text = type_prof.ToString
-        CBacier.SelectedIndex = Array.IndexOf(Nuance, fy)
+        CBacier.SelectedIndex = Array.IndexOf(Nuances, fy)
 
         Select Case Deversement
             Case 0 : RbtnNodevers.Checked = True
@@ -664,26 +662,7 @@ Partial Public Class frmPoteau
     ''' Le modèle choisi (IPN, IPE, HEA, HEB) remplit la liste des tailles de la série.
     ''' </summary>
     Private Sub CBMod_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBMod.SelectedIndexChanged
-        Dim Idx As Integer
-
-        CBDim.Items.Clear()
-        Select Case CBMod.SelectedIndex
-            Case 0
-                Dim a() As Integer = {80, 100, 120, 140, 160, 180, 200, 220, 240, 260, 280, 300, 320, 340, 360, 380, 400, 450, 500, 550, 600}
-                For Idx = 0 To a.GetUpperBound(0)
-                    CBDim.Items.Add(CStr(a(Idx)))
-                Next
-            Case 1
-                Dim a() As Integer = {80, 100, 120, 140, 160, 180, 200, 220, 240, 270, 300, 330, 360, 400, 450, 500, 550, 600}
-                For Idx = 0 To a.GetUpperBound(0)
-                    CBDim.Items.Add(CStr(a(Idx)))
-                Next
-            Case 2, 3
-                Dim a() As Integer = {100, 120, 140, 160, 180, 200, 220, 240, 260, 280, 300, 320, 340, 360, 400, 450, 500, 550, 600, 650, 700, 800, 900, 1000}
-                For Idx = 0 To a.GetUpperBound(0)
-                    CBDim.Items.Add(CStr(a(Idx)))
-                Next
-        End Select
+        Liste_Dimensions(CBMod.SelectedIndex + 1, CBDim)
     End Sub
 
 #Region "Evènements masques de saisie"

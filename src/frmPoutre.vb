@@ -238,20 +238,7 @@ Public Class frmPoutre
     ''' The size lists of frmPanne: CBMod index 0 IPN, 1 IPE.
     ''' </summary>
     Private Sub Liste_Dimensions()
-        Dim Idx As Integer
-        CBDim.Items.Clear()
-        Select Case CBMod.SelectedIndex
-            Case 0
-                Dim a() As Integer = {80, 100, 120, 140, 160, 180, 200, 220, 240, 260, 280, 300, 320, 340, 360, 380, 400, 450, 500, 550, 600}
-                For Idx = 0 To a.GetUpperBound(0)
-                    CBDim.Items.Add(CStr(a(Idx)))
-                Next
-            Case 1
-                Dim a() As Integer = {80, 100, 120, 140, 160, 180, 200, 220, 240, 270, 300, 330, 360, 400, 450, 500, 550, 600}
-                For Idx = 0 To a.GetUpperBound(0)
-                    CBDim.Items.Add(CStr(a(Idx)))
-                Next
-        End Select
+        General.Liste_Dimensions(CBMod.SelectedIndex + 1, CBDim)
     End Sub
 
     Private Sub CBMod_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBMod.SelectedIndexChanged
