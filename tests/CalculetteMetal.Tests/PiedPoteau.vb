@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class PiedArticule
     ' Exemple de l'issue : HEA 200 S235, béton 25, calage 30, platine 300 x 250 x 20 S235, 2 M20 4.6 à 120, bèche auto.
     Private Sub Exemple(f As frmPiedArti)
@@ -11,10 +9,6 @@ Public Class PiedArticule
         f.CbnbTige.SelectedIndex = 0 : f.CbModelBoulon.SelectedIndex = 4 : f.CbNuance.SelectedIndex = 0 : f.TextEtige.Text = "120"
         f.ChkbAutoBeche.Checked = True : f.ChkbAvertiss.Checked = True
     End Sub
-
-    Private Function Note() As String
-        Return File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single())
-    End Function
 
     <Fact>
     Public Sub L_exemple_remplit_les_resultats_et_la_note_s_ouvre()
@@ -32,10 +26,7 @@ Public Class PiedArticule
         Assert.False(f.LblRig3.Visible)
         Assert.Same(f.TbResult1, f.TC1.SelectedTab)
         Assert.Contains("Le poteau est donc consid\'e9r\'e9 comme articul\'e9", Note())
-        Clic(f.btnNotedeCalcul)
-        Dim editeur As Form = Application.OpenForms.OfType(Of Editeur.frmEdit)().Last()
-        Assert.Contains(Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single()), editeur.Text)
-        editeur.Close()
+        Note_Ouverte(f.btnNotedeCalcul)
         m.Dispose()
     End Sub
     <Fact>
@@ -44,14 +35,11 @@ Public Class PiedArticule
         Dim m As frmMenu = Menu()
         Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
         Exemple(f)
-        Dim fichier As String = Path.Combine(d, "Data", "articule.txt")
-        Dialogue(fichier, f.BtnSauvegarde)
+        Fichier = Path.Combine(d, "Data", "articule.txt") : Clic(f.BtnSauvegarde)
         Dim g As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
-        Dialogue(fichier, g.BtnFichier)
+        Clic(g.BtnFichier)
         Assert.Empty(Messages)
-        For Each c As Control In {g.TextNced, g.TextNted, g.Textteta, g.CBMod, g.CBDim, g.CBacier, g.Textfck, g.TextHcal, g.Texthp, g.TextBp, g.Texttp, g.Textawc, g.CbModelBoulon, g.CbNuance, g.TextEtige}
-            Assert.Equal(CType(f.Controls.Find(c.Name, True).Single(), Control).Text, c.Text)
-        Next
+        Memes_Textes(f, {g.TextNced, g.TextNted, g.Textteta, g.CBMod, g.CBDim, g.CBacier, g.Textfck, g.TextHcal, g.Texthp, g.TextBp, g.Texttp, g.Textawc, g.CbModelBoulon, g.CbNuance, g.TextEtige})
         Assert.True(g.rbtnIPHE.Checked And g.RbtnMortIdBeton.Checked And g.RbtnFondAuto.Checked And g.ChkbAutoBeche.Checked And g.ChkbAvertiss.Checked)
         Assert.False(g.ChkbAutoPlatine.Checked Or g.ChkbAutoTige.Checked Or g.Texthf.Enabled)
         m.Dispose()
@@ -140,10 +128,6 @@ Public Class PiedEncastre
         f.chkbautobeche.Checked = True : f.TextLc.Text = "5000" : f.ChkbAvertiss.Checked = True
     End Sub
 
-    Private Function Note() As String
-        Return File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single())
-    End Function
-
     ' Moments résistants MRd des quatre combinaisons, lus dans la note
     Private Function MRd() As Double()
         Return Text.RegularExpressions.Regex.Matches(Note(), "soit moment r\\'e9sistant retenu de la platine MRd = (-?[\d,.]+) KN").
@@ -168,10 +152,7 @@ Public Class PiedEncastre
         Assert.StartsWith("Profilé HEA 120 ", f.lblProfilBeche.Text)
         Assert.Equal("7", f.lblGpoteau.Text)
         Assert.Same(f.TbResult1, f.TC1.SelectedTab)
-        Clic(f.BtnNotedeCalcul)
-        Dim editeur As Form = Application.OpenForms.OfType(Of Editeur.frmEdit)().Last()
-        Assert.Contains(Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single()), editeur.Text)
-        editeur.Close()
+        Note_Ouverte(f.BtnNotedeCalcul)
         m.Dispose()
     End Sub
     <Fact>
@@ -181,14 +162,11 @@ Public Class PiedEncastre
         Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
         Exemple(f)
         f.CbnbTige.SelectedIndex = 1 : f.Textm.Text = "80" : f.RbtnRigiditeContrevente.Checked = True
-        Dim fichier As String = Path.Combine(d, "Data", "encastre.txt")
-        Dialogue(fichier, f.BtnSauvegarde)
+        Fichier = Path.Combine(d, "Data", "encastre.txt") : Clic(f.BtnSauvegarde)
         Dim g As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
-        Dialogue(fichier, g.BtnFichier)
+        Clic(g.BtnFichier)
         Assert.Empty(Messages)
-        For Each c As Control In {g.TextNted, g.TextMed4, g.TextVedMax, g.CBMod, g.CBDim, g.Textfck, g.Texthp, g.Texttp, g.CbnbTige, g.Textm, g.CbModelBoulon, g.TextEtige, g.Textex, g.TextLc}
-            Assert.Equal(CType(f.Controls.Find(c.Name, True).Single(), Control).Text, c.Text)
-        Next
+        Memes_Textes(f, {g.TextNted, g.TextMed4, g.TextVedMax, g.CBMod, g.CBDim, g.Textfck, g.Texthp, g.Texttp, g.CbnbTige, g.Textm, g.CbModelBoulon, g.TextEtige, g.Textex, g.TextLc})
         Assert.True(g.RbtnRigiditeContrevente.Checked And g.chkbautobeche.Checked And g.ChkbAvertiss.Checked And g.Textm.Enabled)
         m.Dispose()
     End Sub
@@ -241,21 +219,28 @@ Public Class PiedEncastre
     End Sub
 End Class
 
-Friend Module Fichiers
-    ' Clique le bouton et, dans la boîte de fichier qu'il ouvre (Mono), tape le nom puis valide.
-    Friend Sub Dialogue(fichier As String, bouton As Button)
-        Dim drap As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim minuterie As New Timer With {.Interval = 100}
-        AddHandler minuterie.Tick,
-            Sub()
-                For Each b As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                    Dim d As Object = b.GetType().GetField("owner", drap).GetValue(b)
-                    CType(GetType(FileDialog).GetField("fileNameComboBox", drap).GetValue(d), ComboBox).Text = fichier
-                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", drap).Invoke(d, {Nothing, EventArgs.Empty})
-                Next
-            End Sub
-        minuterie.Start()
+''' <summary>
+''' Ce que les tests des deux pieds de poteau partagent : la note de calcul du dossier de travail
+''' et la fenêtre relue après sauvegarde.
+''' </summary>
+Friend Module Pieds_De_Poteau
+    ' Texte de la note de calcul, seule dans son dossier
+    Friend Function Note() As String
+        Return File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single())
+    End Function
+
+    ' Le bouton ouvre dans l'éditeur la note du dernier calcul
+    Friend Sub Note_Ouverte(bouton As Button)
         Clic(bouton)
-        minuterie.Dispose()
+        Dim editeur As Form = Application.OpenForms.OfType(Of Editeur.frmEdit)().Last()
+        Assert.Contains(Path.GetFileName(Directory.GetFiles("Note_de_calcul").Single()), editeur.Text)
+        editeur.Close()
+    End Sub
+
+    ' Chaque zone de la fenêtre relue porte le texte de la zone de même nom de la fenêtre f
+    Friend Sub Memes_Textes(f As Form, zones As Control())
+        For Each c As Control In zones
+            Assert.Equal(CType(f.Controls.Find(c.Name, True).Single(), Control).Text, c.Text)
+        Next
     End Sub
 End Module
