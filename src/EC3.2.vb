@@ -636,14 +636,7 @@ Partial Module EC3
 
             rtf.NewLine()
 
-            rtf.FontSize = 12
-            rtf.Underline = True
-            rtf.Bold = True
-            rtf.WriteString("2 - Calcul des flèches:")
-            rtf.FontSize = 10
-            rtf.Bold = False
-            rtf.Underline = False
-            rtf.NewLine()
+            Ecriture_Titre_Fleches(rtf)
 
             ' The group is closed before Fleche and reopened after it, so the deflection output
             ' sits outside the formatting set here.
@@ -807,6 +800,30 @@ Partial Module EC3
 
         End With
 
+        Ecriture_Avertissements(Nind, rtf)
+
+    End Sub
+
+    ''' <summary>
+    ''' Titre du paragraphe 2 de la note (flèches), commun à la panne et à la poutre.
+    ''' </summary>
+    Private Sub Ecriture_Titre_Fleches(ByRef rtf As RtfAnsiTextWriter)
+        rtf.FontSize = 12
+        rtf.Underline = True
+        rtf.Bold = True
+        rtf.WriteString("2 - Calcul des flèches:")
+        rtf.FontSize = 10
+        rtf.Bold = False
+        rtf.Underline = False
+        rtf.NewLine()
+    End Sub
+
+    ''' <summary>
+    ''' Dernier paragraphe de la note (numéro Nind + 1) : les avertissements de Aff.msg_Avertiss,
+    ''' commun à la panne et à la poutre.
+    ''' </summary>
+    Private Sub Ecriture_Avertissements(ByVal Nind As Integer, ByRef rtf As RtfAnsiTextWriter)
+        Dim i As Integer
         rtf.WriteStartGroup()
         Nind = Nind + 1
         rtf.FontSize = 12
@@ -835,7 +852,6 @@ Partial Module EC3
 
 
         rtf.WriteEndGroup()
-
     End Sub
 #End Region
 

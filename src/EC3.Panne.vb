@@ -118,23 +118,25 @@ Partial Module EC3
                 rtf.WriteString("...Charges variables : wz = " & wzv.ToString("#0.0") & " mm - wy = " & wyv.ToString("#0.0") & " mm - w = " & wv.ToString("#0.0") & " mm")
                 rtf.NewLine()
 
-                If w <= Lim_tot Then
-                    rtf.WriteString("...w = " & w.ToString("#0.0") & " mm ≤ L/200 = " & Lim_tot.ToString("#0.0") & " mm : flèche sous charge totale vérifiée.")
-                Else
-                    rtf.WriteString("...w = " & w.ToString("#0.0") & " mm > L/200 = " & Lim_tot.ToString("#0.0") & " mm : flèche sous charge totale NON vérifiée.")
-                    Aff.msg_Avertiss.Add("Flèche - " & Nom_Comb & " : w = " & w.ToString("#0.0") & " mm > L/200 = " & Lim_tot.ToString("#0.0") & " mm.")
-                End If
-                rtf.NewLine()
-                If wv <= Lim_var Then
-                    rtf.WriteString("...w = " & wv.ToString("#0.0") & " mm ≤ L/250 = " & Lim_var.ToString("#0.0") & " mm : flèche sous charges variables vérifiée.")
-                Else
-                    rtf.WriteString("...w = " & wv.ToString("#0.0") & " mm > L/250 = " & Lim_var.ToString("#0.0") & " mm : flèche sous charges variables NON vérifiée.")
-                    Aff.msg_Avertiss.Add("Flèche - " & Nom_Comb & " sous charges variables : w = " & wv.ToString("#0.0") & " mm > L/250 = " & Lim_var.ToString("#0.0") & " mm.")
-                End If
-                rtf.NewLine()
+                Verification_Fleche_Panne(w, Lim_tot, "L/200", "charge totale", Nom_Comb, rtf)
+                Verification_Fleche_Panne(wv, Lim_var, "L/250", "charges variables", Nom_Comb & " sous charges variables", rtf)
             Next
             rtf.WriteEndGroup()
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Flèche w (mm) comparée à la limite Lim (mm) notée Limite (L/200, L/250) ; Cas : charge
+    ''' totale ou charges variables ; Nom : combinaison, repris dans l'avertissement.
+    ''' </summary>
+    Private Sub Verification_Fleche_Panne(w As Double, Lim As Double, Limite As String, Cas As String, Nom As String, ByRef rtf As RtfAnsiTextWriter)
+        If w <= Lim Then
+            rtf.WriteString("...w = " & w.ToString("#0.0") & " mm ≤ " & Limite & " = " & Lim.ToString("#0.0") & " mm : flèche sous " & Cas & " vérifiée.")
+        Else
+            rtf.WriteString("...w = " & w.ToString("#0.0") & " mm > " & Limite & " = " & Lim.ToString("#0.0") & " mm : flèche sous " & Cas & " NON vérifiée.")
+            Aff.msg_Avertiss.Add("Flèche - " & Nom & " : w = " & w.ToString("#0.0") & " mm > " & Limite & " = " & Lim.ToString("#0.0") & " mm.")
+        End If
+        rtf.NewLine()
     End Sub
 
     ''' <summary>
@@ -191,11 +193,7 @@ Partial Module EC3
         rtf.WriteStartGroup()
         rtf.FontSize = 12
         rtf.FontSize = 10
-        rtf.InsertTab()
-        rtf.Italic = True : rtf.Underline = True
-        rtf.WriteString("Efforts de calcul")
-        rtf.Italic = False : rtf.Underline = False
-        rtf.NewLine()
+        Ecriture_Sous_Titre_Panne("Efforts de calcul", rtf)
         rtf.WriteString("Axe fort - panne sur " & Pan.Appui.ToString & " appuis, portée " & Pan.L.ToString("#0.000") & " m : qz = " & qz.ToString("#,##0.0") & " daN/ml - My = " & My.ToString("#,##0.0") & " daN.m - Vz = " & Vz.ToString("#,##0.0") & " daN")
         rtf.NewLine()
         If Ly > 0 Then
@@ -203,6 +201,17 @@ Partial Module EC3
             rtf.NewLine()
         End If
         rtf.WriteEndGroup()
+    End Sub
+
+    ''' <summary>
+    ''' Sous-titre d'une vérification de la panne : tabulation, italique souligné, puis retour à la ligne.
+    ''' </summary>
+    Private Sub Ecriture_Sous_Titre_Panne(Titre As String, ByRef rtf As RtfAnsiTextWriter)
+        rtf.InsertTab()
+        rtf.Italic = True : rtf.Underline = True
+        rtf.WriteString(Titre)
+        rtf.Italic = False : rtf.Underline = False
+        rtf.NewLine()
     End Sub
 
     ''' <summary>
@@ -242,11 +251,7 @@ Partial Module EC3
             rtf.FontSize = 12
             rtf.FontSize = 10
             rtf.NewLine()
-            rtf.InsertTab()
-            rtf.Italic = True : rtf.Underline = True
-            rtf.WriteString("Vérification au déversement (§6.3.2 de l'EN 1993-1-1)")
-            rtf.Italic = False : rtf.Underline = False
-            rtf.NewLine()
+            Ecriture_Sous_Titre_Panne("Vérification au déversement (§6.3.2 de l'EN 1993-1-1)", rtf)
             If qz < 0 Then
                 rtf.WriteString("Soulèvement : la semelle inférieure comprimée n'est pas maintenue par la couverture.")
             Else

@@ -14,7 +14,6 @@ Partial Module EC3
     ''' </summary>
     Sub Poutre_flexion(ByRef Verif As Boolean, ByRef rtf As RtfAnsiTextWriter)
         Dim Nind, i As Integer
-        Dim CombE As ClsCombinaison
         Dim kM, kV, kF As Double       'Coefficients de moment (q.L²), d'effort tranchant (q.L) et de flèche (q.L⁴/EI)
         Dim Lieu As String = String.Empty
 
@@ -72,65 +71,11 @@ Partial Module EC3
             General.CombEL_AccZ.Clear()
             General.CombEL_AccY.Clear()
 
-            'Etat Limite de Service caractéristique : charges vers le bas positives
-            rtf.Italic = True
-            rtf.WriteString("---- Efforts à l'Etat Limite de Service Caractéristiques ----")
-            rtf.Italic = False
-            rtf.NewLine()
-            If .Chge.Q > 0.01 Then
-                CombE = New ClsCombinaison
-                CombE.Charge_Pondere = .Chge.Gtot + .Chge.Q + .Chge.ψ0sn * .Chge.Sn
-                Ecriture_Combinaison_Poutre("Combinaison ELS " & (General.CombELS_CarZ.Count + 1).ToString("#0") & " : G + Q" & If(.Chge.Sn > 0.01, " + ψ0sn.Sn", ""), CombE, rtf)
-                General.CombELS_CarZ.Add(CombE)
-            End If
-            If .Chge.Sn > 0.01 Then
-                CombE = New ClsCombinaison
-                CombE.Charge_Pondere = .Chge.Gtot + .Chge.Sn + .Chge.ψ0q * .Chge.Q
-                Ecriture_Combinaison_Poutre("Combinaison ELS " & (General.CombELS_CarZ.Count + 1).ToString("#0") & " : G + Sn" & If(.Chge.Q > 0.01, " + ψ0.Q", ""), CombE, rtf)
-                General.CombELS_CarZ.Add(CombE)
-            End If
-            If General.CombELS_CarZ.Count = 0 Then
-                CombE = New ClsCombinaison
-                CombE.Charge_Pondere = .Chge.Gtot
-                Ecriture_Combinaison_Poutre("Combinaison ELS 1 : G", CombE, rtf)
-                General.CombELS_CarZ.Add(CombE)
-            End If
-            rtf.NewLine()
-
-            'Etat Limite Ultime STR
-            rtf.Italic = True
-            rtf.WriteString("---- Efforts à l'Etat Limite Ultime STR ----")
-            rtf.Italic = False
-            rtf.NewLine()
-            If .Chge.Q > 0.01 Then
-                CombE = New ClsCombinaison
-                CombE.Charge_Pondere = 1.35 * .Chge.Gtot + 1.5 * .Chge.Q + 1.5 * .Chge.ψ0sn * .Chge.Sn
-                Ecriture_Combinaison_Poutre("Combinaison ELU " & (General.CombELU_StrZ.Count + 1).ToString("#0") & " : 1.35G + 1.5Q" & If(.Chge.Sn > 0.01, " + 1.5ψ0sn.Sn", ""), CombE, rtf)
-                General.CombELU_StrZ.Add(CombE)
-            End If
-            If .Chge.Sn > 0.01 Then
-                CombE = New ClsCombinaison
-                CombE.Charge_Pondere = 1.35 * .Chge.Gtot + 1.5 * .Chge.Sn + 1.5 * .Chge.ψ0q * .Chge.Q
-                Ecriture_Combinaison_Poutre("Combinaison ELU " & (General.CombELU_StrZ.Count + 1).ToString("#0") & " : 1.35G + 1.5Sn" & If(.Chge.Q > 0.01, " + 1.5ψ0.Q", ""), CombE, rtf)
-                General.CombELU_StrZ.Add(CombE)
-            End If
-            If General.CombELU_StrZ.Count = 0 Then
-                CombE = New ClsCombinaison
-                CombE.Charge_Pondere = 1.35 * .Chge.Gtot
-                Ecriture_Combinaison_Poutre("Combinaison ELU 1 : 1.35G", CombE, rtf)
-                General.CombELU_StrZ.Add(CombE)
-            End If
-            rtf.NewLine()
+            Combinaisons_Poutre("---- Efforts à l'Etat Limite de Service Caractéristiques ----", "ELS", 1, 1, General.CombELS_CarZ, rtf)
+            Combinaisons_Poutre("---- Efforts à l'Etat Limite Ultime STR ----", "ELU", 1.35, 1.5, General.CombELU_StrZ, rtf)
 
             '---------------------------------------------------------------- Flèches
-            rtf.FontSize = 12
-            rtf.Underline = True
-            rtf.Bold = True
-            rtf.WriteString("2 - Calcul des flèches:")
-            rtf.FontSize = 10
-            rtf.Bold = False
-            rtf.Underline = False
-            rtf.NewLine()
+            Ecriture_Titre_Fleches(rtf)
             rtf.WriteString("Flèche maximale de la poutre : w = " & kF.ToString("0.00000") & ".q.L⁴/(E.Iy) - Poutre sur " & .Appui.ToString & " appuis" & If(.Appui = 4, " (ou plus)", "") & ".")
             rtf.NewLine()
             Dim w, w3, Limite_max, Limite_3 As Double
@@ -148,22 +93,8 @@ Partial Module EC3
                 rtf.WriteString("Combinaison ELS " & i.ToString("#0") & " : flèche totale wmax = " & w.ToString("#0.0") & " mm - flèche sous charges variables w3 = " & w3.ToString("#0.0") & " mm")
                 rtf.NewLine()
                 If .Fl > 0 Then
-                    If w > .L * 1000 / Limite_max Then
-                        rtf.WriteString("   wmax > L/" & Limite_max.ToString("#0") & " = " & (.L * 1000 / Limite_max).ToString("#0.0") & " mm - Flèche NON vérifiée")
-                        Aff.msg_Avertiss.Add("Flèche ELS " & i.ToString("#0") & " : wmax = " & w.ToString("#0.0") & " mm > L/" & Limite_max.ToString("#0") & " = " & (.L * 1000 / Limite_max).ToString("#0.0") & " mm")
-                    Else
-                        rtf.WriteString("   wmax ≤ L/" & Limite_max.ToString("#0") & " = " & (.L * 1000 / Limite_max).ToString("#0.0") & " mm - Flèche vérifiée")
-                    End If
-                    rtf.NewLine()
-                    If Limite_3 > 0 Then
-                        If w3 > .L * 1000 / Limite_3 Then
-                            rtf.WriteString("   w3 > L/" & Limite_3.ToString("#0") & " = " & (.L * 1000 / Limite_3).ToString("#0.0") & " mm - Flèche NON vérifiée")
-                            Aff.msg_Avertiss.Add("Flèche ELS " & i.ToString("#0") & " : w3 = " & w3.ToString("#0.0") & " mm > L/" & Limite_3.ToString("#0") & " = " & (.L * 1000 / Limite_3).ToString("#0.0") & " mm")
-                        Else
-                            rtf.WriteString("   w3 ≤ L/" & Limite_3.ToString("#0") & " = " & (.L * 1000 / Limite_3).ToString("#0.0") & " mm - Flèche vérifiée")
-                        End If
-                        rtf.NewLine()
-                    End If
+                    Verification_Fleche_Poutre("wmax", w, Limite_max, .L, i, rtf)
+                    If Limite_3 > 0 Then Verification_Fleche_Poutre("w3", w3, Limite_3, .L, i, rtf)
                 End If
             Next
             If .Fl = 0 Then
@@ -293,30 +224,56 @@ Partial Module EC3
             End Select
         End With
 
-        rtf.WriteStartGroup()
-        Nind = Nind + 1
-        rtf.FontSize = 12
+        Ecriture_Avertissements(Nind, rtf)
+    End Sub
+
+    ''' <summary>
+    ''' Combinaisons d'un état limite ajoutées à Liste, charges vers le bas positives : γG.G + γQ.Q
+    ''' (+ γQ.ψ0sn.Sn), γG.G + γQ.Sn (+ γQ.ψ0.Q), ou γG.G seule sans charge variable. ELS
+    ''' caractéristique : γG = γQ = 1 ; ELU STR : γG = 1.35 et γQ = 1.5 (écrits devant G, Q et Sn).
+    ''' </summary>
+    Private Sub Combinaisons_Poutre(Titre As String, Etat As String, γG As Double, γQ As Double, Liste As List(Of ClsCombinaison), ByRef rtf As RtfAnsiTextWriter)
+        Dim CombE As ClsCombinaison
+        Dim sG As String = If(γG = 1, "", γG.ToString(Globalization.CultureInfo.InvariantCulture))
+        Dim sQ As String = If(γQ = 1, "", γQ.ToString(Globalization.CultureInfo.InvariantCulture))
+        rtf.Italic = True
+        rtf.WriteString(Titre)
+        rtf.Italic = False
         rtf.NewLine()
-        rtf.Underline = True
-        rtf.Bold = True
-        rtf.WriteString(Nind.ToString("#0") & " - Avertissements")
-        rtf.Underline = False
-        rtf.Bold = False
-        rtf.FontSize = 9
+        With General.Ptre.Chge
+            If .Q > 0.01 Then
+                CombE = New ClsCombinaison
+                CombE.Charge_Pondere = γG * .Gtot + γQ * .Q + γQ * .ψ0sn * .Sn
+                Ecriture_Combinaison_Poutre("Combinaison " & Etat & " " & (Liste.Count + 1).ToString("#0") & " : " & sG & "G + " & sQ & "Q" & If(.Sn > 0.01, " + " & sQ & "ψ0sn.Sn", ""), CombE, rtf)
+                Liste.Add(CombE)
+            End If
+            If .Sn > 0.01 Then
+                CombE = New ClsCombinaison
+                CombE.Charge_Pondere = γG * .Gtot + γQ * .Sn + γQ * .ψ0q * .Q
+                Ecriture_Combinaison_Poutre("Combinaison " & Etat & " " & (Liste.Count + 1).ToString("#0") & " : " & sG & "G + " & sQ & "Sn" & If(.Q > 0.01, " + " & sQ & "ψ0.Q", ""), CombE, rtf)
+                Liste.Add(CombE)
+            End If
+            If Liste.Count = 0 Then
+                CombE = New ClsCombinaison
+                CombE.Charge_Pondere = γG * .Gtot
+                Ecriture_Combinaison_Poutre("Combinaison " & Etat & " 1 : " & sG & "G", CombE, rtf)
+                Liste.Add(CombE)
+            End If
+        End With
         rtf.NewLine()
-        rtf.NewLine()
-        If General.Aff.msg_Avertiss.Count = 0 Then
-            rtf.WriteString("Aucun avertissement.")
-            rtf.NewLine()
+    End Sub
+
+    ''' <summary>
+    ''' Flèche w (mm) de la combinaison ELS n°i comparée à L/Limite (L en m) ; Nom : wmax ou w3.
+    ''' </summary>
+    Private Sub Verification_Fleche_Poutre(Nom As String, w As Double, Limite As Double, L As Double, i As Integer, ByRef rtf As RtfAnsiTextWriter)
+        If w > L * 1000 / Limite Then
+            rtf.WriteString("   " & Nom & " > L/" & Limite.ToString("#0") & " = " & (L * 1000 / Limite).ToString("#0.0") & " mm - Flèche NON vérifiée")
+            Aff.msg_Avertiss.Add("Flèche ELS " & i.ToString("#0") & " : " & Nom & " = " & w.ToString("#0.0") & " mm > L/" & Limite.ToString("#0") & " = " & (L * 1000 / Limite).ToString("#0.0") & " mm")
         Else
-            With General.Aff
-                For i = 1 To .msg_Avertiss.Count
-                    rtf.WriteString(.msg_Avertiss.Item(i - 1).ToString)
-                    rtf.NewLine()
-                Next
-            End With
+            rtf.WriteString("   " & Nom & " ≤ L/" & Limite.ToString("#0") & " = " & (L * 1000 / Limite).ToString("#0.0") & " mm - Flèche vérifiée")
         End If
-        rtf.WriteEndGroup()
+        rtf.NewLine()
     End Sub
 
     Private Sub Ecriture_Combinaison_Poutre(Titre As String, CombE As ClsCombinaison, ByRef rtf As RtfAnsiTextWriter)
