@@ -126,21 +126,8 @@ Partial Public Class frmPanne
     End Sub
     Private Sub BtnSauvegarde_Click(sender As Object, e As EventArgs) Handles BtnSauvegarde.Click
         Try
-            Dim fich As New SaveFileDialog
+            Dim fich As SaveFileDialog = Boite_Sauvegarde()
             Dim Ok_To_Continue As Boolean = True
-            '----------------------------------------------------------
-            'Mise en forme du baratin
-            '-------------------------
-            fich.Title = "Enregistrer le projet sous ..."
-            ' Same directory choice as when opening: the configured data folder, or My Documents
-            ' when it is empty.
-            If Not (Aff.msgData = String.Empty) Then fich.InitialDirectory = Aff.msgData
-            If (Aff.msgData = String.Empty) Then fich.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-            fich.Filter = "Fichiers textes (*.txt)|*.txt|Tous les fichiers (*.*)|*.*"
-            fich.FilterIndex = 1
-            ' The process current directory is restored after the dialog closes. The report
-            ' fallback path in the calculation builds on the current directory.
-            fich.RestoreDirectory = True
             '-----
             If fich.ShowDialog(Me) = DialogResult.OK Then
                 ' Screen values are read before the file name is changed, so rejected inputs leave
@@ -269,32 +256,7 @@ Partial Public Class frmPanne
         End Select
     End Sub
     Private Sub BtnAide_Click(sender As Object, e As EventArgs) Handles BtnAide.Click
-        Dim AcrobatReader As String = String.Empty
-        Try
-            ' GetValue returns Nothing when the OpenWithList key is absent, and the default ""
-            ' when the key exists but has no value named C.
-            AcrobatReader = Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\.pdf\OpenWithList",
-                                                               "C", "")                                'Acrobat Reader
-            If AcrobatReader Is Nothing Then
-                MessageBox.Show("Impossible d'accèder au lecteur pdf par défaut!" & Environment.NewLine &
-                                "Affichage de la notice du logiciel annulé.",
-                                "Calculette Métal - Lecteur pdf par défaut", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Else
-                Dim AcrobatReaderPath As String = My.Application.Info.DirectoryPath
-                Dim MyAcrobatReader As New ProcessStartInfo(AcrobatReader) With
-                            {
-                                .WindowStyle = ProcessWindowStyle.Normal,
-                                 .Arguments = AcrobatReaderPath & "\Calculette_Metal_Notice.pdf"
-                            }
-                Process.Start(MyAcrobatReader.Arguments)
-            End If
-        Catch ex As Exception
-            Dim msg As String = String.Empty
-            msg = "Impossible d'afficher le manuel d'utilisation" & Environment.NewLine &
-                "Exception: " & Environment.NewLine & ex.Message & Environment.NewLine & ex.StackTrace
-            MessageBox.Show(msg, "Calculette Métal : appel à la notice", MessageBoxButtons.OK,
-                            MessageBoxIcon.Exclamation)
-        End Try
+        Call Affichage_Notice()
     End Sub
     Private Sub BtnQuitter_Click(sender As Object, e As EventArgs) Handles BtnQuitter.Click
         Me.Close()

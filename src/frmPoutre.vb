@@ -296,29 +296,15 @@ Public Class frmPoutre
     ''' <summary>
     ''' The help buttons write the page number (frmAide: 18 to 21 and 24) before the help form opens.
     ''' </summary>
-    Private Sub BtnHlpG_Click(sender As Object, e As EventArgs) Handles BtnHlpG.Click
+    Private Sub BtnHlp_Click(sender As Object, e As EventArgs) Handles BtnHlpG.Click, BtnHlpQ.Click, BtnHlpNeige.Click, BtnHlpFleche.Click, BtnHlpDevers.Click
         Dim fAide As New frmAide
-        Aff.FichierAide = 18
-        fAide.Show()
-    End Sub
-    Private Sub BtnHlpQ_Click(sender As Object, e As EventArgs) Handles BtnHlpQ.Click
-        Dim fAide As New frmAide
-        Aff.FichierAide = 19
-        fAide.Show()
-    End Sub
-    Private Sub BtnHlpNeige_Click(sender As Object, e As EventArgs) Handles BtnHlpNeige.Click
-        Dim fAide As New frmAide
-        Aff.FichierAide = 20
-        fAide.Show()
-    End Sub
-    Private Sub BtnHlpFleche_Click(sender As Object, e As EventArgs) Handles BtnHlpFleche.Click
-        Dim fAide As New frmAide
-        Aff.FichierAide = 21
-        fAide.Show()
-    End Sub
-    Private Sub BtnHlpDevers_Click(sender As Object, e As EventArgs) Handles BtnHlpDevers.Click
-        Dim fAide As New frmAide
-        Aff.FichierAide = 24
+        Select Case True
+            Case sender Is BtnHlpG : Aff.FichierAide = 18
+            Case sender Is BtnHlpQ : Aff.FichierAide = 19
+            Case sender Is BtnHlpNeige : Aff.FichierAide = 20
+            Case sender Is BtnHlpFleche : Aff.FichierAide = 21
+            Case Else : Aff.FichierAide = 24
+        End Select
         fAide.Show()
     End Sub
 
@@ -375,14 +361,8 @@ Public Class frmPoutre
 
     Private Sub BtnSauvegarde_Click(sender As Object, e As EventArgs) Handles BtnSauvegarde.Click
         Try
-            Dim fich As New SaveFileDialog
+            Dim fich As SaveFileDialog = Boite_Sauvegarde()
             Dim Ok_To_Continue As Boolean = True
-            fich.Title = "Enregistrer le projet sous ..."
-            If Not (Aff.msgData = String.Empty) Then fich.InitialDirectory = Aff.msgData
-            If (Aff.msgData = String.Empty) Then fich.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-            fich.Filter = "Fichiers textes (*.txt)|*.txt|Tous les fichiers (*.*)|*.*"
-            fich.FilterIndex = 1
-            fich.RestoreDirectory = True
             If fich.ShowDialog(Me) = DialogResult.OK Then
                 ' Screen values are read before the file name changes, so rejected inputs save nothing.
                 Lecture(Ok_To_Continue)
@@ -472,22 +452,7 @@ Public Class frmPoutre
     End Sub
 
     Private Sub BtnAide_Click(sender As Object, e As EventArgs) Handles BtnAide.Click
-        Dim AcrobatReader As String = String.Empty
-        Try
-            AcrobatReader = Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\.pdf\OpenWithList",
-                                                               "C", "")
-            If AcrobatReader Is Nothing Then
-                MessageBox.Show("Impossible d'accèder au lecteur pdf par défaut!" & Environment.NewLine &
-                                "Affichage de la notice du logiciel annulé.",
-                                "Calculette Métal - Lecteur pdf par défaut", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Else
-                Process.Start(My.Application.Info.DirectoryPath & "\Calculette_Metal_Notice.pdf")
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Impossible d'afficher le manuel d'utilisation" & Environment.NewLine &
-                "Exception: " & Environment.NewLine & ex.Message & Environment.NewLine & ex.StackTrace,
-                "Calculette Métal : appel à la notice", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        End Try
+        Call Affichage_Notice()
     End Sub
 
     Private Sub BtnQuitter_Click(sender As Object, e As EventArgs) Handles BtnQuitter.Click
