@@ -1224,6 +1224,9 @@ Partial Module EC3
                     rtf.NewLine()
 
                 Else
+                    ' En vérification (platine ou tiges données), le tronçon en T et l'aire de tige sont ceux de la platine et des tiges retenues.
+                    If Not dim_auto_Platine Then larg_T = beff : long_T = leff_T
+                    If Not dim_auto_tige Then A_tige = Ars
                     Calcul_Rigidite_Pied(MEd, NEd, m_Rd, e_1, zt, z_lev, Zc, larg_T, tp, m_ext, A_tige, d_tige, hcal, fck, long_T, ossature, Iyy, Lc, SAc, Fyc, Avertiss, Classe_Section, i_comb, rtf, Suite)
                     If Not Suite Then
                         Note_de_calcul = "Ndc_Pied_Encastre_" + General.Mise_en_Forme_date(Now) + ".rtf"

@@ -142,8 +142,10 @@ Public Class PiedEncastre
         Assert.True(f.rbtnIPHE.Checked And f.RbtnFondAuto.Checked And f.RbtnMortIdBeton.Checked And f.RbtnRigiditeAutreCas.Checked)
         Assert.False(f.BtnNotedeCalcul.Visible Or f.lblNcEd.Visible)
         Exemple(f)
+        f.ChkbAvertiss.Checked = False
         Clic(f.BtnCalcul)
         Assert.Empty(Messages)
+        Assert.Equal(4, Text.RegularExpressions.Regex.Matches(Note(), "Sjini  > Sjlim").Count)
         Dim valeurs() As Double = MRd()
         Assert.Equal(4, valeurs.Length)
         For i As Integer = 0 To 3
