@@ -417,7 +417,7 @@ Partial Module EC3
                     FRdu = fcd * Aeff * (Ac1 / Aeff) ^ 0.5 'resistance uniforme de la section
 
                     fj2 = beta_j * FRdu / Aeff
-                Loop Until (fj2 / fj < 1.01 And fj2 / fj > 0.99)
+                Loop Until Fin_Iteration_fjd(fj2, fj)
 
                 ' m² times MPa times 1000 gives kN, so 0.02 m² at 20 MPa is 400 kN. The converged
                 ' fj is used, not fj2.
@@ -1039,7 +1039,7 @@ Partial Module EC3
                 FRdu = fcd * Aeff * (Ac1 / Aeff) ^ 0.5 'resistance uniforme de la section
 
                 fj2 = beta_j * FRdu / Aeff
-            Loop Until (fj2 / fj < 1.01 And fj2 / fj > 0.99)
+            Loop Until Fin_Iteration_fjd(fj2, fj)
 
             Nc_Rd1 = Aeff * fj * 1000
             rtf.WriteString(" FcRd = " + Nc_Rd1.ToString("#,##0.00") + " KN.")
@@ -1058,7 +1058,7 @@ Partial Module EC3
             Dim r5 As Double = 0
             Classe_Section_ame = 0
             Dim Classe_Section_prof As Integer = 0
-            Classification_Profile(m_prof, t_prof, alpha, epsilon, beta_cl, n_cas, r1, r5, Classe_Section_semelle, Classe_Section_ame, Classe_Section_prof, limite_c1, limite_c1b, limite_c2, Fyc, Classe_Section1, Suite)
+            Classification_Profile(m_prof, t_prof, alpha, epsilon, beta_cl, n_cas, r1, r5, Classe_Section_semelle, Classe_Section_ame, Classe_Section_prof, limite_c1, limite_c1b, limite_c2, Fyc, Classe_Section1, Suite, hc * 1000, bc * 1000, twc * 1000, tfc * 1000)
             If Not Suite Then
                 Note_de_calcul = "Ndc_Pied_Encastre_" + General.Mise_en_Forme_date(Now) + ".rtf"
                 rtf.Generate()

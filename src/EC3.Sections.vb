@@ -131,7 +131,8 @@ Partial Module EC3
     '+---------------------------------------------------------------------------------------------------------------+
 
     ''' <summary>
-    ''' Classes d'un profilé laminé en I (Mod_prof 1 à 4) pour l'acier fy (MPa), ε = √(235/fy).
+    ''' Classes d'un profilé laminé en I (Mod_prof 1 à 4), ou d'un PRS en I (Mod_prof 10, dont
+    ''' h_PRS, b_PRS, tw_PRS et tf_PRS sont donnés en mm), pour l'acier fy (MPa), ε = √(235/fy).
     ''' Semelle (paroi en console comprimée, c = (b - tw - 2r)/2) : 9ε / 10ε / 14ε.
     ''' Ame (c = d = h - 2tf - 2r) : flexion 72ε / 83ε / 124ε, compression 33ε / 38ε / 42ε,
     ''' flexion composée 396ε/(13α-1), 456ε/(13α-1), 42ε/(0.67+0.33ψ).
@@ -147,12 +148,13 @@ Partial Module EC3
         ByRef N1_Ame As Double, ByRef N2_Ame As Double, ByRef N3_Ame As Double,
         ByRef Classe_Semelle As Integer, ByRef Classe_Flexion_y As Integer, ByRef Classe_Flexion_z As Integer,
         ByRef N_Classe_1 As Double, ByRef N_Classe_2 As Double, ByRef N_Classe_3 As Double,
-        ByVal fy As Integer, ByRef Classe_Ame_Compression As Integer, ByRef Verif As Boolean)
+        ByVal fy As Integer, ByRef Classe_Ame_Compression As Integer, ByRef Verif As Boolean,
+        Optional h_PRS As Double = 0, Optional b_PRS As Double = 0, Optional tw_PRS As Double = 0, Optional tf_PRS As Double = 0)
 
-        Dim h, b, tw, tf, r, A As Double
+        Dim h As Double = h_PRS, b As Double = b_PRS, tw As Double = tw_PRS, tf As Double = tf_PRS, r, A As Double
 
-        If Mod_prof < 1 Or Mod_prof > 4 Or fy <= 0 Then
-            MessageBox.Show("Classification prévue pour les profilés IPN, IPE, HEA et HEB seulement, avec fy > 0.",
+        If (Mod_prof < 1 Or Mod_prof > 4) And Not (Mod_prof = 10 And h_PRS > 0) Or fy <= 0 Then
+            MessageBox.Show("Classification prévue pour les profilés IPN, IPE, HEA, HEB et les PRS en I seulement, avec fy > 0.",
                             "EC3 : Module Classification_Profile", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Verif = False
             Exit Sub

@@ -264,7 +264,8 @@ Partial Module EC3
                 End If
                 ' Fixed-point iteration. The projection width m depends on the bearing strength,
                 ' and the bearing strength depends on the area that m defines. It stops when two
-                ' successive values differ by less than 1 %.
+                ' successive values differ by less than 1 %, or after the passes that
+                ' Fin_Iteration_fjd allows.
                 Do ' Début de la méthode itérative basée sur les résultats préconisés par l'EN 1993-1-8 §6.2.5
 
                     res1 = res ' valeur initiale
@@ -321,7 +322,7 @@ Partial Module EC3
                     ' 1.33·fcd.
                     Xpbc = fd * AireBc2 * (AireRes2 / AireBc2) ^ 0.5
                     res = beta_j * Xpbc / AireBc2
-                Loop Until res / res1 < 1.01 And res / res1 > 0.99
+                Loop Until Fin_Iteration_fjd(res, res1)
                 ' NcRd uses res1, the value from before the last update, not res. An area in m²
                 ' times a strength in MPa times 1000 gives kN: 0.05 m² × 20 MPa × 1000 = 1000 kN.
                 NcRd = AireBc2 * res1 * 1000 ' Effort résistant du béton de fondation
@@ -384,7 +385,7 @@ Partial Module EC3
                 End If
                 Xpbc = fd * AireBc2 * (AireRes2 / AireBc2) ^ 0.5
                 res = beta_j * Xpbc / AireBc2
-            Loop Until res / res1 < 1.01 And res / res1 > 0.99
+            Loop Until Fin_Iteration_fjd(res, res1)
             NcRd = AireBc2 * res1 * 1000 ' Effort résistant du béton de fondation
             If NcRd < NcEd Then
                 message = "Résistance du béton de fondation insuffisante: fck = " + fck.ToString() + " Mpa" + Environment.NewLine _

@@ -2,7 +2,7 @@
 ''' Ce que les fenêtres des pieds de poteau articulé (frmPiedArti) et encastré (frmPiedEnc)
 ''' partagent : les tables des tiges d'ancrage et le fichier de sauvegarde, une ligne d'en-tête
 ''' puis des lignes de nombres séparés par des espaces, que chaque fenêtre écrit et réaffiche à
-''' sa façon.
+''' sa façon ; et, pour leurs deux calculs, la fin des itérations sur la résistance d'appui.
 ''' </summary>
 Module Pied_Poteau
     ' Aires résistantes des tiges M12 à M30 (m²), leurs diamètres (mm) et classes de tiges, dans
@@ -15,6 +15,24 @@ Module Pied_Poteau
     Public Function Valeur_Zone(Zone As Control) As Double
         If Zone.Text = "" Then Return 0
         Return CDbl(Zone.Text)
+    End Function
+
+    ''' <summary>
+    ''' Fin des itérations sur la résistance d'appui fjd (EN 1993-1-8 §6.2.5) : deux valeurs
+    ''' successives à 1 % près, ou 50 passes quand elles oscillent sans converger ; fj garde alors
+    ''' la plus faible des deux dernières (côté sécurité).
+    ''' </summary>
+    Public Function Fin_Iteration_fjd(fj_Suivant As Double, ByRef fj As Double) As Boolean
+        Static Passes As Integer
+        Passes += 1
+        If fj_Suivant / fj < 1.01 And fj_Suivant / fj > 0.99 Then
+            Passes = 0
+        ElseIf Passes >= 50 Then
+            Passes = 0 : fj = Math.Min(fj_Suivant, fj)
+        Else
+            Return False
+        End If
+        Return True
     End Function
 
     ' Choix des fichiers textes du dossier des données

@@ -80,8 +80,10 @@ Partial Public Class frmPiedArti
                 Mod_Prof = CBMod.SelectedIndex + 1
                 If CBMod.SelectedIndex >= 0 And gestionderreurCB(CBDim, ErrorProvider1) Then
                     type_prof = CInt(CBDim.Text)
-                    Caracteristique_Geometrique(Mod_Prof, type_prof, h, b, tw, tf, r, A, Verif:=Verif)
-                    If Not Verif Then Message += "Profilé introuvable dans les tables" + Environment.NewLine
+                    If Verif Then
+                        Caracteristique_Geometrique(Mod_Prof, type_prof, h, b, tw, tf, r, A, Verif:=Verif)
+                        If Not Verif Then Message += "Profilé introuvable dans les tables" + Environment.NewLine
+                    End If
                 Else
                     Message += "Erreur sur la nomenclature du profilé" + Environment.NewLine : Verif = False
                 End If
@@ -146,6 +148,8 @@ Partial Public Class frmPiedArti
             Calcul_Pied_Poteau_Articule(fck, fcMort, NcEd, bp, hp, tp, awc, fyp, bc, hc, fyc, tf, tw, hw, hf, hcal, NtEd, Ars, Nbtige, E_Tige, Cl_Fub, Mod_Prof_beche, type_prof_beche, dn, fyb,
                                         VedMax, Ned3, Ved1, Ved2, Nels, teta, ChkbAvertiss.Checked, ChkbAutoPlatine.Checked, ChkbAutoTige.Checked, ChkbAutoBeche.Checked,
                                         NcRd, Hf1, Ft1Rd, Ft3Rd, Ftwc, lbeq, Vrd, VplRd, MplRd, MnEd, NsecEd, NtfRd, P_local_Ame, a_beche, A_sem, C_rig1, C_rig2, Note_de_calcul)
+            ' Un calcul arrêté en route (réponse Non, refus) rend la note sans la gorge des soudures, faite en dernier
+            If A_sem = 0 Then frmPiedArti_Load(Me, e) : Exit Sub
 
             ' Résultat (1) : compression, traction, ancrage
             LblPlatine.Text = "Dimensions de la platine: Hp = " + (hp * 1000).ToString("#0") + " mm, Bp = " + (bp * 1000).ToString("#0") + " mm, tp = " + (tp * 1000).ToString("#0") + " mm, S" + fyp.ToString

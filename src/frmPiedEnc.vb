@@ -73,6 +73,10 @@ Partial Public Class frmPiedEnc
         RbtnFondAuto.Checked = True
         RbtnMortIdBeton.Checked = True
         RbtnRigiditeAutreCas.Checked = True
+        Cacher_Resultats()
+    End Sub
+
+    Private Sub Cacher_Resultats()
         BtnNotedeCalcul.Visible = False
         For Each c As Control In Etiquettes_Resultats()
             c.Visible = False
@@ -189,6 +193,8 @@ Partial Public Class frmPiedEnc
             Calcul_Pied_Poteau_Encastre(fck, bc, hc, hwc, tfc, twc, fyc, SAc, Wel, Wpl, Iyy, Mod_Prof, type_prof, hcal, fcmort, Hf,
                                         hp, bp, tp, fyp, ChkbAutoPlatine.Checked, ChkbAvertiss.Checked, ChkbAutoTige.Checked, Ars, Cl_Fub, nbTige, extige, mtige, E_Tige, awc, chkbautobeche.Checked, ossature, Lc,
                                         fyb, dn, Mod_Prof_beche, type_prof_beche, MEd, NEd, VEd, NcRd, Hf1, lbeq, Vrd, VplRd, MnEd, MplRd, NsecEd, NtfRd, P_local_Ame, a_beche, a_sem, Note_de_calcul)
+            ' Un calcul arrêté en route (réponse Non, refus) rend la note sans la gorge des soudures, faite en dernier
+            If a_sem = 0 Then Cacher_Resultats() : Exit Sub
 
             ' Résultat (1) : la platine et les tiges dimensionnées par le logiciel ne reviennent que par la note
             If ChkbAutoPlatine.Checked Then
@@ -236,6 +242,8 @@ Partial Public Class frmPiedEnc
             For Each c As Control In Etiquettes_Resultats()
                 If Not TypeOf c Is PictureBox Then c.Visible = True
             Next
+            ' NcRd n'est calculé qu'en dimensionnement de la platine : pas de comparaison en vérification
+            Label82.Visible = ChkbAutoPlatine.Checked : lblNcEd.Visible = ChkbAutoPlatine.Checked
             BtnNotedeCalcul.Visible = True : BtnNotedeCalcul.Enabled = True
             TC1.SelectTab(TbResult1)
 

@@ -65,10 +65,11 @@ Public Class PiedArticule
         Dim m As frmMenu = Menu()
         Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
         Exemple(f)
-        f.Textfck.Text = ""
+        f.Textfck.Text = "" : f.TextNced.Text = ""
         Clic(f.BtnCalcul)
         Assert.Equal("le champ n'a pas été renseigné!!", f.ErrorProvider1.GetError(f.Textfck))
         Assert.Contains("Défaut de lecture : fck", Messages.Single())
+        Assert.DoesNotContain("Profilé introuvable", Messages.Single())
         Assert.Empty(Directory.GetFiles("Note_de_calcul"))
         Assert.False(f.btnNotedeCalcul.Visible)
     End Sub
@@ -153,6 +154,7 @@ Public Class PiedEncastre
         Next
         Assert.StartsWith("Profilé HEA 120 ", f.lblProfilBeche.Text)
         Assert.Equal("7", f.lblGpoteau.Text)
+        Assert.False(f.lblNcEd.Visible Or f.Label82.Visible)
         Assert.Same(f.TbResult1, f.TC1.SelectedTab)
         Note_Ouverte(f.BtnNotedeCalcul)
         m.Dispose()
@@ -204,6 +206,40 @@ Public Class PiedEncastre
         Assert.EndsWith("Voulez-vous continuer le calcul? (Oui/Non)", Messages.Single())
         Assert.Single(MRd())
         Assert.DoesNotContain("Combinaison 2", Note())
+        Assert.False(f.BtnNotedeCalcul.Visible Or f.lblProfilBeche.Visible)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Une_resistance_d_appui_qui_oscille_garde_la_plus_faible()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.Texttp.Text = "25"
+        Clic(f.BtnCalcul)
+        ' fjd passe sans fin de 29,0 à 31,8 MPa : l'itération s'arrête sur la plus faible
+        Assert.Contains(" FcRd = 1,200.86 KN.\par", Note())
+        Assert.Equal(4, MRd().Length)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Un_poteau_PRS_est_classe_et_donne_les_moments_du_lamine()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.RbtnPRS.Checked = True
+        f.Texth.Text = "300" : f.Textb.Text = "300" : f.Texttf.Text = "19" : f.Texttw.Text = "11"
+        Clic(f.BtnCalcul)
+        Assert.Empty(Messages)
+        Assert.Contains("Classement de la section transversale: 1", Note())
+        Dim valeurs() As Double = MRd()
+        For i As Integer = 0 To 3
+            Assert.Equal({242, 82, 240, 283}(i), valeurs(i), 0)
+        Next
+        Assert.True(f.BtnNotedeCalcul.Visible)
         m.Dispose()
     End Sub
 
