@@ -599,7 +599,7 @@ Partial Module EC3
                         .WriteString("Poutre sans jarret soudée sur platine d'about")
                         .NewLine()
                         'Calcul de la classe de l'âme et de la semelle de la poutre
-                        Call Classification_Profile(Mod_Prof, type_Prof, 0, 0, 0, 0, 0, 0, 0, ctf, 0, 0, 0, 0, fyP, cc_alu, Verif)
+                        Call Classification_Profile(Mod_Prof, type_Prof, 0, 0, 0, 0, 0, 0, cc_alu, ctf, 0, 0, 0, 0, fyP, 0, Verif)
                         ' ctf and cc_alu are read back after the call. The higher class number
                         ' governs.
                         c = System.Math.Max(ctf, cc_alu)

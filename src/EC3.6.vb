@@ -716,7 +716,7 @@ Partial Module EC3
                 End If
                 ' Deversement values 3 and 4 derive Ky from dy and the largest absolute head or
                 ' foot moment. A Deversement value outside 0 to 4 leaves Ky at 0.
-                Ky = 1 + (Math.PI ^ 2 * E * Iy * Math.Abs(dy) * 0.00001 / (Lcry ^ 2 * M_max) - 1) * (Ned / Ncry)
+                Ky = 1 + (Math.PI ^ 2 * E * Iy * Math.Abs(dy) * 0.0000001 / (Lcry ^ 2 * M_max) - 1) * (Ned / Ncry)
         End Select
 
         Select Case DiagMtZ
@@ -745,7 +745,7 @@ Partial Module EC3
                 Else
                     M_max = Math.Abs(MzEdb)
                 End If
-                Kz = 1 + (Math.PI ^ 2 * E * Iz * Math.Abs(dz) * 0.00001 / (Lcrz ^ 2 * M_max) - 1) * (Ned / Ncrz)
+                Kz = 1 + (Math.PI ^ 2 * E * Iz * Math.Abs(dz) * 0.0000001 / (Lcrz ^ 2 * M_max) - 1) * (Ned / Ncrz)
         End Select
 
         If λLT > faibLT Then

@@ -289,9 +289,9 @@ Z1:
                 If MyEdh = 0 Or MyEdb = 0 Then
                     Z = 0
                 Else
-                    ' Z is MyEdh/MyEdb as passed, not ordered by magnitude like ratio. Z = 1 gives
-                    ' kc = 1, Z = 0 gives 1/1.33 = 0.752, and Z = −1 gives 1/1.66 = 0.602.
-                    Z = MyEdh / MyEdb
+                    ' Z is ψ of EN 1993-1-1 Table 6.6, the smaller end moment over the larger, signed.
+                    ' Z = 1 gives kc = 1, Z = 0 gives 1/1.33 = 0.752, and Z = −1 gives 1/1.66 = 0.602.
+                    If Math.Abs(MyEdh) > Math.Abs(MyEdb) Then Z = MyEdb / MyEdh Else Z = MyEdh / MyEdb
                 End If
                 kc = 1 / (1.33 - 0.33 * Z)
             Case 2

@@ -642,42 +642,46 @@ Partial Public Class frmAssembPP
         Dim YD(1) As Double
         Dim strFichRtf, strFichDBreel As String
 
-        'Lecture des données écran
-        Lecture(Raide, Assemblage, Traversant, Cat_Cisaill, Cat_Tract, Mod_Prof, type_prof, thu, thd, Ar, fyC, lc, Mod_Prof_PG, type_prof_PG, fyPG, Mod_Prof_PD, type_prof_PD, fyPD, LbG, LbD, kb, LjarG, LjarD, αG, αD, hpG, bpG, tpG, epuG, epdG, fyPlG, abstG, abwG, abscG, Soudure_AutoG, hpD, bpD, tpD, epuD, epdD, fyPlD, abstD, abwD, abscD, Soudure_AutoD, fyS, Nb1, Nb2, Nc1, Nc2, Vb1, Vb2, Vc1, Vc2, Mb1, Mb2, Mc1, Mc2, Nb1S, Nb2S, Vb1S, Vb2S, classeG, DiamG, nbRG, e1G, e2G, YG, classeD, DiamD, nbRD, e1D, e2D, YD, Ks, µ, Verif)
-        If Verif = False Then Exit Sub
+        Try
+            'Lecture des données écran
+            Lecture(Raide, Assemblage, Traversant, Cat_Cisaill, Cat_Tract, Mod_Prof, type_prof, thu, thd, Ar, fyC, lc, Mod_Prof_PG, type_prof_PG, fyPG, Mod_Prof_PD, type_prof_PD, fyPD, LbG, LbD, kb, LjarG, LjarD, αG, αD, hpG, bpG, tpG, epuG, epdG, fyPlG, abstG, abwG, abscG, Soudure_AutoG, hpD, bpD, tpD, epuD, epdD, fyPlD, abstD, abwD, abscD, Soudure_AutoD, fyS, Nb1, Nb2, Nc1, Nc2, Vb1, Vb2, Vc1, Vc2, Mb1, Mb2, Mc1, Mc2, Nb1S, Nb2S, Vb1S, Vb2S, classeG, DiamG, nbRG, e1G, e2G, YG, classeD, DiamD, nbRD, e1D, e2D, YD, Ks, µ, Verif)
+            If Verif = False Then Exit Sub
 
-        ' La grille donne les pas entre rangées : n pas font n + 1 rangées de boulons, Y(1..n)
-        ' restant les pas (Lecture a dimensionné Y à n + 2 éléments).
-        nbRG = nbRG + 1
-        nbRD = nbRD + 1
+            ' La grille donne les pas entre rangées : n pas font n + 1 rangées de boulons, Y(1..n)
+            ' restant les pas (Lecture a dimensionné Y à n + 2 éléments).
+            nbRG = nbRG + 1
+            nbRD = nbRD + 1
 
-        'Note de calcul
-        Dim WriterRtf As New StringWriter
-        Dim ReportRtf As New To_Rtf.RtfAnsiTextWriter(WriterRtf, New Font(FontFamily.GenericSerif, 12, FontStyle.Regular))
-        Entete_Assemblage_Poteau_Poutre(ReportRtf)
-        ' Arguments nommés : l'ordre du calcul diffère de celui d'Affichage (lc avant fyC, kb après
-        ' LbD, catégories à la fin).
-        Assemblage_Poteau_Poutre_Precontraint(Assemblage:=Assemblage, Traversant:=Traversant, Raide:=Raide, Mod_Prof:=Mod_Prof, type_prof:=type_prof, thu:=thu, thd:=thd, Ar:=Ar, lc:=lc, fyC:=fyC,
-                                              Mod_Prof_PG:=Mod_Prof_PG, type_prof_PG:=type_prof_PG, lbg:=LbG, fyPG:=fyPG, Mod_Prof_PD:=Mod_Prof_PD, type_prof_PD:=type_prof_PD, lbd:=LbD, kb:=kb, fyPD:=fyPD,
-                                              LjarG:=LjarG, LjarD:=LjarD, αG:=αG, αD:=αD, hpG:=hpG, bpG:=bpG, tpG:=tpG, epuG:=epuG, epdG:=epdG, fyPlG:=fyPlG, abstG:=abstG, abwG:=abwG, abscG:=abscG, Soudure_AutoG:=Soudure_AutoG,
-                                              hpD:=hpD, bpD:=bpD, tpD:=tpD, epuD:=epuD, epdD:=epdD, fyPlD:=fyPlD, abstD:=abstD, abwD:=abwD, abscD:=abscD, Soudure_AutoD:=Soudure_AutoD, fyS:=fyS,
-                                              Nb1:=Nb1, Nb2:=Nb2, Nc1:=Nc1, Nc2:=Nc2, Vb1:=Vb1, Vb2:=Vb2, Vc1:=Vc1, Vc2:=Vc2, Mb1:=Mb1, Mb2:=Mb2, Mc1:=Mc1, Mc2:=Mc2, Nb1S:=Nb1S, Nb2S:=Nb2S, Vb1S:=Vb1S, Vb2S:=Vb2S,
-                                              classeG:=classeG, DiamG:=DiamG, nbRG:=nbRG, e1G:=e1G, e2G:=e2G, yG:=YG, classeD:=classeD, DiamD:=DiamD, nbRD:=nbRD, e1D:=e1D, e2D:=e2D, yD:=YD,
-                                              Ks:=Ks, µ:=µ, Cat_Cisaill:=Cat_Cisaill, Cat_Tract:=Cat_Tract, Verif:=Verif, rtf:=ReportRtf)
-        ' Le calcul s'arrête en chemin (semelle de poutre de classe 4 par exemple) : la note
-        ' partielle est tout de même écrite et ouverte.
-        If Verif = False Then
-            MessageBox.Show("Le calcul n'a pu être mené à bout!" & Environment.NewLine &
-                            "Voir détail dans la note de calcul.",
-                            "Calculette Métal - module Assemblage : note de calcul", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End If
+            'Note de calcul
+            Dim WriterRtf As New StringWriter
+            Dim ReportRtf As New To_Rtf.RtfAnsiTextWriter(WriterRtf, New Font(FontFamily.GenericSerif, 12, FontStyle.Regular))
+            Entete_Assemblage_Poteau_Poutre(ReportRtf)
+            ' Arguments nommés : l'ordre du calcul diffère de celui d'Affichage (lc avant fyC, kb après
+            ' LbD, catégories à la fin).
+            Assemblage_Poteau_Poutre_Precontraint(Assemblage:=Assemblage, Traversant:=Traversant, Raide:=Raide, Mod_Prof:=Mod_Prof, type_prof:=type_prof, thu:=thu, thd:=thd, Ar:=Ar, lc:=lc, fyC:=fyC,
+                                                  Mod_Prof_PG:=Mod_Prof_PG, type_prof_PG:=type_prof_PG, lbg:=LbG, fyPG:=fyPG, Mod_Prof_PD:=Mod_Prof_PD, type_prof_PD:=type_prof_PD, lbd:=LbD, kb:=kb, fyPD:=fyPD,
+                                                  LjarG:=LjarG, LjarD:=LjarD, αG:=αG, αD:=αD, hpG:=hpG, bpG:=bpG, tpG:=tpG, epuG:=epuG, epdG:=epdG, fyPlG:=fyPlG, abstG:=abstG, abwG:=abwG, abscG:=abscG, Soudure_AutoG:=Soudure_AutoG,
+                                                  hpD:=hpD, bpD:=bpD, tpD:=tpD, epuD:=epuD, epdD:=epdD, fyPlD:=fyPlD, abstD:=abstD, abwD:=abwD, abscD:=abscD, Soudure_AutoD:=Soudure_AutoD, fyS:=fyS,
+                                                  Nb1:=Nb1, Nb2:=Nb2, Nc1:=Nc1, Nc2:=Nc2, Vb1:=Vb1, Vb2:=Vb2, Vc1:=Vc1, Vc2:=Vc2, Mb1:=Mb1, Mb2:=Mb2, Mc1:=Mc1, Mc2:=Mc2, Nb1S:=Nb1S, Nb2S:=Nb2S, Vb1S:=Vb1S, Vb2S:=Vb2S,
+                                                  classeG:=classeG, DiamG:=DiamG, nbRG:=nbRG, e1G:=e1G, e2G:=e2G, yG:=YG, classeD:=classeD, DiamD:=DiamD, nbRD:=nbRD, e1D:=e1D, e2D:=e2D, yD:=YD,
+                                                  Ks:=Ks, µ:=µ, Cat_Cisaill:=Cat_Cisaill, Cat_Tract:=Cat_Tract, Verif:=Verif, rtf:=ReportRtf)
+            ' Le calcul s'arrête en chemin (semelle de poutre de classe 4 par exemple) : la note
+            ' partielle est tout de même écrite et ouverte.
+            If Verif = False Then
+                MessageBox.Show("Le calcul n'a pu être mené à bout!" & Environment.NewLine &
+                                "Voir détail dans la note de calcul.",
+                                "Calculette Métal - module Assemblage : note de calcul", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
 
-        ReportRtf.Generate()
-        strFichRtf = "Ndc_Assemblage_PP_" & Mise_en_Forme_date(CStr(Date.Now)) & ".rtf"
-        strFichDBreel = Aff.msgResult & "\" & strFichRtf
-        File.WriteAllText(strFichDBreel, WriterRtf.ToString())
-        Dim fEditeur As New Editeur.frmEdit
-        fEditeur.Affichage_frmEdit(strFichDBreel)
+            ReportRtf.Generate()
+            strFichRtf = "Ndc_Assemblage_PP_" & Mise_en_Forme_date(CStr(Date.Now)) & ".rtf"
+            strFichDBreel = Aff.msgResult & "\" & strFichRtf
+            File.WriteAllText(strFichDBreel, WriterRtf.ToString())
+            Dim fEditeur As New Editeur.frmEdit
+            fEditeur.Affichage_frmEdit(strFichDBreel)
+        Catch ex As Exception
+            Message_Calcul_Non_Execute(ex, "Calculette Métal :  Calcul assemblage poteau-poutre")
+        End Try
     End Sub
 
 
@@ -839,11 +843,13 @@ Partial Public Class frmAssembPP
 
     ''' <summary>
     ''' Lit une zone numérique positive par gestionderreur (marque EP1 ; une zone facultative vide
-    ''' devient "0") et la divise par Echelle (1000 pour les mm rendus en m).
+    ''' devient "0", une zone obligatoire doit dépasser 0) et la divise par Echelle (1000 pour les
+    ''' mm rendus en m).
     ''' </summary>
     Private Function Lecture_Zone(ByVal Zone As TextBox, ByVal Obligatoire As Boolean, ByVal Libelle As String, ByRef Message As String, ByRef Verif As Boolean, Optional ByVal Echelle As Double = 1) As Double
         If gestionderreur(EP1, Zone, True, False, Obligatoire) Then
-            Return CDbl(Zone.Text) / Echelle
+            If Not Obligatoire OrElse CDbl(Zone.Text) > 0 Then Return CDbl(Zone.Text) / Echelle
+            EP1.SetError(Zone, "la valeur doit être positive !!")
         End If
         Message = Message + "Défaut de lecture : " + Libelle + Environment.NewLine
         Verif = False

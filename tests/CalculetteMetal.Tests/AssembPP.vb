@@ -124,6 +124,31 @@ Public Class AssembPP
     End Sub
 
     <Fact>
+    Public Sub Une_largeur_de_platine_nulle_est_refusee()
+        Dim f As frmAssembPP = Fiche()
+        f.txtbpD.Text = "0"
+        Clic(f.BtnCalcul)
+        Assert.Equal("la valeur doit être positive !!", f.EP1.GetError(f.txtbpD))
+        Assert.Equal("Défaut de lecture : largeur de la platine droite", Messages.Single().Trim())
+        Assert.Empty(Directory.GetFiles(Path.Combine(Directory.GetCurrentDirectory(), "Note_de_calcul")))
+    End Sub
+
+    <Fact>
+    Public Sub Une_poutre_IPE_400_S355_sans_jarret_est_de_classe_1()
+        Dim f As frmAssembPP = Fiche()
+        f.CBMod.SelectedIndex = 2 : f.CBDim.SelectedItem = "300" : f.CBacierC.SelectedIndex = 2
+        f.CBDimPD.SelectedItem = "400" : f.CbAcierPD.SelectedIndex = 2
+        f.txtHpD.Text = "440" : f.cbacierPlD.SelectedIndex = 2
+        f.CbBoulonD.SelectedItem = "M 24" : f.txte1D.Text = "90" : f.txte2D.Text = "55"
+        f.txtNb1.Text = "0" : f.TxtVb1.Text = "12000" : f.txtMb1.Text = "15000"
+        Dim note As String = Calcul(f)
+        ' Semelle c/tf 4,8 <= 9ε et âme fléchie c/tw 38,5 <= 72ε : classe 1, McRd = Wpl.fy
+        Assert.Contains("Classe = 1 : classe de la poutre.", note)
+        Assert.Empty(Messages)
+        Assert.Contains("MjRd =", note)
+    End Sub
+
+    <Fact>
     Public Sub Traction_categorie_C_acier_S460_M14_et_portee_vide_suivent_les_regles()
         Dim f As frmAssembPP = Fiche()
         f.txtNb1.Text = "-20000"

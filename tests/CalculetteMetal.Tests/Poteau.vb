@@ -88,6 +88,35 @@ Public Class Poteau
     End Sub
 
     <Fact>
+    Public Sub La_fleche_dy_en_cm_donne_Cmy0_de_l_annexe_A()
+        Dim f As frmPoteau = Fenetre()
+        Exemple(f)
+        f.TextMyEdb.Text = "20"
+        f.RbtnMomentCharge.Checked = True
+        f.Textqy.Text = "5" : f.TextZg2y.Text = "0.1" : f.Textdy.Text = "1"
+        Clic(f.BtnCalcul)
+        ' Cmy,0 = 1 + (π².E.Iy.δ/(L².M) - 1).N/Ncr,y : E MPa, Iy cm4, δ cm, L m, M kN.m
+        Assert.Contains("Cmy0\cell \pard\intbl 1.099\cell", File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single()))
+        Assert.StartsWith("L'équation 6.61 est égal à 0.62 <1", f.lblResult661.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Kc_prend_le_plus_petit_moment_d_extremite_sur_le_plus_grand()
+        Dim f As frmPoteau = Fenetre()
+        Exemple(f)
+        f.CBMod.SelectedIndex = 1 : f.CBDim.Text = "300" : f.CBacier.SelectedIndex = 1
+        For Each c As TextBox In {f.TextLt, f.TextLcry, f.TextLcrz, f.TextLc}
+            c.Text = "5"
+        Next
+        f.TextNed.Text = "300" : f.TextMyEdh.Text = "40" : f.TextMyEdb.Text = "-20" : f.txtVdzH.Text = "15"
+        Clic(f.BtnCalcul)
+        ' ψ = -20/40 = -0,5 (tableau 6.6) : kc = 1/(1,33 + 0,33 x 0,5)
+        Dim note As String = File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single())
+        Assert.Contains("Kc\cell \pard\intbl 0.669\cell", note)
+        Assert.Contains("LTmod\cell \pard\intbl 0.892\cell", note)
+    End Sub
+
+    <Fact>
     Public Sub Une_longueur_nulle_est_refusee()
         Dim f As frmPoteau = Fenetre()
         Exemple(f)
