@@ -32,7 +32,8 @@ Partial Module EC3
     ''' <summary>
     ''' Moment maximal M (daN.m) et effort tranchant maximal V (daN) sous q (daN/ml), portée L (m) :
     ''' 2 appuis qL²/8 et qL/2 ; 3 appuis qL²/8 et 0.625qL à l'appui central ; 4 appuis ou plus
-    ''' 0.1qL² et 0.6qL au premier appui intermédiaire.
+    ''' 0.107qL² et 0.607qL au premier appui intermédiaire, enveloppe de la classe (0.100qL² pour
+    ''' 4 appuis, 0.1071qL² pour 5, 0.1053qL² pour 6, 0.1058qL² pour 7).
     ''' </summary>
     Sub Efforts_Travee(ByVal q As Double, ByVal L As Double, ByVal Nappui As Integer, ByRef M As Double, ByRef V As Double)
         Select Case Nappui
@@ -41,7 +42,7 @@ Partial Module EC3
             Case 3
                 M = q * L ^ 2 / 8 : V = 0.625 * q * L
             Case Else
-                M = 0.1 * q * L ^ 2 : V = 0.6 * q * L
+                M = 0.107 * q * L ^ 2 : V = 0.607 * q * L
         End Select
     End Sub
 

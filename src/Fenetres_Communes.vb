@@ -48,7 +48,7 @@ Module Fenetres_Communes
                 Dim MyAcrobatReader As New ProcessStartInfo(AcrobatReader) With
                             {
                                 .WindowStyle = ProcessWindowStyle.Normal,
-                                 .Arguments = AcrobatReaderPath & "\Calculette_Metal_Notice.pdf"
+                                 .Arguments = IO.Path.Combine(AcrobatReaderPath, "Calculette_Metal_Notice.pdf")
                             }
                 Process.Start(MyAcrobatReader.Arguments)
             End If

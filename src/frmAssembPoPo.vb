@@ -1,4 +1,3 @@
 Public Class frmAssembPoPo
     Inherits System.Windows.Forms.Form
-    ' Contenu : voir l'issue du module.
 End Class

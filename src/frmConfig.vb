@@ -1,6 +1,5 @@
 Public Class frmConfig
     Inherits System.Windows.Forms.Form
-    ' Contenu : voir l'issue du module.
 
     ''' <summary>
     ''' Edits what cfg_Calculette_Metal.ini holds (Ecriture_fichier_Cfg_ini / Lecture_fichier_Ini):

@@ -568,7 +568,7 @@ Partial Public Class frmEffPR
     Private Sub Effacer_Boites(parent As Control)
         For Each c As Control In parent.Controls
             If TypeOf c Is TextBox Then c.Text = ""
-            Effacer_Boites(c)
+            If Not TypeOf c Is NumericUpDown Then Effacer_Boites(c)
         Next
     End Sub
 

@@ -258,7 +258,7 @@ Public Class frmMenu
             Dim pathAide As String = My.Application.Info.DirectoryPath
             Dim psi As New System.Diagnostics.ProcessStartInfo(CheminLecteur)
             psi.WindowStyle = ProcessWindowStyle.Normal
-            psi.Arguments = pathAide & "\Calculette_Metal_Notice.pdf"
+            psi.Arguments = IO.Path.Combine(pathAide, "Calculette_Metal_Notice.pdf")
             ' Only the document path goes to Process.Start, so the file opens through the shell's
             ' .pdf association. The registry value only decides whether the attempt is made.
             Process.Start(psi.Arguments)

@@ -1,6 +1,5 @@
 Public Class frmSplash
     Inherits System.Windows.Forms.Form
-    ' Contenu : voir l'issue du module.
 
     ''' <summary>
     ''' The version is printed as the notes' headers print it (General_Entete_Ndc): major.minor,

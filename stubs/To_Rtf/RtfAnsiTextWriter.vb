@@ -24,8 +24,7 @@ Namespace To_Rtf
             Justify = 3
             ALIGN_GAUCHE = 0
             ALIGN_CENTRE = 1
-            ' The callers use ALIGN_DROIT where their sibling headers use Left; it is kept left-aligned.
-            ALIGN_DROIT = 0
+            ALIGN_DROIT = 2
             ALIGN_JUSTIFIE = 3
         End Enum
 

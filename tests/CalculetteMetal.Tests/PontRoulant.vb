@@ -62,6 +62,7 @@ Public Class PontRoulant
 
         Clic(f.BtnZero)
         Assert.Equal("", f.TxtQc1.Text)
+        Assert.Equal({"2", "2"}, {f.NudGalP.Text, f.Nudmw.Text})
         Assert.Equal("1.1", f.txtphi1.Text)
         Assert.False(f.Chkbx.Checked)
 

@@ -80,11 +80,12 @@ Public Class Poutre
         For Each valeur As String In {"0.125.q.L\'b2 \'e0 mi-trav\'e9e", "0.01302", "wmax = 8.1 mm", "L/400 = 15.0 mm", "L/500 = 12.0 mm", "pas d'interaction"}
             Assert.Contains(valeur, n)
         Next
-        ' 4 appuis et plus, aspect : 0,1qL², 0,6qL, wmax seule.
+        ' 4 appuis et plus, aspect : enveloppe 0,107qL² et 0,607qL de 4 à 7 appuis, wmax seule.
         f.CBappui.SelectedIndex = 2 : f.CBFleche.SelectedIndex = 4
         Clic(f.BtnCalcul)
         n = Note()
-        Assert.Contains("0.100.q.L", n) : Assert.Contains("0.600.q.L", n) : Assert.Contains("0.00690", n)
+        Assert.Contains("0.107.q.L", n) : Assert.Contains("0.607.q.L", n) : Assert.Contains("0.00690", n)
+        Assert.Contains("MEd = 4,669 daN.m", n)
         Assert.DoesNotContain("w3 {\u8804?}", n)
         ' Sans objet : aucune limite ; une section trop faible donne les avertissements.
         f.CBFleche.SelectedIndex = 0 : f.CBDim.SelectedItem = "160"
