@@ -123,7 +123,7 @@ Partial Module EC3
         Do
             i_comb = i_comb + 1
             '-------------------------------------------GEOMETRIE ET INERTIE DE LA SECTION ASSEMBLEE-------------------------------------------------------
-            sigma = (Math.Abs(MEd(i_comb))) / Wel - (Math.Abs(NEd(i_comb))) / SAc
+            sigma = (Math.Abs(MEd(i_comb))) / (Wel * 0.000001) - (Math.Abs(NEd(i_comb))) / SAc
 
             ' sigma compares bending stress with axial stress at the extreme fibre. Zero or less
             ' means the axial force governs, so the whole section carries the sign of NEd.
@@ -834,7 +834,7 @@ Partial Module EC3
 
             rtf.NewLine()
             '-------------------------------------------GEOMETRIE ET INERTIE DE LA SECTION ASSEMBLEE-------------------------------------------------------
-            sigma = (Math.Abs(MEd(i_comb))) / Wel - (Math.Abs(NEd(i_comb))) / SAc
+            sigma = (Math.Abs(MEd(i_comb))) / (Wel * 0.000001) - (Math.Abs(NEd(i_comb))) / SAc
 
             ' cas is set again only to choose the printed description; it is not used further in
             ' this loop.

@@ -147,6 +147,7 @@ Public Class PiedEncastre
         Clic(f.BtnCalcul)
         Assert.Empty(Messages)
         Assert.Equal(4, Text.RegularExpressions.Regex.Matches(Note(), "Sjini  > Sjlim").Count)
+        Assert.Equal(4, Text.RegularExpressions.Regex.Matches(Note(), "platine fl\\'e9chie").Count)
         Dim valeurs() As Double = MRd()
         Assert.Equal(4, valeurs.Length)
         For i As Integer = 0 To 3
@@ -204,8 +205,9 @@ Public Class PiedEncastre
         Reponse = DialogResult.No
         Clic(f.BtnCalcul)
         Assert.EndsWith("Voulez-vous continuer le calcul? (Oui/Non)", Messages.Single())
-        Assert.Single(MRd())
-        Assert.DoesNotContain("Combinaison 2", Note())
+        ' 800 kN.m soulèvent les tiges (Fted 2 547 kN) : la question vient avant les moments
+        Assert.Contains("Effort sollicitant = 2,547.0 KN.", Messages.Single())
+        Assert.Empty(MRd())
         Assert.False(f.BtnNotedeCalcul.Visible Or f.lblProfilBeche.Visible)
         m.Dispose()
     End Sub
