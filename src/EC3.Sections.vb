@@ -186,10 +186,7 @@ Partial Module EC3
 
     ''' <summary>Classe de l'âme sous NEd (kN, compression positive) et flexion, d'après les limites de Classification_Profile.</summary>
     Public Function Classe_Ame_NM(NEd As Double, N1_Ame As Double, N2_Ame As Double, N3_Ame As Double) As Integer
-        If NEd <= N1_Ame Then Return 1
-        If NEd <= N2_Ame Then Return 2
-        If NEd <= N3_Ame Then Return 3
-        Return 4
+        Return Classe_Paroi(NEd, N1_Ame, N2_Ame, N3_Ame)
     End Function
 
     Private Function Classe_Paroi(Elancement As Double, Lim1 As Double, Lim2 As Double, Lim3 As Double) As Integer

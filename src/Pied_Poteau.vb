@@ -17,6 +17,15 @@ Module Pied_Poteau
         Return CDbl(Zone.Text)
     End Function
 
+    ' Zones d'un choix automatique ou d'une autre option : vidées puis verrouillées quand Vider,
+    ' rendues saisissables sinon
+    Public Sub Verrouiller_Zones(Vider As Boolean, ParamArray Zones() As Control)
+        For Each Zone As Control In Zones
+            If Vider Then Zone.Text = ""
+            Zone.Enabled = Not Vider
+        Next
+    End Sub
+
     ''' <summary>
     ''' Fin des itérations sur la résistance d'appui fjd (EN 1993-1-8 §6.2.5) : deux valeurs
     ''' successives à 1 % près, ou 50 passes quand elles oscillent sans converger ; fj garde alors

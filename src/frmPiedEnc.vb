@@ -287,73 +287,37 @@ Partial Public Class frmPiedEnc
     ' Profilé normalisé ou PRS : seules les zones du choix fait restent actives
     Private Sub RbtnPRS_CheckedChanged(sender As Object, e As EventArgs) Handles RbtnPRS.CheckedChanged, rbtnIPHE.CheckedChanged
         If rbtnIPHE.Checked Then
-            CBMod.Enabled = True : CBDim.Enabled = True : CBacier.Enabled = True
-            Texth.Text = "" : Texth.Enabled = False
-            Textb.Text = "" : Textb.Enabled = False
-            Texttf.Text = "" : Texttf.Enabled = False
-            Texttw.Text = "" : Texttw.Enabled = False
-            TextAc.Text = "" : TextAc.Enabled = False
-            CbAcierPRS.Text = "" : CbAcierPRS.Enabled = False
+            Verrouiller_Zones(False, CBMod, CBDim, CBacier)
+            Verrouiller_Zones(True, Texth, Textb, Texttf, Texttw, TextAc, CbAcierPRS)
         ElseIf RbtnPRS.Checked Then
-            CBMod.Text = "" : CBMod.Enabled = False
-            CBDim.Text = "" : CBDim.Enabled = False
-            CBacier.Text = "" : CBacier.Enabled = False
-            Texth.Enabled = True : Textb.Enabled = True : Texttf.Enabled = True : Texttw.Enabled = True : TextAc.Enabled = True : CbAcierPRS.Enabled = True
+            Verrouiller_Zones(True, CBMod, CBDim, CBacier)
+            Verrouiller_Zones(False, Texth, Textb, Texttf, Texttw, TextAc, CbAcierPRS)
             Texth.Focus()
         End If
     End Sub
 
     Private Sub RbtnMortFc_CheckedChanged(sender As Object, e As EventArgs) Handles RbtnMortFc.CheckedChanged, RbtnMortIdBeton.CheckedChanged
-        If RbtnMortFc.Checked Then
-            Textfcmort.Enabled = True
-            Textfcmort.Focus()
-        Else
-            Textfcmort.Text = "" : Textfcmort.Enabled = False
-        End If
+        Verrouiller_Zones(Not RbtnMortFc.Checked, Textfcmort)
+        If RbtnMortFc.Checked Then Textfcmort.Focus()
     End Sub
 
     Private Sub RbtnFondAuto_CheckedChanged(sender As Object, e As EventArgs) Handles RbtnFondAuto.CheckedChanged, RbtnHf.CheckedChanged
-        If RbtnHf.Checked Then
-            Texthf.Enabled = True
-            Texthf.Focus()
-        Else
-            Texthf.Text = "" : Texthf.Enabled = False
-        End If
+        Verrouiller_Zones(Not RbtnHf.Checked, Texthf)
+        If RbtnHf.Checked Then Texthf.Focus()
     End Sub
 
     ' Tiges automatiques : nombre, modèle et classe vidés et verrouillés ; w, ex et m restent
     ' saisissables, le calcul en a besoin.
     Private Sub ChkbAutoTige_CheckedChanged(sender As Object, e As EventArgs) Handles ChkbAutoTige.CheckedChanged
-        If ChkbAutoTige.Checked = True Then
-            CbnbTige.Text = "" : CbnbTige.Enabled = False
-            CbNuance.Text = "" : CbNuance.Enabled = False
-            CbModelBoulon.Text = "" : CbModelBoulon.Enabled = False
-        Else
-            CbnbTige.Enabled = True : CbNuance.Enabled = True : CbModelBoulon.Enabled = True
-        End If
+        Verrouiller_Zones(ChkbAutoTige.Checked, CbnbTige, CbNuance, CbModelBoulon)
     End Sub
 
     Private Sub ChkbAutoPlatine_CheckedChanged(sender As Object, e As EventArgs) Handles ChkbAutoPlatine.CheckedChanged
-        If ChkbAutoPlatine.Checked = True Then
-            Texttp.Text = "" : Texttp.Enabled = False
-            Texthp.Text = "" : Texthp.Enabled = False
-            TextBp.Text = "" : TextBp.Enabled = False
-            CbfyPlatine.Text = "" : CbfyPlatine.Enabled = False
-            Textawc.Text = "" : Textawc.Enabled = False
-        Else
-            Texttp.Enabled = True : Texthp.Enabled = True : TextBp.Enabled = True : CbfyPlatine.Enabled = True : Textawc.Enabled = True
-        End If
+        Verrouiller_Zones(ChkbAutoPlatine.Checked, Texttp, Texthp, TextBp, CbfyPlatine, Textawc)
     End Sub
 
     Private Sub chkbautobeche_CheckedChanged(sender As Object, e As EventArgs) Handles chkbautobeche.CheckedChanged
-        If chkbautobeche.Checked = True Then
-            CbModBeche.Text = "" : CbModBeche.Enabled = False
-            CbTypeBeche.Text = "" : CbTypeBeche.Enabled = False
-            CbfyBeche.Text = "" : CbfyBeche.Enabled = False
-            Textdn.Text = "" : Textdn.Enabled = False
-        Else
-            CbModBeche.Enabled = True : CbTypeBeche.Enabled = True : CbfyBeche.Enabled = True : Textdn.Enabled = True
-        End If
+        Verrouiller_Zones(chkbautobeche.Checked, CbModBeche, CbTypeBeche, CbfyBeche, Textdn)
     End Sub
 
     ' Sélection de tout le texte à l'entrée dans une zone, la frappe remplace alors la valeur
