@@ -57,20 +57,19 @@ Public Class ClsAffaire
             If Not (IsString(value)) Then Throw New ArgumentException("La valeur du répertoire de données n'est pas une chaine de caractères.")
             If (IsNumeric(value)) Then Throw New ArgumentException("La valeur du répertoire de données de l'Affaire ne peut pas être une simple valeur numérique.")
             If (value = String.Empty) Then Throw New ArgumentException("La valeur du répertoire de données de l'Affaire ne peut pas être une chaine vide.")
-            ' When the folder is missing, the fallback goes through General.Aff, not this
-            ' object. Exit Property then leaves _msgData here unchanged, and the rejected
-            ' value is never stored.
+            ' When the folder is missing, this object falls back to the default folder.
+            ' Exit Property then skips the last assignment, and the rejected value is never
+            ' stored.
             If Not My.Computer.FileSystem.DirectoryExists(value) Then
                 ' Resetting i_data to 1 keeps the folder choice consistent with the default
                 ' path set on the next line.
-                General.Aff.i_data = 1
-                ' This assignment runs this setter again with the default path, so it goes
-                ' through the same checks.
-                General.Aff.msgData = System.IO.Directory.GetCurrentDirectory.ToString & "\Data"
+                _i_data = 1
+                ' The default path is stored directly, without running this setter again.
+                _msgData = System.IO.Directory.GetCurrentDirectory.ToString & "\Data"
                 MessageBox.Show("L'adresse du répertoire du fichier de données n'est pas accessible ou n'existe pas." &
                             Environment.NewLine &
                             "Provisoirement, le fichier de données sera sauvegardé dans le répertoire suivant :" & Environment.NewLine &
-                                General.Aff.msgData.ToString,
+                                _msgData.ToString,
                                 "Classe Affaire - Validation répertoire des données de calcul", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Property
             End If
@@ -86,14 +85,14 @@ Public Class ClsAffaire
             If Not (IsString(value)) Then Throw New ArgumentException("La valeur du répertoire de la note de calcul n'est pas une chaine de caractères.")
             If (IsNumeric(value)) Then Throw New ArgumentException("La valeur du répertoire de la note de calcul ne peut pas être une simple valeur numérique.")
             If (value = String.Empty) Then Throw New ArgumentException("La valeur du répertoire de la note de calcul ne peut pas être une chaine vide.")
-            ' Same fallback as msgData: General.Aff gets i_result = 1 and the default report
+            ' Same fallback as msgData: this object gets i_result = 1 and the default report
             ' folder. The value passed in is dropped.
             If Not My.Computer.FileSystem.DirectoryExists(value) Then
-                General.Aff.i_result = 1
-                General.Aff.msgResult = System.IO.Directory.GetCurrentDirectory.ToString & "\Note_de_calcul"
+                _i_result = 1
+                _msgResult = System.IO.Directory.GetCurrentDirectory.ToString & "\Note_de_calcul"
                 MessageBox.Show("L'adresse du répertoire du fichier de la note de calcul n'est pas accessible ou n'existe pas." &
                                 Environment.NewLine & "Provisoirement, le fichier de la note de calcul sera sauvegardé dans le répertoire suivant :" & Environment.NewLine &
-                                General.Aff.msgResult.ToString,
+                                _msgResult.ToString,
                                 "Classe Affaire - Validation répertoire de la note de calcul", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Property
             End If

@@ -65,6 +65,19 @@ Public Class Configuration
     End Sub
 
     <Fact>
+    Public Sub Un_dossier_de_donnees_absent_revient_au_dossier_Data_meme_supprime()
+        Dim d As String = Dossier()
+        Dim m As frmMenu = Menu()
+        Directory.Delete(Path.Combine(d, "Data"))
+        Dim f As frmConfig = Ouvrir(Of frmConfig)(m.BtnConfig)
+        f.RbtnDataAutre.Checked = True : f.TxtData.Text = Path.Combine(d, "absent")
+        Clic(f.BtnOK)
+        Assert.StartsWith("L'adresse du répertoire du fichier de données n'est pas accessible", Messages.Single())
+        Assert.Equal({d & "\Data", "1"}, {Aff.msgData, Aff.i_data.ToString()})
+        m.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub A_propos_montre_la_version_et_se_ferme_sur_un_clic_ou_Echap()
         Dossier()
         Dim m As frmMenu = Menu()
