@@ -109,8 +109,8 @@ Public Class ClsPanne
         Set(value As Double)
             If IsNumeric(value) = False Then Throw New ArgumentException("La valeur de la pente n'est pas numérique.")
             If value < 0 Then Throw New ArgumentException("La Pente doit être positive ou nulle.")
-            ' Compared against Math.PI / 2, so the slope is held in radians. 0 (flat) is accepted.
-            If value > Math.PI / 2 Then Throw New ArgumentException("La Pente ne peut pas être supérieure à 45°.")
+            ' Compared against Math.PI / 4, so the slope is held in radians. 0 (flat) is accepted.
+            If value > Math.PI / 4 Then Throw New ArgumentException("La Pente ne peut pas être supérieure à 45°.")
             _pente = value
 
         End Set
