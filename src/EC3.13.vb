@@ -264,7 +264,7 @@ Partial Module EC3
         rtf.NewLine()
         rtf.WriteString("τ2 = " & tau2.ToString("#0.0") & " MPa - contrainte tangente (dans le plan de la gorge) parallèle à l'axe de la soudure")
         rtf.NewLine()
-        rtf.WriteString("(σ ^ 2 + 3 * (τ1 ^ 2 + τ2 ^ 2)) ^ 0.5 = " & Fvs.ToString("#0.0") & " MPa < fu /(βw. γm2) = " & (fup / (Beta_w * γm2)).ToString("#0.0") & " MPa - Inéquation vérifié")
+        rtf.WriteString("(σ ^ 2 + 3 * (τ1 ^ 2 + τ2 ^ 2)) ^ 0.5 = " & Fvs.ToString("#0.0") & If(Fvs <= fup / (Beta_w * γm2), " MPa < ", " MPa > ") & "fu /(βw. γm2) = " & (fup / (Beta_w * γm2)).ToString("#0.0") & If(Fvs <= fup / (Beta_w * γm2), " MPa - Inéquation vérifié", " MPa - Inéquation non vérifiée"))
         rtf.NewLine()
         rtf.NewLine()
 
@@ -284,7 +284,7 @@ Partial Module EC3
         rtf.NewLine()
         rtf.WriteString("τ2 = " & tau2.ToString("#0.0") & " MPa - contrainte tangente (dans le plan de la gorge) parallèle à l'axe de la soudure")
         rtf.NewLine()
-        rtf.WriteString("(σ ^ 2 + 3 * (τ1 ^ 2 + τ2 ^ 2)) ^ 0.5 = " & Fvs.ToString("#0.0") & " MPa < fu /(βw. γm2) = " & (fup / (Beta_w * γm2)).ToString("#0.0") & " MPa - Inéquation vérifié")
+        rtf.WriteString("(σ ^ 2 + 3 * (τ1 ^ 2 + τ2 ^ 2)) ^ 0.5 = " & Fvs.ToString("#0.0") & If(Fvs <= fup / (Beta_w * γm2), " MPa < ", " MPa > ") & "fu /(βw. γm2) = " & (fup / (Beta_w * γm2)).ToString("#0.0") & If(Fvs <= fup / (Beta_w * γm2), " MPa - Inéquation vérifié", " MPa - Inéquation non vérifiée"))
 
         rtf.NewLine()
         rtf.NewLine()
@@ -292,7 +292,7 @@ Partial Module EC3
         rtf.WriteString("Sur l'ensemble des soudures:")
         rtf.NewLine()
         rtf.Underline = False
-        rtf.WriteString("σ Max = " & σc.ToString("#0.0") & " < 0.9 * fu / γm2 = " & (0.9 * fup / γm2).ToString("#0.0") & " MPa - Inéquation vérifié")
+        rtf.WriteString("σ Max = " & σc.ToString("#0.0") & If(σc <= 0.9 * fup / γm2, " < ", " > ") & "0.9 * fu / γm2 = " & (0.9 * fup / γm2).ToString("#0.0") & If(σc <= 0.9 * fup / γm2, " MPa - Inéquation vérifié", " MPa - Inéquation non vérifiée"))
         rtf.NewLine()
 
     End Sub
@@ -636,10 +636,15 @@ Partial Module EC3
                                         LeffncC2 = 2 * m + 0.625 * ec + e1C
                                         leffncC(i) = Math.Min(LeffncC1, LeffncC2)
                                     Case nbrange
-                                        leffcpC(i) = 2 * Math.PI * m
-                                        m2 = hr - thd / 2 - 0.8 * Ar * Math.Sqrt(2)
-                                        α = Alpha(ec, m, m2)
-                                        leffncC(i) = α * m
+                                        If thd < 0.0000001 Then
+                                            leffcpC(i) = 2 * Math.PI * m
+                                            leffncC(i) = 4 * m + 1.25 * ec
+                                        Else
+                                            leffcpC(i) = 2 * Math.PI * m
+                                            m2 = hr - thd / 2 - 0.8 * Ar * Math.Sqrt(2)
+                                            α = Alpha(ec, m, m2)
+                                            leffncC(i) = α * m
+                                        End If
                                     Case Else
                                         leffcpC(i) = 2 * Math.PI * m
                                         leffncC(i) = 4 * m + 1.25 * ec
