@@ -93,8 +93,8 @@ Partial Module EC3
                             If i = 1 Then
                                 ' The first row is also limited by the column flange edge.
                                 ' Example: m = 0.04, p = 0.1, e1C = 0.03 give πm + p = 0.2257
-                                ' and πm + 2·e1C = 0.1857, so 0.1857 is kept.
-                                leffcpCg(i) = Min(PI * m + P(i), PI * m + 2 * e1C)
+                                ' and 2·e1C + p = 0.16, so 0.16 is kept.
+                                leffcpCg(i) = Min(PI * m + P(i), 2 * e1C + P(i))
                                 leffncCg(i) = Min(2 * m + 0.625 * ec + P(i) / 2, e1C + P(i) / 2)
                             Else
                                 leffcpCg(i) = 2 * P(i)
@@ -686,7 +686,7 @@ Partial Module EC3
                         Call Inertie(Wplj, hb, bb, twb, tfb, rb, ljar)
                         .WriteString("Wpl= " & (Wplj * 1000 ^ 2).ToString("#,##0.00") & " cm3 - Module plastique de la section.")
                         .NewLine()
-                        Welj = (bb * (hb + ljar) ^ 2) / 6 - ((bb - twb) * (hb + ljar - 2 * tfb) ^ 2) / 6
+                        Welj = (bb * (hb + ljar) ^ 2) / 6 - ((bb - twb) * (hb + ljar - 2 * tfb) ^ 3) / (6 * (hb + ljar))
                         .WriteString("Wel= " & (Welj * 1000 ^ 2).ToString("#,##0.00") & " cm3 - Module élastique de la section.")
                         .NewLine()
                         'calcul du moment résistant plastique
@@ -717,8 +717,8 @@ Partial Module EC3
                             .WriteString("Vb = " & Vb.ToString("#,##0.0") & " daN > 50% VplRd  - McRd doit être diminué pour tenir compte des effets du cisaillement.")
                             .NewLine()
                             Sig = (2 * Vb / VplRd - 1) ^ 2
-                            AvRd = hi * twb
-                            MyRd = ((Wplb / 1000 ^ 2) - Sig * AvRd ^ 2 / (4 * twb)) * fyP * 100000 / γm0
+                            AvRd = (hi + ljar) * twb
+                            MyRd = (Wplj - Sig * AvRd ^ 2 / (4 * twb)) * fyP * 100000 / γm0
                             .WriteString("MyRd = " & MyRd.ToString("#,##0.0") & " daN.m - Moment résistant plastique modifié de la section.")
                             .NewLine()
                             If McRd > MyRd Then
@@ -768,7 +768,7 @@ Partial Module EC3
                     Wplj = twb * (hb + ljar) ^ 2 / 4 + (bb - twb) * (hb + ljar - tfb) * tfb
                     .WriteString("Wpl= " & (Wplj * 1000 ^ 2).ToString("#,##0.00") & " cm3 - Module plastique de la section.")
                     .NewLine()
-                    Welj = (bb * (hb + ljar) ^ 2) / 6 - ((bb - twb) * (hb + ljar - 2 * tfb) ^ 2) / 6
+                    Welj = (bb * (hb + ljar) ^ 2) / 6 - ((bb - twb) * (hb + ljar - 2 * tfb) ^ 3) / (6 * (hb + ljar))
                     .WriteString("Wel= " & (Welj * 1000 ^ 2).ToString("#,##0.00") & " cm3 - Module élastique de la section.")
                     .NewLine()
                     'calcul du moment résistant plastique
