@@ -174,7 +174,8 @@ Qrmin(,) As Double, Qrmin_Acc(,) As Double,
         rtf.WriteString("HT: effort Horizontal Transversal perpendiculaire au rail de roulement.")
         rtf.NewLine()
         rtf.WriteString("Les efforts transversaux peuvent s'appliquer alternativement sur le rail 1 ou 2 suivant le sens de parcours du pont roulant.")
-        ' There is no NewLine before this string, so both sentences run on in one line.
+        rtf.NewLine()
+        ' A NewLine comes before this string, so each sentence starts on its own line.
         rtf.WriteString("Pour le dimensionnement du chemin de roulement, il faudra donc appliquer la valeur numérique la plus forte.")
         rtf.NewLine()
         rtf.WriteEndGroup()
