@@ -241,7 +241,7 @@ Partial Module EC3
         rtf.BeginRow(70, 70, 70, 70, 70)
         rtf.DeclareCell(7500, -16777216, To_Rtf.RtfAnsiTextWriter.VerticalAlign.Top, 10, 10, 10, 10)
         rtf.BeginCell(True)
-        rtf.WriteString("Au point de flexion maximum: x = " & (xfl).ToString("#.0.000") & " m.")
+        rtf.WriteString("Au point de flexion maximum: x = " & (xfl).ToString("#0.000") & " m.")
         rtf.EndCell()
         rtf.EndRow()
         rtf.Bold = False
@@ -457,6 +457,8 @@ Partial Module EC3
                 rtf.BeginCell(True)
                 rtf.WriteString("Point n°" & b)
                 rtf.EndCell()
+
+                σzEd = 0
 
                 ' On support σxEd is σL(a) alone, with no σfl or σ_Semel term, and the stresses
                 ' come from index 2 of σ0zEd, τ_Semel and τ0xzEd.
