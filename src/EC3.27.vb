@@ -66,7 +66,7 @@ Partial Module EC3
         b2 = hw / 5 * tw + d * tf + Peff
 
         'moment d'inertie d'une cornière du double L
-        I1 = th * h1 ^ 3 / 3 + th * h1 * (d / 2) ^ 2 + (h1 - th) * (th) ^ 3 + (h1 - th) * (th) * (d / 2 + h1 - th) ^ 2
+        I1 = th * h1 ^ 3 / 3 + th * h1 * (d / 2) ^ 2 + (h1 - th) * (th) ^ 3 / 12 + (h1 - th) * (th) * (d / 2 + h1 - th / 2) ^ 2
 
         'moment d'inertie de la partie comprimée
         Izz = tf * d ^ 3 / 12 + hw / 5 * tw ^ 3 / 12 + 2 * I1
