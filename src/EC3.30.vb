@@ -354,12 +354,15 @@ Partial Module EC3
                         σzEd = σ0zEd(2, 2, j) + σTEd(j)  'en amont et en aval la distribution des contraintes peut être diagonale a cause de la rotation des axes.
                         τEd_Pt = τed(i, 2, j)
                     Case 5 'en amont, le cisaillement est différent en semelles sup ou inf à cause de la rotation des axes.
+                        σzEd = 0
                         σxEd = σL(j)
                         τEd_Pt = τed(i, 2, j) + τ0xzEd(2, j)
                     Case 6 'idem
+                        σzEd = 0
                         σxEd = σL(j)
                         τEd_Pt = τed(i, 2, j) + τ0xzEd(2, j)
                     Case 7 'idem
+                        σzEd = 0
                         σxEd = σL(j)
                         τEd_Pt = τed(i, 2, j) + τ0xzEd(2, j)
                     Case 8
