@@ -136,8 +136,8 @@ Partial Module EC3
                             rtf.WriteString(σc(0).ToString)
                             rtf.EndCell()
                             ' The ratio is ɣFf·Δσ divided by Δσc/ɣmf. For example, with ɣFf = 1.0
-                            ' and ɣmf = 1.15, a range of 100 gives 100 / 160 / 1.15 = 0.543.
-                            ratio1 = Aff.ɣFf * ΔσxE2(f, pt, l) / σc(0) / Aff.ɣmf
+                            ' and ɣmf = 1.15, a range of 100 gives 100 × 1.15 / 160 = 0.719.
+                            ratio1 = Aff.ɣFf * ΔσxE2(f, pt, l) * Aff.ɣmf / σc(0)
                             rtf.DeclareCell(1100, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                             ' A ratio of exactly 1 still counts as OK. Any single point over 1
                             ' fails the whole check.
@@ -150,7 +150,7 @@ Partial Module EC3
                             rtf.DeclareCell(600, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                             rtf.WriteString(σc(0).ToString)
                             rtf.EndCell()
-                            ratio1 = Aff.ɣFf * ΔσzE2(f, pt, l) / σc(0) / Aff.ɣmf
+                            ratio1 = Aff.ɣFf * ΔσzE2(f, pt, l) * Aff.ɣmf / σc(0)
                             rtf.DeclareCell(1100, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                             If ratio1 > 1 Then rtf.WriteString(ratio1.ToString("#0.000") & " - Pb") : Result(10) = False Else rtf.WriteString(ratio1.ToString("#0.000") & " - OK")
                             rtf.EndCell()
@@ -170,7 +170,7 @@ Partial Module EC3
                                 rtf.DeclareCell(600, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                                 rtf.WriteString(Δσc(pt).ToString)
                                 rtf.EndCell()
-                                ratio1 = Aff.ɣFf * ΔσxE2(f, pt, l) / Δσc(pt) / Aff.ɣmf
+                                ratio1 = Aff.ɣFf * ΔσxE2(f, pt, l) * Aff.ɣmf / Δσc(pt)
                                 rtf.DeclareCell(1100, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                                 If ratio1 > 1 Then rtf.WriteString(ratio1.ToString("#0.000") & " - Pb") : Result(10) = False Else rtf.WriteString(ratio1.ToString("#0.000") & " - OK")
                                 rtf.EndCell()
@@ -181,7 +181,7 @@ Partial Module EC3
                                 rtf.DeclareCell(600, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                                 rtf.WriteString(Δσc(pt).ToString)
                                 rtf.EndCell()
-                                ratio1 = Aff.ɣFf * ΔσzE2(f, pt, l) / Δσc(pt) / Aff.ɣmf
+                                ratio1 = Aff.ɣFf * ΔσzE2(f, pt, l) * Aff.ɣmf / Δσc(pt)
                                 rtf.DeclareCell(1100, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                                 If ratio1 > 1 Then rtf.WriteString(ratio1.ToString("#0.000") & " - Pb") : Result(10) = False Else rtf.WriteString(ratio1.ToString("#0.000") & " - OK")
                                 rtf.EndCell()
@@ -230,7 +230,7 @@ Partial Module EC3
                             rtf.DeclareCell(800, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                             rtf.WriteString(τc(0).ToString)
                             rtf.EndCell()
-                            ratio2 = Aff.ɣFf * ΔτE2(f, pt, l) / τc(0) / Aff.ɣmf
+                            ratio2 = Aff.ɣFf * ΔτE2(f, pt, l) * Aff.ɣmf / τc(0)
                             rtf.DeclareCell(1200, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                             If ratio2 > 1 Then rtf.WriteString(ratio2.ToString("#0.000") & " - Pb") : Result(10) = False Else rtf.WriteString(ratio2.ToString("#0.000") & " - OK")
                             rtf.EndCell()
@@ -248,7 +248,7 @@ Partial Module EC3
                                 rtf.DeclareCell(800, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                                 rtf.WriteString(Δτc(pt).ToString)
                                 rtf.EndCell()
-                                ratio2 = Aff.ɣFf * ΔτE2(f, pt, l) / Δτc(pt) / Aff.ɣmf
+                                ratio2 = Aff.ɣFf * ΔτE2(f, pt, l) * Aff.ɣmf / Δτc(pt)
                                 rtf.DeclareCell(1200, -16777216, RtfAnsiTextWriter.VerticalAlign.None, 10, 10, 10, 10) : rtf.BeginCell(True)
                                 If ratio2 > 1 Then rtf.WriteString(ratio2.ToString("#0.000") & " - Pb") : Result(10) = False Else rtf.WriteString(ratio2.ToString("#0.000") & " - OK")
                                 rtf.EndCell()
@@ -340,7 +340,7 @@ Partial Module EC3
 
         ' S0 must stay below Sr, or d2 divides by zero or changes sign.
         S2 = Sr - S0
-        d2 = (Sr * ya + S0 * d0r) / S2  'position de l'axe neutre par rapport à l'axe neutre initial du rail
+        d2 = (Sr * ya - S0 * d0r) / S2  'position de l'axe neutre par rapport à l'axe neutre initial du rail
         Ir = Iy0 - S2 * Pow(d2, 2) 'inertie corrigée de la chaine à semelle roulante par rapport au nouvel axe neutre
 
     End Sub
@@ -354,7 +354,7 @@ Partial Module EC3
         Dim Ix1f As Double = If_eff + S_sem * Pow(d_sem, 2) + Ir + Sr * Pow(dr, 2)
         Dim sxf As Double = S_sem + Sr
         Dim dxf As Double = (S_sem * d_sem + Sr * dr) / sxf
-        Irf = Ix1f - S_sem * Pow(d_sem - dxf, 2) - Sr * Pow(dr - dxf, 2)
+        Irf = Ix1f - sxf * Pow(dxf, 2)
 
     End Sub
 
