@@ -132,7 +132,7 @@ Partial Module EC3
 
         ' Class 1 and 2 use the full C and k factor formulas. Class 3 and 4 keep only the μ and
         ' λTFF terms, so w, bLT to eLT and the C factors stay 0 in the report.
-        Select Case Pan.Prof.Classe_Flexzz
+        Select Case Pan.Prof.Classe_Flexyy
             Case 1, 2
 
                 wy = Pan.Prof.Wply / Pan.Prof.Wely
@@ -176,9 +176,9 @@ Partial Module EC3
 
         End Select
 
-        ' χLT reduces only the major-axis term. The minor-axis term is divided by γm1 alone.
-        vérif_instab1 = kyy * MyEd / (χLT * My_Rd / Steel.ɣm1) + kyz * MzEd / Mz_Rd / Steel.ɣm1
-        vérif_instab2 = kzy * MyEd / (χLT * My_Rd / Steel.ɣm1) + kzz * MzEd / Mz_Rd / Steel.ɣm1
+        ' χLT reduces only the major-axis term. The minor-axis resistance is divided by γm1 alone.
+        vérif_instab1 = kyy * MyEd / (χLT * My_Rd / Steel.ɣm1) + kyz * MzEd / (Mz_Rd / Steel.ɣm1)
+        vérif_instab2 = kzy * MyEd / (χLT * My_Rd / Steel.ɣm1) + kzz * MzEd / (Mz_Rd / Steel.ɣm1)
 
         Call Ecriture_tableau_final_Panne(wy, wz, λ0, λredz, λ0_lim, μ_y, LLT, μ_z, KKL, λTFF, k_y, bLT, cLT, dLT, eLT, Cyy, Cyz, Czy, Czz, kyy, kyz, kzy, kzz, vérif_instab1, vérif_instab2, rtf)
 

@@ -66,6 +66,18 @@ Public Class Panne
     End Sub
 
     <Fact>
+    Public Sub Le_gamma_M1_divise_les_deux_resistances_des_equations_6_61_et_6_62()
+        ' Avec γM1 = 1.1 les deux termes croissent de 10 % : 0.368 et 0.200 deviennent 0.405 et 0.220.
+        Dim f As frmPanne = Fenetre()
+        Exemple(f)
+        Steel.ɣm1 = 1.1
+        Clic(f.BtnCalcul)
+        Dim n As String = Note()
+        Assert.Contains("MzRk\cell \pard\intbl 0.405\cell", n)
+        Assert.Contains("MzRk\cell \pard\intbl 0.220\cell", n)
+    End Sub
+
+    <Fact>
     Public Sub Un_champ_obligatoire_vide_est_marque_sans_note()
         Dim f As frmPanne = Fenetre()
         Exemple(f)
