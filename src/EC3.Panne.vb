@@ -290,7 +290,7 @@ Partial Module EC3
                 φLT = 0.5 * (1 + f * (λLT - λLT0) + λLT ^ 2)
                 χLT = Min(1, Min(1 / λLT ^ 2, 1 / (φLT + Sqrt(φLT ^ 2 - λLT ^ 2))))
                 ƒ = Min(1, 1 - 0.5 * (1 - Kc) * (1 - 2 * (λLT - 0.8) ^ 2))
-                χLT = Min(χLT / ƒ, 1 / λLT ^ 2)
+                χLT = Min(1, Min(χLT / ƒ, 1 / λLT ^ 2))
             End If
             λ0 = Sqrt(Wy * 0.001 * .Prof.fy / Mcr0)
             ' λz = (Lc/iz)/(93.9ε), iz en cm

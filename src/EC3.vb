@@ -169,6 +169,10 @@ Partial Module EC3
                 XLTmod = 1 / (λLT ^ 2)
             End If
 
+            If XLTmod > 1 Then
+                XLTmod = 1
+            End If
+
             ' Example: 0.625 × 500 × 235 / 1000 = 73.4 before the division by ɣm1. The /1000
             ' matches the 0.001 factor used for λLT, so MbRd is on the same scale as Mcr.
             Dim MbRd As Double = XLTmod * Wy * fy / General.Steel.ɣm1 / 1000

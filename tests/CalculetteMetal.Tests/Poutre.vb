@@ -52,6 +52,17 @@ Public Class Poutre
     End Sub
 
     <Fact>
+    Public Sub Un_Mcr_eleve_borne_chiLTmod_a_1()
+        ' λLT = 0.272 : χLT / ƒ = 0.991 / 0.987 dépasse 1, χLTmod reste 1 et MbRd = Wpl.fy / γM1.
+        Dim f As frmPoutre = Fenetre()
+        Exemple(f)
+        f.RbtnMcrLtBeam.Checked = True : f.TxtMcr.Text = "2000"
+        Clic(f.BtnCalcul)
+        Dim n As String = Note()
+        Assert.Contains("147.674", n)
+    End Sub
+
+    <Fact>
     Public Sub La_sauvegarde_puis_l_ouverture_rendent_la_fenetre()
         Dim f As frmPoutre = Fenetre()
         Exemple(f)
