@@ -28,6 +28,7 @@ Module General
 
     Public Fichier_IPE, Fichier_HE_HL, Fichier_IPN, Fichier_Rail As String
     Public Fichier_CAE As String
+    Private Serialisation_OK As Boolean
 
     ''' <summary>
     ''' Unlike Mise_a_zero_generale alone, this also replaces Aff.
@@ -484,6 +485,7 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
             End If
         End Try
 
+        Serialisation_OK = True
         ' Both branches give the same folder, since the second one is only taken when Racine
         ' equals Aff.msgData. The XML files therefore always land beside the index file.
         If Racine <> Aff.msgData Then
@@ -521,10 +523,12 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
             End Select
 
         End If
-        MessageBox.Show("Sauvegarde réalisée avec succés", "Calculette Metal - Sub SerializeData",
+        If Serialisation_OK Then
+            MessageBox.Show("Sauvegarde réalisée avec succés", "Calculette Metal - Sub SerializeData",
                                                                     MessageBoxButtons.OK,
                                                                     MessageBoxIcon.Information,
                                                                     MessageBoxDefaultButton.Button1)
+        End If
     End Sub
 
     'sérialisation dans fichier XML
@@ -536,6 +540,7 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
             SaveXmlData(Path, Objet)
         Catch ex As Exception
 
+            Serialisation_OK = False
             MessageBox.Show("Problème de sérialisation!" + Environment.NewLine + "Erreur: " + ex.Message,
                         "Sauvegarde des données", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
@@ -655,6 +660,7 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
                             "Erreur: " + Environment.NewLine + ex.Message + Environment.NewLine + ex.StackTrace,
                         "Lecture des données", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Verif = False
+            Exit Sub
 
         Finally
             If Not F_Objet Is Nothing Then
