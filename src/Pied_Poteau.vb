@@ -79,7 +79,7 @@ Module Pied_Poteau
         Dim Lignes(NbValeurs.Length - 1)() As Double
         Try
             Preparer_Fenetre(Fenetre, "Ouvrir le projet")
-            Fenetre.ShowDialog()
+            If Fenetre.ShowDialog() <> DialogResult.OK Then Exit Sub
             If Fenetre.FileName <> "" Then
                 Lecture_Lignes(Fenetre.FileName, NbValeurs, Calcul, Lignes, verif)
                 If verif = False Then

@@ -174,10 +174,9 @@ Partial Public Class frmAssembPP
         ' FilterIndex is 1-based, so 1 selects the *.txt filter.
         OpenFileDialog1.FilterIndex = 1
         OpenFileDialog1.RestoreDirectory = True
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
-        ' The dialog result is not checked, so an empty FileName is the only sign that no file was
-        ' chosen.
+        ' An empty FileName is also treated as no file chosen.
         If OpenFileDialog1.FileName <> "" Then
             chaine = OpenFileDialog1.FileName
             Lecture_chaine(chaine, Traversant, Mod_Prof, Raide, fyC, Texte, Mod_Prof_PG, type_prof_PG, hpG, bpG, tpG,

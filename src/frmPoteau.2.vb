@@ -271,7 +271,7 @@ Partial Public Class frmPoteau
             OpenFileDialog1.FilterIndex = 1
             OpenFileDialog1.RestoreDirectory = True
 
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If OpenFileDialog1.FileName <> "" Then
                 fic = OpenFileDialog1.FileName
