@@ -553,7 +553,7 @@ Partial Public Class frmPanne
                     If Me.ChkbAutreToiture.Checked Then
                         .Entretien = 2
                     End If
-                    If .Entretien <> 1 And .Entretien <> 2 Then
+                    If Not Me.ChkbEtancheite.Checked And Not Me.ChkbAutreToiture.Checked Then
                         Message = Message + "Défaut de lecture : Vous devez cocher soit " + "'toiture étanchéité et <15%' " + "soit " + "'Autre toiture' " + Environment.NewLine
                         Verif = False
                     End If
@@ -682,15 +682,19 @@ Partial Public Class frmPanne
                 End If
                 ' This is the inverse of the mapping in Affichage. Ticking the rigid-sheeting
                 ' button means Couv_devers = False, and then the stiffness is read. The stiffness
-                ' text goes through CDbl directly, so text that can't be parsed throws into the
-                ' Catch block.
+                ' text is checked like the other fields before it is converted.
                 Select Case Me.RbtnDeversSrigid.Checked
                     Case False
                         .Couv_devers = True
                         .S_Tole = 0
                     Case True
                         .Couv_devers = False
-                        .S_Tole = CDbl(TxtS_tole.Text)
+                        If gestionderreur(EP1, TxtS_tole, True, False, True) Then
+                            .S_Tole = CDbl(TxtS_tole.Text)
+                        Else
+                            Message = Message + "Défaut de lecture : Rigidité de la tôle" + Environment.NewLine
+                            Verif = False
+                        End If
                 End Select
 
                 Select Case Me.RbtnMcrProg.Checked
@@ -699,6 +703,7 @@ Partial Public Class frmPanne
                         If gestionderreur(EP1, Me.TxtMcr, True, False, True) Then
                             .Mcr = CDbl(Me.TxtMcr.Text)
                         Else
+                            Message = Message + "Défaut de lecture : Mcr" + Environment.NewLine
                             Verif = False
                         End If
                     Case True
@@ -712,7 +717,7 @@ Partial Public Class frmPanne
             End With
 
         Catch ex As Exception
-            ' Any exception, such as CDbl on the stiffness text, ends up here. Fields read before
+            ' Any exception ends up here. Fields read before
             ' the exception are already written into Pan, and Verif is set to False.
             Message = "Impossible de lire le fichier de données." + Environment.NewLine + _
                       "Erreur: " + Environment.NewLine + _
