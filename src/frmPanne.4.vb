@@ -209,6 +209,7 @@ Partial Public Class frmPanne
             ' The fallback is a Note_de_calcul subfolder of the current directory. The warning is
             ' shown before the file is written there.
             strFichDBreel = Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul\" & strFichRtf
+            Directory.CreateDirectory(Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul")
             MessageBox.Show("Attention ! Veuillez modifier le répertoire de sauvegarde de vos notes de calcul, celui actuellement référencé ne convient pas" &
                             Environment.NewLine &
                             "Veuillez vous rendre dans le formulaire de configuration pour le modifier",
@@ -232,11 +233,12 @@ Partial Public Class frmPanne
                     MessageBox.Show("WordPad inaccessible!" & Environment.NewLine &
                                     "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
+                    RegWordPad.Close()
                     Dim WordPadProcessPath As String = My.Application.Info.DirectoryPath
                     Dim MyWordPad As New ProcessStartInfo("wordpad.exe")
                     MyWordPad.WindowStyle = ProcessWindowStyle.Normal
-                    MyWordPad.Arguments = strFichDBreel
-                    Process.Start(MyWordPad.Arguments)
+                    MyWordPad.Arguments = """" & strFichDBreel & """"
+                    Process.Start(MyWordPad)
                 End If
             Case 3
                 ' As for WordPad, the existence of the word.application key is taken as the sign
@@ -246,11 +248,12 @@ Partial Public Class frmPanne
                     MessageBox.Show("Word inaccessible!" & Environment.NewLine &
                                     "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
+                    RegWord.Close()
                     Dim WordProcessPath As String = My.Application.Info.DirectoryPath
-                    Dim MyWord As New ProcessStartInfo("word.exe")
+                    Dim MyWord As New ProcessStartInfo("winword.exe")
                     MyWord.WindowStyle = ProcessWindowStyle.Normal
-                    MyWord.Arguments = strFichDBreel
-                    Process.Start(MyWord.Arguments)
+                    MyWord.Arguments = """" & strFichDBreel & """"
+                    Process.Start(MyWord)
                 End If
 
         End Select

@@ -406,6 +406,7 @@ Public Class frmPoutre
             strFichDBreel = Aff.msgResult & "\" & strFichRtf
         Else
             strFichDBreel = Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul\" & strFichRtf
+            Directory.CreateDirectory(Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul")
             MessageBox.Show("Attention ! Veuillez modifier le répertoire de sauvegarde de vos notes de calcul, celui actuellement référencé ne convient pas" &
                             Environment.NewLine &
                             "Veuillez vous rendre dans le formulaire de configuration pour le modifier",
@@ -425,7 +426,8 @@ Public Class frmPoutre
                     MessageBox.Show("WordPad inaccessible!" & Environment.NewLine &
                                     "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
-                    Process.Start(strFichDBreel)
+                    RegWordPad.Close()
+                    Process.Start("wordpad.exe", """" & strFichDBreel & """")
                 End If
             Case 3
                 Dim RegWord As RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey("word.application")
@@ -433,7 +435,8 @@ Public Class frmPoutre
                     MessageBox.Show("Word inaccessible!" & Environment.NewLine &
                                     "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
-                    Process.Start(strFichDBreel)
+                    RegWord.Close()
+                    Process.Start("winword.exe", """" & strFichDBreel & """")
                 End If
         End Select
     End Sub
