@@ -92,12 +92,13 @@ Public Class frmS_tole
 
         '-Lecture des variables saisies.
         '-vérifie que les données sont valides.
+        lblS.Text = String.Empty
         Lecture(t, Broof, s, hw, Verif)
         If Not Verif Then Exit Sub
         Dim S_tole As Double    'Rigidité en cisaillement.
 
         EC3.Rigidite_cisaillement(t, Broof, s, hw, S_tole, Verif)
-        ' When EC3 clears Verif, lblS keeps whatever it showed before.
+        ' When EC3 clears Verif, lblS stays empty.
         If Not Verif Then Exit Sub
         '-Affichage du résultat.
         lblS.Text = (S_tole / 1000.0).ToString("#,#00.000")

@@ -140,6 +140,6 @@ Public Class Panne
         f.Texthw.Text = "0"
         Clic(f.BtnCalcul)
         Assert.Equal({"Les données t, b_roof, s et hw doivent être strictement positives."}, Messages)
-        Assert.Equal("5,643.802", f.lblS.Text)
+        Assert.Equal("", f.lblS.Text)
     End Sub
 End Class
