@@ -361,18 +361,18 @@ Module General
 
     ''' <summary>
     ''' Splits a full path at its last backslash or slash (Mono's dialogs give "/"): Racine gets
-    ''' the folder, and toto keeps the separator plus the name, so "C:\a\b.txt" gives "C:\a" and
+    ''' the folder, and Chemin keeps the separator plus the name, so "C:\a\b.txt" gives "C:\a" and
     ''' "\b.txt". With no separator, Substring throws, a message is shown, Verif becomes False and
     ''' Racine is unchanged.
     ''' </summary>
-    Sub Lecture_chaine_Racine(ByRef toto As String, ByRef Racine As String, ByRef Verif As Boolean)
+    Sub Lecture_chaine_Racine(ByRef Chemin As String, ByRef Racine As String, ByRef Verif As Boolean)
         Try
-            toto.Trim(New Char() {Chr(32), Chr(44), Chr(59), Chr(95), Chr(58)})
+            Chemin.Trim(New Char() {Chr(32), Chr(44), Chr(59), Chr(95), Chr(58)})
 
-            Racine = toto.Substring(0, toto.LastIndexOfAny({"\"c, "/"c}))
-            toto = toto.Substring(toto.LastIndexOfAny({"\"c, "/"c}))
+            Racine = Chemin.Substring(0, Chemin.LastIndexOfAny({"\"c, "/"c}))
+            Chemin = Chemin.Substring(Chemin.LastIndexOfAny({"\"c, "/"c}))
         Catch ex As Exception
-            MessageBox.Show("Erreur lors de la lecture de la chaine " + toto.ToString() + Environment.NewLine +
+            MessageBox.Show("Erreur lors de la lecture de la chaine " + Chemin.ToString() + Environment.NewLine +
                             ex.Message + ex.StackTrace, "Module Lecture_Chaine",
 MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
@@ -577,8 +577,8 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
         ' the next three lines must hold at most one token: a file name without folder or
         ' extension. Fichier_serialise must match the value used when saving, and Verif must be
         ' True on entry.
-        Dim titi(1) As String
-        Dim toto As String
+        Dim Champs(1) As String
+        Dim Ligne As String
         Dim F_Objet As StreamReader = Nothing
         Dim Nom_Fichier_Panne As String = String.Empty
         Dim Nom_Fichier_Poutre As String = String.Empty
@@ -590,67 +590,67 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
 
             F_Objet = File.OpenText(PathFileData)
 
-            toto = F_Objet.ReadLine() 'Entete'
+            Ligne = F_Objet.ReadLine() 'Entete'
 
             Select Case Fichier_serialise
                 Case 1
-                    toto = F_Objet.ReadLine()
-                    Call Lecture_Gen(toto, titi, Verif, 1)
+                    Ligne = F_Objet.ReadLine()
+                    Call Lecture_Gen(Ligne, Champs, Verif, 1)
                     If Verif = False Then
-                        MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                        MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         ' Exit Sub inside Try still runs Finally, so the reader is closed. None of
                         ' the XML files are loaded on this path.
                         Exit Sub
                     End If
-                    Nom_Fichier_Panne = toto.Trim()
+                    Nom_Fichier_Panne = Ligne.Trim()
 
-                    toto = F_Objet.ReadLine()
-                    Call Lecture_Gen(toto, titi, Verif, 1)
+                    Ligne = F_Objet.ReadLine()
+                    Call Lecture_Gen(Ligne, Champs, Verif, 1)
                     If Verif = False Then
-                        MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                        MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Acier = toto.Trim()
+                    Nom_Fichier_Acier = Ligne.Trim()
 
-                    toto = F_Objet.ReadLine()
-                    Call Lecture_Gen(toto, titi, Verif, 1)
+                    Ligne = F_Objet.ReadLine()
+                    Call Lecture_Gen(Ligne, Champs, Verif, 1)
                     If Verif = False Then
-                        MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                        MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Affaire = toto.Trim()
+                    Nom_Fichier_Affaire = Ligne.Trim()
 
                 Case 2
 
-                    toto = F_Objet.ReadLine()
-                    Call Lecture_Gen(toto, titi, Verif, 1)
+                    Ligne = F_Objet.ReadLine()
+                    Call Lecture_Gen(Ligne, Champs, Verif, 1)
                     If Verif = False Then
-                        MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                        MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Poutre = toto.Trim()
+                    Nom_Fichier_Poutre = Ligne.Trim()
 
-                    toto = F_Objet.ReadLine()
-                    Call Lecture_Gen(toto, titi, Verif, 1)
+                    Ligne = F_Objet.ReadLine()
+                    Call Lecture_Gen(Ligne, Champs, Verif, 1)
                     If Verif = False Then
-                        MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                        MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Acier = toto.Trim()
+                    Nom_Fichier_Acier = Ligne.Trim()
 
-                    toto = F_Objet.ReadLine()
-                    Call Lecture_Gen(toto, titi, Verif, 1)
+                    Ligne = F_Objet.ReadLine()
+                    Call Lecture_Gen(Ligne, Champs, Verif, 1)
                     If Verif = False Then
-                        MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                        MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                                "EC3 - Module General - Sub DeSerializeData() : Fichier " + Aff.FileName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
-                    Nom_Fichier_Affaire = toto.Trim()
+                    Nom_Fichier_Affaire = Ligne.Trim()
 
             End Select
 
@@ -761,27 +761,27 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
         End Using
     End Sub
     ''' <summary>
-    ''' Splits one text line into tokens and copies them into titi starting at index 1. titi(0) is
-    ''' never written, so titi must have Limite + 1 slots. Verif is only ever set to False here, so
-    ''' callers must set it to True before the first call. Slots of titi not reached by this line
+    ''' Splits one text line into tokens and copies them into Champs starting at index 1. Champs(0) is
+    ''' never written, so Champs must have Limite + 1 slots. Verif is only ever set to False here, so
+    ''' callers must set it to True before the first call. Slots of Champs not reached by this line
     ''' keep whatever an earlier call left in them.
     ''' </summary>
-    Sub Lecture_Gen(ByVal toto As String, ByRef titi() As String, ByRef Verif As Boolean, Optional Limite As Integer = 10, Optional NbreDouble As Boolean = False)
+    Sub Lecture_Gen(ByVal Ligne As String, ByRef Champs() As String, ByRef Verif As Boolean, Optional Limite As Integer = 10, Optional NbreDouble As Boolean = False)
         Dim i, n, k As Integer
         Dim keepdoubleortrash As Double
         Dim input() As String
         Dim dumpstring(0) As String
-        toto = toto.ToLower()
+        Ligne = Ligne.ToLower()
         ' Both ends are stripped of spaces, commas, semicolons, underscores and colons, and the
         ' whole line is lowercased, so text fields read back through here lose their capitals.
-        toto = toto.Trim(New Char() {Chr(32), Chr(44), Chr(59), Chr(95), Chr(58)})
+        Ligne = Ligne.Trim(New Char() {Chr(32), Chr(44), Chr(59), Chr(95), Chr(58)})
 
-        toto = toto.Replace(vbTab, " ")
-        toto = toto.Trim(Chr(32))
-        input = toto.Split(New Char() {Chr(32)})
+        Ligne = Ligne.Replace(vbTab, " ")
+        Ligne = Ligne.Trim(Chr(32))
+        input = Ligne.Split(New Char() {Chr(32)})
         n = 0
         ' Runs of spaces produce empty tokens, and those are dropped here. A blank line leaves
-        ' dumpstring with its one empty slot, so titi is left untouched below. With NbreDouble,
+        ' dumpstring with its one empty slot, so Champs is left untouched below. With NbreDouble,
         ' however, the Replace call on that empty slot throws.
         For i = 1 To input.Length
             If input(i - 1) = "" Then Continue For
@@ -797,14 +797,14 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
 
         ' With NbreDouble, every token that does not parse as a Double is removed by shifting the
         ' rest left. k counts the removals, so the loop stops before the stale tail. Example: "E
-        ' 210000 G 81000" gives e, 210000, g, 81000, then 210000, 81000, so titi(1) = 210000 and
-        ' titi(2) = 81000.
+        ' 210000 G 81000" gives e, 210000, g, 81000, then 210000, 81000, so Champs(1) = 210000 and
+        ' Champs(2) = 81000.
         If NbreDouble Then
             k = 0
             For i = 1 To input.Length
                 If i > input.Length - k Then Exit For
                 input(i - 1) = input(i - 1).Replace(",", ".")
-                'On garde les doubles et les prend en compte dans le total (suppose que la taille du tableau total (titi) est rempli au max)
+                'On garde les doubles et les prend en compte dans le total (suppose que la taille du tableau total (Champs) est rempli au max)
                 'on efface les chaines caractêres agglutinées de la variable dumpstring
                 If Not Double.TryParse(input(i - 1), keepdoubleortrash) Then
                     For k1 As Integer = i - 1 To input.Length - 2
@@ -820,10 +820,10 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
         End If
 
         ' The limit is checked after the non-numeric tokens have been dropped. Over the limit,
-        ' titi is not changed at all.
+        ' Champs is not changed at all.
         If input.Length > Limite Then
             MessageBox.Show(
-            "Erreur lors de la lecture du fichier texte sur la ligne " + toto.ToString() + " : " + Environment.NewLine +
+            "Erreur lors de la lecture du fichier texte sur la ligne " + Ligne.ToString() + " : " + Environment.NewLine +
             "Le nombre de chaines de caractères excède la limite indiquée (=" + Limite.ToString() + ").",
             "Sous-Module de lecture fichier texte LectureGen()", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Verif = False
@@ -836,9 +836,9 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
                     Continue For
                 End If
 
-                If n > titi.Length - 1 Then Exit For
-                titi(n) = input(i - 1)
-                titi(n) = titi(n).Replace(",", ".")
+                If n > Champs.Length - 1 Then Exit For
+                Champs(n) = input(i - 1)
+                Champs(n) = Champs(n).Replace(",", ".")
             Next i
 
             input = Nothing
@@ -851,11 +851,11 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
     ''' Turns a date-time text into a file-name fragment by replacing every slash, space and colon
     ''' with an underscore. The input layout follows the current culture's date format.
     ''' </summary>
-    Function Mise_en_Forme_date(ByVal Toto As String) As String
-        Toto = Toto.Replace("/", "_")
-        Toto = Toto.Replace(" ", "_")
-        Toto = Toto.Replace(":", "_")
-        Return Toto
+    Function Mise_en_Forme_date(ByVal Ligne As String) As String
+        Ligne = Ligne.Replace("/", "_")
+        Ligne = Ligne.Replace(" ", "_")
+        Ligne = Ligne.Replace(":", "_")
+        Return Ligne
     End Function
 
     ''' <summary>
@@ -868,126 +868,126 @@ MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button
     Sub Lecture_fichier_Ini(ByVal filename As String, ByRef Verif As Boolean)
 
         Dim F_Objet As StreamReader = Nothing
-        Dim titi(3) As String
-        Dim toto As String
+        Dim Champs(3) As String
+        Dim Ligne As String
         Try
             F_Objet = File.OpenText(filename)
 
-            toto = F_Objet.ReadLine() 'Titre'
-            toto = F_Objet.ReadLine() 'Entete'
+            Ligne = F_Objet.ReadLine() 'Titre'
+            Ligne = F_Objet.ReadLine() 'Entete'
 
             'Onglet General
 
             ' Redacteur
-            toto = F_Objet.ReadLine()
+            Ligne = F_Objet.ReadLine()
             ' A limit of 1 means the author and site must each be a single word, and they come
             ' back lowercased.
-            Call Lecture_Gen(toto, titi, Verif, 1)
+            Call Lecture_Gen(Ligne, Champs, Verif, 1)
             If Verif = False Then
-                MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                        "EC3 - Formulaire Configuration : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            Aff.Redacteur = titi(1)
+            Aff.Redacteur = Champs(1)
 
             ' Nom_chantier
-            toto = F_Objet.ReadLine()
-            Call Lecture_Gen(toto, titi, Verif, 1)
+            Ligne = F_Objet.ReadLine()
+            Call Lecture_Gen(Ligne, Champs, Verif, 1)
             If Verif = False Then
-                MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                        "EC3 - Formulaire Configuration : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            Aff.Chantier = titi(1)
+            Aff.Chantier = Champs(1)
 
             ' Caracteristiques acier
-            toto = F_Objet.ReadLine()
-            Call Lecture_Gen(toto, titi, Verif, 2, True)
+            Ligne = F_Objet.ReadLine()
+            Call Lecture_Gen(Ligne, Champs, Verif, 2, True)
             If Verif = False Then
-                MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                "EC3 - Formulaire Configuration : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
 
-            Steel.Ey = titi(1)
-            Steel.G = titi(2)
+            Steel.Ey = Champs(1)
+            Steel.G = Champs(2)
 
             'Disques Msbox
             'Resultat
-            toto = F_Objet.ReadLine()
+            Ligne = F_Objet.ReadLine()
             ' The folder lines are taken raw rather than through Lecture_Gen, so spaces and
             ' capitals in the paths are kept.
-            Aff.msgResult = toto
+            Aff.msgResult = Ligne
             'Data
-            toto = F_Objet.ReadLine()
-            Aff.msgData = toto
+            Ligne = F_Objet.ReadLine()
+            Aff.msgData = Ligne
             ' Disques par defaut
-            toto = F_Objet.ReadLine()
-            Call Lecture_Gen(toto, titi, Verif, 2, True)
+            Ligne = F_Objet.ReadLine()
+            Call Lecture_Gen(Ligne, Champs, Verif, 2, True)
             If Verif = False Then
-                MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                "EC3 - Formulaire Configuration : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            Aff.i_result = titi(1)
-            Aff.i_data = titi(2)
+            Aff.i_result = Champs(1)
+            Aff.i_data = Champs(2)
 
             'Coefficents de sécurités du matériau
-            toto = F_Objet.ReadLine()
-            Call Lecture_Gen(toto, titi, Verif, 3, True)
+            Ligne = F_Objet.ReadLine()
+            Call Lecture_Gen(Ligne, Champs, Verif, 3, True)
             If Verif = False Then
-                MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                "EC3 - Formulaire Configuration : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            Steel.ɣm0 = titi(1)
-            Steel.ɣm1 = titi(2)
-            Steel.ɣm2 = titi(3)
+            Steel.ɣm0 = Champs(1)
+            Steel.ɣm1 = Champs(2)
+            Steel.ɣm2 = Champs(3)
 
             'Coefficents de sécurité G et Q
-            toto = F_Objet.ReadLine()
-            Call Lecture_Gen(toto, titi, Verif, 2, True)
+            Ligne = F_Objet.ReadLine()
+            Call Lecture_Gen(Ligne, Champs, Verif, 2, True)
             If Verif = False Then
-                MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                "EC3 - Formulaire Configuration : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            Aff.ɣG = titi(1)
-            Aff.ɣQ = titi(2)
+            Aff.ɣG = Champs(1)
+            Aff.ɣQ = Champs(2)
 
             'Onglet coefficients de sécurité
-            toto = F_Objet.ReadLine() ' Titre
+            Ligne = F_Objet.ReadLine() ' Titre
             ' Sécurités des chariots
-            toto = F_Objet.ReadLine()
-            Call Lecture_Gen(toto, titi, Verif, 2, True)
+            Ligne = F_Objet.ReadLine()
+            Call Lecture_Gen(Ligne, Champs, Verif, 2, True)
             If Verif = False Then
-                MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                "EC3 - Formulaire Configuration : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            Aff.ɣmf = titi(1)
-            Aff.ɣFf = titi(2)
+            Aff.ɣmf = Champs(1)
+            Aff.ɣFf = Champs(2)
 
             ' Sécurités des Poutres de roulement
-            toto = F_Objet.ReadLine()
-            Call Lecture_Gen(toto, titi, Verif, 2, True)
+            Ligne = F_Objet.ReadLine()
+            Call Lecture_Gen(Ligne, Champs, Verif, 2, True)
             If Verif = False Then
-                MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                "EC3 - Formulaire Configuration : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            Aff.ɣGpr = titi(1)
-            Aff.ɣQpr = titi(2)
+            Aff.ɣGpr = Champs(1)
+            Aff.ɣQpr = Champs(2)
 
             ' Combinaison charge roulante verticale
-            toto = F_Objet.ReadLine()
-            Call Lecture_Gen(toto, titi, Verif, 1, True)
+            Ligne = F_Objet.ReadLine()
+            Call Lecture_Gen(Ligne, Champs, Verif, 1, True)
             If Verif = False Then
-                MessageBox.Show("Défaut de lecture sur la ligne " + toto,
+                MessageBox.Show("Défaut de lecture sur la ligne " + Ligne,
                "EC3 - Formulaire Configuration : Fichier " + filename, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            Aff.ψ1Qpr = titi(1)
+            Aff.ψ1Qpr = Champs(1)
 
         Catch ex As Exception
             MessageBox.Show("Erreur lors de la lecture du fichier: " + Environment.NewLine +
