@@ -422,7 +422,7 @@ Partial Module EC3
     Private Sub Resist_ame_PR(fy As Integer, mod_Prof As Integer, type_prof As Integer, Classe As Integer, Leff_semel As Double, Lraidame As Double, P_V(,) As Double, T_V(,) As Double,
                                Total_C() As Integer, N_Comb(,) As Integer, Mfl(,) As Double, T_Lg(,) As Double, Raidisseur As Integer, L As Double,
                                ByRef Result() As Boolean, ByRef rtf As RtfAnsiTextWriter)
-        Dim προfil_z As Integer
+        Dim Mod_Profil As Integer
         Dim hpg As Double, bf As Double, tw As Double, tf As Double, Hw As Double
         Dim A_prof As Double, Wy As Double, Wz As Double
         Dim Aeff As Double, Weff_y As Double, Weff_z As Double
@@ -438,14 +438,14 @@ Partial Module EC3
 
         Select Case mod_Prof
             ' The DLH section is checked with the geometry of profile family 2; any other value
-            ' leaves προfil_z at 0.
-            Case 2, 3, 4 : προfil_z = mod_Prof
-            Case 5 : προfil_z = 2
+            ' leaves Mod_Profil at 0.
+            Case 2, 3, 4 : Mod_Profil = mod_Prof
+            Case 5 : Mod_Profil = 2
         End Select
 
-        Caracteristique_Geometrique(προfil_z, type_prof, hpg, bf, tw, tf, , A_prof, , , , Wy, , , , Wz, Carac_2:=Hw)
+        Caracteristique_Geometrique(Mod_Profil, type_prof, hpg, bf, tw, tf, , A_prof, , , , Wy, , , , Wz, Carac_2:=Hw)
 
-        Dim χf As Double = 1
+        Dim λf As Double = 1
         Dim compteur As Integer = 0
 
         ' Cases 1 and 2 turn the stiffener spacing from metres into mm; case 3 takes the beam span
@@ -461,12 +461,12 @@ Partial Module EC3
 
         ' Equal yield strength is assumed for flange and web, so the ratio reduces to bf/tw.
         m1 = bf / tw
-        ' First pass runs with χf = 1, so the 0.02·(Hw/tf)² term is included; if the slenderness
+        ' First pass runs with λf = 1, so the 0.02·(Hw/tf)² term is included; if the slenderness
         ' then comes out at 0.5 or less, one more pass drops that term. compteur caps it at two
         ' passes.
         Do
             compteur += 1
-            If χf > 0.5 Then
+            If λf > 0.5 Then
                 Coef_ass = 0.02 * (Hw / tf) ^ 2
             Else
                 Coef_ass = 0
@@ -486,18 +486,18 @@ Partial Module EC3
             Dim Lcr As Double = 0.9 * General.Steel.Ey * lm * tw ^ 3 / Hw
 
             'Elancement de plaque liée au flambement
-            χf = (Aeff_fl * tw * fy / Lcr) ^ 0.5
+            λf = (Aeff_fl * tw * fy / Lcr) ^ 0.5
 
-        Loop Until χf > 0.5 Or compteur = 2
+        Loop Until λf > 0.5 Or compteur = 2
 
 
-        ' Reduction factor 0.5/χf, capped at 1; e.g. χf = 0.8 gives 0.625.
-        Dim Ρf As Double = 0.5 / χf
+        ' Reduction factor 0.5/λf, capped at 1; e.g. λf = 0.8 gives 0.625.
+        Dim χf As Double = 0.5 / λf
 
-        If Ρf > 1 Then Ρf = 1
+        If χf > 1 Then χf = 1
 
         ' The resistance below divides by ɣm1 and by 10, turning N into daN.
-        Leff = Ρf * Aeff_fl
+        Leff = χf * Aeff_fl
 
         'résistance aux charges transversales
         Nrd = fy * tw * Leff / General.Steel.ɣm1 / 10
@@ -506,7 +506,7 @@ Partial Module EC3
 #Region "partie 3"
         ' Effective properties are used only for class 4 sections; the other classes use the gross
         ' A_prof, Wy and Wz.
-        Car_efficace(προfil_z, type_prof, fy, 4, 4, 0, hpg, tw, bf, tf, bf, tf, Aeff, , Weff_y, , Weff_z)
+        Car_efficace(Mod_Profil, type_prof, fy, 4, 4, 0, hpg, tw, bf, tf, bf, tf, Aeff, , Weff_y, , Weff_z)
 
         For i = 1 To Total_C(1)
             ' The design transverse load adds P_V and T_V for the load case picked by N_Comb(i,
@@ -533,7 +533,7 @@ Partial Module EC3
         Next
 
         ' Result is passed on unchanged; this routine sets no flag itself.
-        Tab_Resist_ame_PR(tw, Hw, Beff, Lraidame, Aeff_fl, Nrd, Ρf, χf, Leff, Vref_Edf, N_Comb, Total_C, VRd, Nref_Ed,
+        Tab_Resist_ame_PR(tw, Hw, Beff, Lraidame, Aeff_fl, Nrd, χf, λf, Leff, Vref_Edf, N_Comb, Total_C, VRd, Nref_Ed,
                  Result, rtf)
     End Sub
 

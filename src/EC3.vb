@@ -375,9 +375,9 @@ Partial Module EC3
 
         'Définition de λLT,0 suivant avis AT3 
         'Détermination de lambda1
-        Dim ℇ As Double = Math.Sqrt(235 / fy)
-        λ1 = 93.9 * ℇ
-        ' The limit is λLT0 + 0.1, for example 0.25 gives 0.35. For λ1, fy = 235 gives ℇ = 1 and
+        Dim ε As Double = Math.Sqrt(235 / fy)
+        λ1 = 93.9 * ε
+        ' The limit is λLT0 + 0.1, for example 0.25 gives 0.35. For λ1, fy = 235 gives ε = 1 and
         ' λ1 = 93.9, while fy = 355 gives λ1 ≈ 76.4.
         Lcabs = λLT0 + 0.1
 
