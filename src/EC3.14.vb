@@ -270,14 +270,14 @@ Partial Module EC3
         rtf.FontSize = 9
 
         'Section transversale de l'âme non raidie
-        Dim varA As Double
+        Dim Avc As Double
         'Résistance de calcul au cisaillement de l'âme non raidie
         Dim Vwpad As Double
         Dim Vwpad1 As Double
         Dim Vwpad2 As Double
         Dim Ics As Double
         Dim Nf As Double
-        Dim varZ As Double
+        Dim VwpEd As Double
         Dim εc As Double
         With rtf
             εc = Sqrt(235 / fy) 'Facteur tenant compte du type d'acier utilisé
@@ -295,14 +295,14 @@ Partial Module EC3
             ' Example: A = 0.00538, b = 0.2, tf = 0.01, tw = 0.0065, r = 0.018, hc = 0.19 give
             ' 0.001805 m², which is above the floor of 0.001105 m².
             Ainterm = hc - 2 * tfc
-            varA = Ac - 2 * bc * tfc + (twc + 2 * rc) * tfc
-            If varA < Ainterm * twc Then varA = Ainterm * twc
-            .WriteString("Avc = " & (varA * 1000 ^ 2).ToString("#0.0") & " mm² - Aire de cisaillement de l'âme du poteau.")
+            Avc = Ac - 2 * bc * tfc + (twc + 2 * rc) * tfc
+            If Avc < Ainterm * twc Then Avc = Ainterm * twc
+            .WriteString("Avc = " & (Avc * 1000 ^ 2).ToString("#0.0") & " mm² - Aire de cisaillement de l'âme du poteau.")
             .NewLine()
             '
             'résistance de calcul en cisaillement de l'âme du poteau non raidie (avec raidisseur)
             '   la vérification proposée est effectuée selon des hypothèses visant à simplifier les calculs
-            VwpRd = 0.9 * fy * varA * 100000 / (γm0 * Sqrt(3))
+            VwpRd = 0.9 * fy * Avc * 100000 / (γm0 * Sqrt(3))
             .WriteString("VwpRd = " & VwpRd.ToString("#,##0.0") & " daN - Résistance de calcul en cisaillement de l'âme du poteau.")
             .NewLine()
             If Raide = True Then
@@ -344,18 +344,18 @@ Partial Module EC3
                 .NewLine()
             End If
             'Calcul de l'AppAu de cisaillement s'exerçant sur l'âme du poteau
-            varZ = (Mb1 - Mb2) / Z - (Vc1 - Vc2) / 2
+            VwpEd = (Mb1 - Mb2) / Z - (Vc1 - Vc2) / 2
             .WriteString("Z = " & (Z * 1000).ToString("#0.0") & " mm - Bras de levier.")
             .NewLine()
-            .WriteString("VwpEd = " & varZ.ToString("#,##0.0") & " daN - Effort tranchant de calcul.")
+            .WriteString("VwpEd = " & VwpEd.ToString("#,##0.0") & " daN - Effort tranchant de calcul.")
             .NewLine()
 
             'Vérification du cisaillement de l'âme du poteau
-            If varZ < VwpRd Then
-                .WriteString("VwpEd = " & varZ.ToString("#,##0.0") & " < VwpRd = " & VwpRd.ToString("#,##0.0") & " - Condition de cisaillement satisfaisant.")
+            If VwpEd < VwpRd Then
+                .WriteString("VwpEd = " & VwpEd.ToString("#,##0.0") & " < VwpRd = " & VwpRd.ToString("#,##0.0") & " - Condition de cisaillement satisfaisant.")
                 .NewLine()
             Else
-                .WriteString("VwpEd = " & varZ.ToString("#,##0.0") & " > VwpRd = " & VwpRd.ToString("#,##0.0") & " - Condition de cisaillement NON satisfaisant.")
+                .WriteString("VwpEd = " & VwpEd.ToString("#,##0.0") & " > VwpRd = " & VwpRd.ToString("#,##0.0") & " - Condition de cisaillement NON satisfaisant.")
                 .NewLine()
             End If
             .WriteEndGroup() 'Fin du RtfGroup
@@ -412,7 +412,7 @@ Partial Module EC3
         Dim dwc As Double
         Dim lambd_p As Double
         'Coefficient réducteur pour le flambement
-        Dim rro As Double
+        Dim ρ As Double
         Dim FcwcRd1 As Double
         Dim ch As Double
         Dim rf As Double
@@ -498,16 +498,16 @@ Partial Module EC3
             .WriteString("λp = " & lambd_p.ToString("#0.00") & " - élancement de plaque")
             .NewLine()
             If lambd_p > 0.72 Then
-                rro = (lambd_p - 0.2) / lambd_p ^ 2
+                ρ = (lambd_p - 0.2) / lambd_p ^ 2
             Else
-                rro = 1
+                ρ = 1
             End If
-            .WriteString("ρ = " & rro.ToString("0.00") & " - Coefficient réducteur pour flambement")
+            .WriteString("ρ = " & ρ.ToString("0.00") & " - Coefficient réducteur pour flambement")
             .NewLine()
 
             ' This is the buckling limit. It divides by γm1 rather than γm0 and adds ρ to the
             ' same product used for the resistance without buckling.
-            FcwcRd1 = Omeg * kwc * rro * beff * twc * fyC * 100000 / γm1
+            FcwcRd1 = Omeg * kwc * ρ * beff * twc * fyC * 100000 / γm1
             .WriteString("FcwcRd = " & FcwcRd1.ToString("#,##0.0") & " daN - Limite de résistance de calcul de l'âme du poteau comprimé non raidie.")
             .NewLine()
             If thd > 0.000001 Then
@@ -560,8 +560,8 @@ Partial Module EC3
                                           ByRef Verif As Boolean, ByRef rtf As RtfAnsiTextWriter)
 
         Dim Aw2 As Double
-        Dim ctf As Integer
-        Dim cc_alu As Integer
+        Dim Classe_Ame As Integer
+        Dim Classe_Semelle As Integer
         'Longueur de l'âme formant jarret
         Dim ljar As Double
         Dim Wplj As Double
@@ -599,10 +599,10 @@ Partial Module EC3
                         .WriteString("Poutre sans jarret soudée sur platine d'about")
                         .NewLine()
                         'Calcul de la classe de l'âme et de la semelle de la poutre
-                        Call Classification_Profile(Mod_Prof, type_Prof, 0, 0, 0, 0, 0, 0, cc_alu, ctf, 0, 0, 0, 0, fyP, 0, Verif)
-                        ' ctf and cc_alu are read back after the call. The higher class number
+                        Call Classification_Profile(Mod_Prof, type_Prof, 0, 0, 0, 0, 0, 0, Classe_Semelle, Classe_Ame, 0, 0, 0, 0, fyP, 0, Verif)
+                        ' Classe_Ame and Classe_Semelle are read back after the call. The higher class number
                         ' governs.
-                        c = System.Math.Max(ctf, cc_alu)
+                        c = System.Math.Max(Classe_Ame, Classe_Semelle)
                         .WriteString("Classe = " & c.ToString("#") & " : classe de la poutre.")
                         .NewLine()
 
@@ -658,28 +658,28 @@ Partial Module EC3
                         Aw2 = (bb - twb) / 2 - rb
                         'Calcul de la classe de l'âme et de la semelle de la poutre avec jarret 
                         If Aw2 / tfb > 14 * εc Then
-                            cc_alu = 4
+                            Classe_Semelle = 4
                         ElseIf Aw2 / tfb > 10 * εc Then
-                            cc_alu = 3
+                            Classe_Semelle = 3
                         ElseIf Aw2 / tfb > 9 * εc Then
-                            cc_alu = 2
+                            Classe_Semelle = 2
                         Else
-                            cc_alu = 1
+                            Classe_Semelle = 1
                         End If
 
                         ' The web depth here includes the haunch. Example: fyP = 355 gives web
                         ' limits of about 58.6, 67.5 and 100.9.
                         If (hi + ljar - tfb) / twb > 124 * εc Then
-                            ctf = 4
+                            Classe_Ame = 4
                         ElseIf (hi + ljar - tfb) / twb > 83 * εc Then
-                            ctf = 3
+                            Classe_Ame = 3
                         ElseIf (hi + ljar - tfb) / twb > 72 * εc Then
-                            ctf = 2
+                            Classe_Ame = 2
                         Else
-                            ctf = 1
+                            Classe_Ame = 1
                         End If
 
-                        c = System.Math.Max(ctf, cc_alu)
+                        c = System.Math.Max(Classe_Ame, Classe_Semelle)
                         .WriteString("Classe = " & c.ToString("#") & " : classe du profilé formé par la poutre et le jarret.")
                         .NewLine()
                         'calcul des caractéristiques plastiques et élastiques de la section
@@ -742,26 +742,26 @@ Partial Module EC3
                     Aw2 = (bb - twb) / 2 - rb
                     'Calcul de la classe de l'âme et de la semelle de la poutre avec jarret 
                     If Aw2 / tfb > 14 * εc Then
-                        cc_alu = 4
+                        Classe_Semelle = 4
                     ElseIf Aw2 / tfb > 10 * εc Then
-                        cc_alu = 3
+                        Classe_Semelle = 3
                     ElseIf Aw2 / tfb > 9 * εc Then
-                        cc_alu = 2
+                        Classe_Semelle = 2
                     Else
-                        cc_alu = 1
+                        Classe_Semelle = 1
                     End If
 
                     If (hi + ljar - tfb) / twb > 124 * εc Then
-                        ctf = 4
+                        Classe_Ame = 4
                     ElseIf (hi + ljar - tfb) / twb > 83 * εc Then
-                        ctf = 3
+                        Classe_Ame = 3
                     ElseIf (hi + ljar - tfb) / twb > 72 * εc Then
-                        ctf = 2
+                        Classe_Ame = 2
                     Else
-                        ctf = 1
+                        Classe_Ame = 1
                     End If
 
-                    c = System.Math.Max(ctf, cc_alu)
+                    c = System.Math.Max(Classe_Ame, Classe_Semelle)
                     .WriteString("Classe = " & c.ToString("#") & " : classe du profilé formé par la poutre et le jarret.")
                     .NewLine()
                     'calcul des caractéristiques plastiques et élastiques de la section composée de la poutre et du jarret
