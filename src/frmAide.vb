@@ -6,16 +6,16 @@ Imports System.Windows.Forms.MessageBoxIcon
 Public Class frmAide
 
 
-    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmAide_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' These settings override the designer size of 524 by 266.
         Me.Width = General.Aff.Aide_Largeur
         Me.Height = General.Aff.Aide_Hauteur
 
-        setupBrowser2()
+        setupBrowser()
     End Sub
 
-    Private Sub setupBrowser2()
+    Private Sub setupBrowser()
         ' Keeps a dropped file from replacing the help page.
         WebBrowser1.AllowWebBrowserDrop = False
 

@@ -27,10 +27,10 @@ Partial Public Class frmPoteau
             ' The executable is resolved against the current working directory, not the program
             ' folder; the file dialogs set RestoreDirectory, so browsing in them does not move it.
             Dim pathToLtBeamExe = Directory.GetCurrentDirectory()
-            Dim startExcel As New System.Diagnostics.ProcessStartInfo(pathToLtBeamExe + "\LTBeam\ltbeam.exe")
+            Dim startLtBeam As New System.Diagnostics.ProcessStartInfo(pathToLtBeamExe + "\LTBeam\ltbeam.exe")
             ' A missing executable or a refused start ends in the warning below instead of
             ' stopping the program.
-            Process.Start(startExcel)
+            Process.Start(startLtBeam)
 
         Catch ex As Exception
             ' Local error variable:
