@@ -2,7 +2,7 @@ Imports System.Text.RegularExpressions
 
 ''' <summary>
 ''' Assemblage poteau-poutre par platine d'about boulonnée (frmAssembPP, EC3.12 à EC3.17) : la fiche
-''' ouverte par le bouton caché du menu, l'exemple de l'issue 7, l'enregistrement puis la relecture
+''' ouverte par le bouton caché du menu, un exemple, l'enregistrement puis la relecture
 ''' des données, le jarret, les erreurs de saisie et quelques règles du calcul.
 ''' </summary>
 Public Class AssembPP
@@ -16,7 +16,7 @@ Public Class AssembPP
         Next
     End Sub
 
-    ''' <summary>Exemple de l'issue : HEA 300 traversant, IPE 360 sans jarret, platine 400×200×20, HR 10.9 M20.</summary>
+    ''' <summary>Exemple : HEA 300 traversant, IPE 360 sans jarret, platine 400×200×20, HR 10.9 M20.</summary>
     Private Shared Function Fiche() As frmAssembPP
         Dossier()
         Dim f As frmAssembPP = Ouvrir(Of frmAssembPP)(Menu().BtnAssembPotPou)

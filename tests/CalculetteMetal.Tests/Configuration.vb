@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Issue 9 : Configuration, A propos, pages d'aide, notice et modules non disponibles.</summary>
+''' <summary>Configuration, A propos, pages d'aide, notice et modules non disponibles.</summary>
 Public Class Configuration
     Private Shared Function Ini(d As String) As String
         Return File.ReadAllText(Path.Combine(d, "cfg_Calculette_Metal.ini"))

@@ -1,5 +1,5 @@
 Public Class PiedArticule
-    ' Exemple de l'issue : HEA 200 S235, béton 25, calage 30, platine 300 x 250 x 20 S235, 2 M20 4.6 à 120, bèche auto.
+    ' Exemple : HEA 200 S235, béton 25, calage 30, platine 300 x 250 x 20 S235, 2 M20 4.6 à 120, bèche auto.
     Private Sub Exemple(f As frmPiedArti)
         f.TextNced.Text = "400" : f.TextVed1.Text = "20" : f.TextNted.Text = "50" : f.TextVed2.Text = "15"
         f.TextNed3.Text = "300" : f.TextVedMax.Text = "20" : f.TextNels.Text = "250" : f.Textteta.Text = "0.005"
@@ -110,7 +110,7 @@ Public Class PiedArticule
 End Class
 
 Public Class PiedEncastre
-    ' Exemple de l'issue : HEB 300 S235, quatre combinaisons (N, V, M) saisies compression positive,
+    ' Exemple : HEB 300 S235, quatre combinaisons (N, V, M) saisies compression positive,
     ' béton 25, calage 30, platine 500 x 400 x 30 S235, 2 M30 4.6 par côté, w 200, ex 50, bèche auto,
     ' autre cas, étage 5000 mm.
     Private Sub Exemple(f As frmPiedEnc)

@@ -2,7 +2,7 @@ Imports System.Globalization
 
 Public Class PontRoulant
 
-    ''' <summary>La fenêtre ouverte par le bouton du menu, remplie avec l'exemple de l'issue 8.</summary>
+    ''' <summary>La fenêtre ouverte par le bouton du menu, remplie avec un exemple.</summary>
     Private Function Exemple() As frmEffPR
         Dossier()
         Dim f As frmEffPR = Ouvrir(Of frmEffPR)(Menu().BtnEffPR)
