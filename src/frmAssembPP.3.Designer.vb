@@ -1,4 +1,0 @@
-Partial Class frmAssembPP
-    Inherits System.Windows.Forms.Form
-
-End Class

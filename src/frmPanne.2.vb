@@ -1,4 +1,0 @@
-Partial Public Class frmPanne
-    Inherits System.Windows.Forms.Form
-
-End Class
