@@ -1,6 +1,68 @@
 Partial Class frmEffPR
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents TC1 As TabControl
+    Friend WithEvents TB1 As TabPage
+    Friend WithEvents Cblin11 As ComboBox
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents txtemin As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents cblin10 As ComboBox
+    Friend WithEvents txtL As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents txtQC2 As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtQh As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents TxtQc1 As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Tb2 As TabPage
+    Friend WithEvents Tb6 As TabPage
+    Friend WithEvents txtphi4 As TextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents txtphi1 As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents BtnSauvegarde As Button
+    Friend WithEvents BtnFichier As Button
+    Friend WithEvents BtnCalcul As Button
+    Friend WithEvents DGV1 As DataGridView
+    Friend WithEvents BtnZero As Button
+    Friend WithEvents BtnEdit As Button
+    Friend WithEvents CbLin20 As ComboBox
+    Friend WithEvents txta As TextBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents txtmu As TextBox
+    Friend WithEvents RbtnAutre As RadioButton
+    Friend WithEvents RbtnElasto As RadioButton
+    Friend WithEvents RbtnAcier As RadioButton
+    Friend WithEvents RbtnCentral As RadioButton
+    Friend WithEvents RbtnIsole As RadioButton
+    Friend WithEvents Nudmw As NumericUpDown
+    Friend WithEvents Label18 As Label
+    Friend WithEvents txtPhi5 As TextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Tb3 As TabPage
+    Friend WithEvents TC2 As TabControl
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents TxtLs2T As TextBox
+    Friend WithEvents Label29 As Label
+    Friend WithEvents TxtLs1T As TextBox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents TxtLs2l As TextBox
+    Friend WithEvents Label27 As Label
+    Friend WithEvents TxtLs1l As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents RbtnGuidageFlasqueSB As RadioButton
+    Friend WithEvents RbtnGuidageGalet As RadioButton
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Tb4 As TabPage
+    Friend WithEvents CbLin34 As ComboBox
     Friend WithEvents Txtej As System.Windows.Forms.TextBox
     Friend WithEvents Label33 As System.Windows.Forms.Label
     Friend WithEvents RbtnGalIFM As System.Windows.Forms.RadioButton
