@@ -1,7 +1,7 @@
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Assemblage poteau-poutre par platine d'about boulonnée (frmAssembPP, EC3.12 à EC3.17) : la fiche
+''' Assemblage poteau-poutre par platine d'about boulonnée (frmAssembPP, EC3.Assemblage_*) : la fiche
 ''' ouverte par le bouton caché du menu, un exemple, l'enregistrement puis la relecture
 ''' des données, le jarret, les erreurs de saisie et quelques règles du calcul.
 ''' </summary>
