@@ -321,7 +321,7 @@ Partial Module EC3
         Dim beta3() = {8.0, 4.9, 4.5, 4.45, 4.45, 4.45, 4.45, 4.45, 4.45, 4.45, 4.45, 4.45, 4.45, 4.45, 4.45}
         Dim Tab(9, 14) As Double
         Dim i As Integer
-        Dim ilam As Integer, jeta As Integer
+        Dim ilam As Integer
         Dim rlam As Integer, seta As Integer, kinter As Integer
         For i = 0 To 14
             Tab(2, i) = Lambda(i)

@@ -147,7 +147,6 @@ Partial Module EC3
         Dim fupl As Double   'limite d'élasticité de l'âme du poteau 'σt
         'Type of bolt
         'hole (valeurs pour clt classe 4.6 et 8.8)
-        Dim Dt As Double
         'valeurs pour clt classe 4.6 et 8.8)
 
         '-------------------------------------------------------------------------------------------------------------------------------------------------------------

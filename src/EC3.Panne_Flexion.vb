@@ -15,7 +15,7 @@ Partial Module EC3
         Dim verifOK As Boolean = True
         ' Nind numbers the combination headings; it is reset at each limit state and advanced only
         ' when a combination is printed.
-        Dim i, Nind As Integer              'Indice pour la combinaison la plus défavorable
+        Dim Nind As Integer              'Indice pour la combinaison la plus défavorable
         Dim Espace As String = String.Empty
         With General.Pan
             Dim Ds, Ts As Double            'Charge de plafond et autres charges permanentes

@@ -229,7 +229,6 @@ Module General
     ''' </summary>
     Sub Gestion_Keypress(ByRef ee As KeyPressEventArgs, ByVal text1 As TextBox,
                          Optional ByVal positif As Boolean = False, Optional ByVal entier As Boolean = False)
-        Dim d As Double
         Dim texte As String
         Dim sel As Boolean
 

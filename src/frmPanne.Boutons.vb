@@ -234,7 +234,6 @@ Partial Public Class frmPanne
                                     "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
                     RegWordPad.Close()
-                    Dim WordPadProcessPath As String = My.Application.Info.DirectoryPath
                     Dim MyWordPad As New ProcessStartInfo("wordpad.exe")
                     MyWordPad.WindowStyle = ProcessWindowStyle.Normal
                     MyWordPad.Arguments = """" & strFichDBreel & """"
@@ -249,7 +248,6 @@ Partial Public Class frmPanne
                                     "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
                     RegWord.Close()
-                    Dim WordProcessPath As String = My.Application.Info.DirectoryPath
                     Dim MyWord As New ProcessStartInfo("winword.exe")
                     MyWord.WindowStyle = ProcessWindowStyle.Normal
                     MyWord.Arguments = """" & strFichDBreel & """"

@@ -177,7 +177,6 @@ Partial Public Class frmPoteau
 
         Try
 
-            Dim message As String
 
             SauveguardeFenetre.Title = "Enregistrer le projet sous ..."
             ' The data folder is a sibling of the working directory, that is, the working
