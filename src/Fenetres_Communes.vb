@@ -2,7 +2,8 @@ Imports Microsoft.Win32             'Manipulation de base de registre (base de r
 
 ''' <summary>
 ''' Ce que les fenêtres de calcul (frmPanne, frmPoutre) font de la même façon sans toucher à leurs
-''' propres contrôles : la boîte d'enregistrement du projet et l'ouverture de la notice.
+''' propres contrôles : la boîte d'enregistrement du projet, l'écriture et l'ouverture de la note de
+''' calcul, l'ouverture de la notice.
 ''' </summary>
 Module Fenetres_Communes
 
@@ -59,6 +60,67 @@ Module Fenetres_Communes
             MessageBox.Show(msg, "Calculette Métal : appel à la notice", MessageBoxButtons.OK,
                             MessageBoxIcon.Exclamation)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Écrit la note Rtf (son texte s'accumule dans Sortie) sous le nom Nom, dans le dossier des notes
+    ''' de la configuration ou, à défaut, dans Note_de_calcul du répertoire courant, puis l'ouvre avec
+    ''' l'éditeur choisi dans la configuration. Titre est la légende des messages.
+    ''' </summary>
+    Sub Ecrire_Et_Ouvrir_Note(Nom As String, Rtf As To_Rtf.RtfAnsiTextWriter, Sortie As StringWriter, Titre As String)
+        Dim strFichDBreel As String
+        If Directory.Exists(Aff.msgResult) Then
+            strFichDBreel = Aff.msgResult & "\" & Nom
+        Else
+            ' The fallback is a Note_de_calcul subfolder of the current directory. The warning is
+            ' shown before the file is written there.
+            strFichDBreel = Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul\" & Nom
+            Directory.CreateDirectory(Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul")
+            MessageBox.Show("Attention ! Veuillez modifier le répertoire de sauvegarde de vos notes de calcul, celui actuellement référencé ne convient pas" &
+                            Environment.NewLine &
+                            "Veuillez vous rendre dans le formulaire de configuration pour le modifier",
+                             Titre, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
+        ' Generate fills Sortie, so it must run before the text is taken from the writer.
+        Rtf.Generate()                                                            'Génère la note de calcul .rtf
+        Dim ReportRtfText As String = Sortie.ToString()                              'Passe la structure Sortie dans une chaine
+        File.WriteAllText(strFichDBreel, ReportRtfText)                                 'Ecrit cette chaine dans un fichier rtf
+        ' 1 opens the built-in editor, 2 WordPad, 3 Word. Any other value writes the report but
+        ' opens nothing.
+        Select Case Aff.Editeur
+            Case 1
+                Dim fEditeur As New Editeur.frmEdit
+                fEditeur.Affichage_frmEdit(strFichDBreel)                               'Affichage de la note de calcul
+            Case 2
+                ' The presence of this key under HKEY_CLASSES_ROOT is the only check that WordPad
+                ' is available.
+                Dim RegWordPad As RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey("wordpad.exe")
+                If RegWordPad Is Nothing Then
+                    MessageBox.Show("WordPad inaccessible!" & Environment.NewLine &
+                                    "Impossible d'afficher la note de calcul", Titre, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Else
+                    RegWordPad.Close()
+                    Dim MyWordPad As New ProcessStartInfo("wordpad.exe")
+                    MyWordPad.WindowStyle = ProcessWindowStyle.Normal
+                    MyWordPad.Arguments = """" & strFichDBreel & """"
+                    Process.Start(MyWordPad)
+                End If
+            Case 3
+                ' As for WordPad, the existence of the word.application key is taken as the sign
+                ' that Word is installed.
+                Dim RegWord As RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey("word.application")
+                If RegWord Is Nothing Then
+                    MessageBox.Show("Word inaccessible!" & Environment.NewLine &
+                                    "Impossible d'afficher la note de calcul", Titre, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Else
+                    RegWord.Close()
+                    Dim MyWord As New ProcessStartInfo("winword.exe")
+                    MyWord.WindowStyle = ProcessWindowStyle.Normal
+                    MyWord.Arguments = """" & strFichDBreel & """"
+                    Process.Start(MyWord)
+                End If
+
+        End Select
     End Sub
 
 End Module

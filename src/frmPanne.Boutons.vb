@@ -157,7 +157,6 @@ Partial Public Class frmPanne
         '-------------------------------------------------------
         Dim ok_to_continue As Boolean = True
         Dim strFichRtf As String = String.Empty
-        Dim strFichDBreel As String = String.Empty
         '---------------------------------------------------
         'Lecture des données écrans
         '---------------------------------------------------
@@ -203,58 +202,7 @@ Partial Public Class frmPanne
         'Génération de la note de calcul
         '--------------------------------
         strFichRtf = "Ndc_Panne_" & Mise_en_Forme_date(CStr(Date.Now)) & ".rtf"
-        If Directory.Exists(Aff.msgResult) Then
-            strFichDBreel = Aff.msgResult & "\" & strFichRtf
-        Else
-            ' The fallback is a Note_de_calcul subfolder of the current directory. The warning is
-            ' shown before the file is written there.
-            strFichDBreel = Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul\" & strFichRtf
-            Directory.CreateDirectory(Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul")
-            MessageBox.Show("Attention ! Veuillez modifier le répertoire de sauvegarde de vos notes de calcul, celui actuellement référencé ne convient pas" &
-                            Environment.NewLine &
-                            "Veuillez vous rendre dans le formulaire de configuration pour le modifier",
-                             Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        End If
-        ' Generate fills WriterRtf, so it must run before the text is taken from the writer.
-        ReportRtf.Generate()                                                            'Génère la note de calcul .rtf
-        Dim ReportRtfText As String = WriterRtf.ToString()                              'Passe la structure WriterRtf dans une chaine
-        File.WriteAllText(strFichDBreel, ReportRtfText)                                 'Ecrit cette chaine dans un fichier rtf
-        ' 1 opens the built-in editor, 2 WordPad, 3 Word. Any other value writes the report but
-        ' opens nothing.
-        Select Case Aff.Editeur
-            Case 1
-                Dim fEditeur As New Editeur.frmEdit
-                fEditeur.Affichage_frmEdit(strFichDBreel)                               'Affichage de la note de calcul
-            Case 2
-                ' The presence of this key under HKEY_CLASSES_ROOT is the only check that WordPad
-                ' is available.
-                Dim RegWordPad As RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey("wordpad.exe")
-                If RegWordPad Is Nothing Then
-                    MessageBox.Show("WordPad inaccessible!" & Environment.NewLine &
-                                    "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Else
-                    RegWordPad.Close()
-                    Dim MyWordPad As New ProcessStartInfo("wordpad.exe")
-                    MyWordPad.WindowStyle = ProcessWindowStyle.Normal
-                    MyWordPad.Arguments = """" & strFichDBreel & """"
-                    Process.Start(MyWordPad)
-                End If
-            Case 3
-                ' As for WordPad, the existence of the word.application key is taken as the sign
-                ' that Word is installed.
-                Dim RegWord As RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey("word.application")
-                If RegWord Is Nothing Then
-                    MessageBox.Show("Word inaccessible!" & Environment.NewLine &
-                                    "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Else
-                    RegWord.Close()
-                    Dim MyWord As New ProcessStartInfo("winword.exe")
-                    MyWord.WindowStyle = ProcessWindowStyle.Normal
-                    MyWord.Arguments = """" & strFichDBreel & """"
-                    Process.Start(MyWord)
-                End If
-
-        End Select
+        Ecrire_Et_Ouvrir_Note(strFichRtf, ReportRtf, WriterRtf, Me.Text)
     End Sub
     Private Sub BtnAide_Click(sender As Object, e As EventArgs) Handles BtnAide.Click
         Call Affichage_Notice()

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32             'Manipulation de base de registre (base de registre)
-
 Public Class frmPoutre
     Inherits System.Windows.Forms.Form
     ' Poutre continue à travées identiques sous charges réparties identiques (menu F1), sur le
@@ -374,7 +372,6 @@ Public Class frmPoutre
     Private Sub BtnCalcul_Click(sender As Object, e As EventArgs) Handles BtnCalcul.Click
         Dim ok_to_continue As Boolean = True
         Dim strFichRtf As String = String.Empty
-        Dim strFichDBreel As String = String.Empty
 
         Lecture(ok_to_continue)
         If Not ok_to_continue Then Exit Sub
@@ -402,43 +399,7 @@ Public Class frmPoutre
         End If
 
         strFichRtf = "Ndc_Poutre_" & Mise_en_Forme_date(CStr(Date.Now)) & ".rtf"
-        If Directory.Exists(Aff.msgResult) Then
-            strFichDBreel = Aff.msgResult & "\" & strFichRtf
-        Else
-            strFichDBreel = Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul\" & strFichRtf
-            Directory.CreateDirectory(Directory.GetCurrentDirectory.ToString & "\" & "Note_de_calcul")
-            MessageBox.Show("Attention ! Veuillez modifier le répertoire de sauvegarde de vos notes de calcul, celui actuellement référencé ne convient pas" &
-                            Environment.NewLine &
-                            "Veuillez vous rendre dans le formulaire de configuration pour le modifier",
-                             Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        End If
-        ReportRtf.Generate()
-        Dim ReportRtfText As String = WriterRtf.ToString()
-        File.WriteAllText(strFichDBreel, ReportRtfText)
-        ' 1 opens the built-in editor, 2 WordPad, 3 Word, as in frmPanne.
-        Select Case Aff.Editeur
-            Case 1
-                Dim fEditeur As New Editeur.frmEdit
-                fEditeur.Affichage_frmEdit(strFichDBreel)
-            Case 2
-                Dim RegWordPad As RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey("wordpad.exe")
-                If RegWordPad Is Nothing Then
-                    MessageBox.Show("WordPad inaccessible!" & Environment.NewLine &
-                                    "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Else
-                    RegWordPad.Close()
-                    Process.Start("wordpad.exe", """" & strFichDBreel & """")
-                End If
-            Case 3
-                Dim RegWord As RegistryKey = My.Computer.Registry.ClassesRoot.OpenSubKey("word.application")
-                If RegWord Is Nothing Then
-                    MessageBox.Show("Word inaccessible!" & Environment.NewLine &
-                                    "Impossible d'afficher la note de calcul", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Else
-                    RegWord.Close()
-                    Process.Start("winword.exe", """" & strFichDBreel & """")
-                End If
-        End Select
+        Ecrire_Et_Ouvrir_Note(strFichRtf, ReportRtf, WriterRtf, Me.Text)
     End Sub
 
     Private Sub BtnAide_Click(sender As Object, e As EventArgs) Handles BtnAide.Click
