@@ -203,6 +203,7 @@ Partial Module EC3
         Dim tau2 As Double
         Dim σc As Double
         Dim σw As Double
+        Dim fvw As Double
 
         Select Case fyS
             Case 235
@@ -221,6 +222,8 @@ Partial Module EC3
                 Beta_w = 1.0
                 fup = 550.0
         End Select
+        ' Limit of the directional method, fu / (βw·γM2), shared by the flange and web welds.
+        fvw = fup / (Beta_w * γm2)
 
         ' sigmaP is only set for Assemblage = 10. Otherwise it stays 0 and the flange stresses
         ' print as 0.
@@ -264,7 +267,7 @@ Partial Module EC3
         rtf.NewLine()
         rtf.WriteString("τ2 = " & tau2.ToString("#0.0") & " MPa - contrainte tangente (dans le plan de la gorge) parallèle à l'axe de la soudure")
         rtf.NewLine()
-        rtf.WriteString("(σ ^ 2 + 3 * (τ1 ^ 2 + τ2 ^ 2)) ^ 0.5 = " & Fvs.ToString("#0.0") & If(Fvs <= fup / (Beta_w * γm2), " MPa < ", " MPa > ") & "fu /(βw. γm2) = " & (fup / (Beta_w * γm2)).ToString("#0.0") & If(Fvs <= fup / (Beta_w * γm2), " MPa - Inéquation vérifié", " MPa - Inéquation non vérifiée"))
+        rtf.WriteString("(σ ^ 2 + 3 * (τ1 ^ 2 + τ2 ^ 2)) ^ 0.5 = " & Fvs.ToString("#0.0") & If(Fvs <= fvw, " MPa < ", " MPa > ") & "fu /(βw. γm2) = " & fvw.ToString("#0.0") & If(Fvs <= fvw, " MPa - Inéquation vérifié", " MPa - Inéquation non vérifiée"))
         rtf.NewLine()
         rtf.NewLine()
 
@@ -284,7 +287,7 @@ Partial Module EC3
         rtf.NewLine()
         rtf.WriteString("τ2 = " & tau2.ToString("#0.0") & " MPa - contrainte tangente (dans le plan de la gorge) parallèle à l'axe de la soudure")
         rtf.NewLine()
-        rtf.WriteString("(σ ^ 2 + 3 * (τ1 ^ 2 + τ2 ^ 2)) ^ 0.5 = " & Fvs.ToString("#0.0") & If(Fvs <= fup / (Beta_w * γm2), " MPa < ", " MPa > ") & "fu /(βw. γm2) = " & (fup / (Beta_w * γm2)).ToString("#0.0") & If(Fvs <= fup / (Beta_w * γm2), " MPa - Inéquation vérifié", " MPa - Inéquation non vérifiée"))
+        rtf.WriteString("(σ ^ 2 + 3 * (τ1 ^ 2 + τ2 ^ 2)) ^ 0.5 = " & Fvs.ToString("#0.0") & If(Fvs <= fvw, " MPa < ", " MPa > ") & "fu /(βw. γm2) = " & fvw.ToString("#0.0") & If(Fvs <= fvw, " MPa - Inéquation vérifié", " MPa - Inéquation non vérifiée"))
 
         rtf.NewLine()
         rtf.NewLine()
