@@ -318,7 +318,7 @@ Partial Module EC3
             MmybRd = MplRd
         Else
             'incidence de l'effort normal sur le moment plastique résistant doit être pris en compte selon eq6.31 et les dispositions de l'§6.2.9.1(5)
-            a_coef = (AOB - 2 * bb * tfb * 0.01) / AOB
+            a_coef = (AOB - 2 * bb * tfb) / AOB
             If a_coef > 0.5 Then
                 a_coef = 0.5
             End If

@@ -773,8 +773,8 @@ Partial Module EC3
 
             End Select
 
-            ' Beyond 30 mm the grade is raised one step; at S460 the run ends with the note
-            ' written.
+            ' Beyond 30 mm the grade is raised one step and the thickness computed again; at S460
+            ' the run ends with the note written.
             If ti > 0.03 Then
                 Select Case fyp
                     Case 235
@@ -797,7 +797,6 @@ Partial Module EC3
                         Suite = False
                         Exit Sub
                 End Select
-                ti = 0
 
             ElseIf ti > tp Then
                 ' The thickness is only ever increased here, and values above 10 mm are rounded up
@@ -1075,28 +1074,29 @@ Partial Module EC3
             End If
 
             ' The tests are not exclusive. When -NEd is below several limits, the last one tested
-            ' sets the class, so their order matters.
+            ' sets the class, so they run from the largest limit, limite_c2 (class 3), to the
+            ' smallest, limite_c1 (class 1).
             If Classe_Section = 2 Then
                 If -NEd(i_comb) < limite_c1 Then
                     Classe_Section = 1
                 End If
             ElseIf Classe_Section = 3 Then
-                If -NEd(i_comb) < limite_c1 Then
-                    Classe_Section = 1
-                End If
                 If -NEd(i_comb) < limite_c1b Then
                     Classe_Section = 2
+                End If
+                If -NEd(i_comb) < limite_c1 Then
+                    Classe_Section = 1
                 End If
 
             ElseIf Classe_Section = 4 Then
-                If -NEd(i_comb) < limite_c1 Then
-                    Classe_Section = 1
+                If -NEd(i_comb) < limite_c2 Then
+                    Classe_Section = 3
                 End If
                 If -NEd(i_comb) < limite_c1b Then
                     Classe_Section = 2
                 End If
-                If -NEd(i_comb) < limite_c2 Then
-                    Classe_Section = 3
+                If -NEd(i_comb) < limite_c1 Then
+                    Classe_Section = 1
                 End If
             End If
 
@@ -1227,7 +1227,7 @@ Partial Module EC3
                     ' En vérification (platine ou tiges données), le tronçon en T et l'aire de tige sont ceux de la platine et des tiges retenues.
                     If Not dim_auto_Platine Then larg_T = beff : long_T = leff_T
                     If Not dim_auto_tige Then A_tige = Ars
-                    Calcul_Rigidite_Pied(MEd, NEd, m_Rd, e_1, zt, z_lev, Zc, larg_T, tp, m_ext, A_tige, d_tige, hcal, fck, long_T, ossature, Iyy, Lc, SAc, Fyc, Avertiss, Classe_Section, i_comb, rtf, Suite)
+                    Calcul_Rigidite_Pied(MEd, NEd, m_Rd, e_1, zt, z_lev, Zc, larg_T, tp, m_ext, A_tige, d_tige * 0.001, hcal, fck, long_T, ossature, Iyy, Lc, SAc, Fyc, Avertiss, Classe_Section, i_comb, rtf, Suite)
                     If Not Suite Then
                         Note_de_calcul = "Ndc_Pied_Encastre_" + General.Mise_en_Forme_date(Now) + ".rtf"
                         rtf.Generate()

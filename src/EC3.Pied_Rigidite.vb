@@ -38,17 +38,18 @@ Partial Module EC3
             μ = System.Math.Pow(1.5 * System.Math.Abs(MEd(iter)) / MRd, psi)
         End If
         E = 210000
-        Ecm = 22000 * ((Fck + 8) ^ (0.3))
+        Ecm = 22000 * (((Fck + 8) / 10) ^ (0.3))
 
         ' If NEd is zero, or its sign and e1 fit no branch, Sjini stays 0 and is reported as
         ' insufficient below.
         If NEd(iter) > 0 And e1 > zT Then
             'La réaction de la fondation se situe en T et en C
             kp = 0.425 * leff_comp * (tp ^ 3) / (m_ext ^ 3)
-            ' Example: ø = 0.02, hcal = 0.01, tp = 0.02 gives hr = 8 × 0.074 = 0.592.
-            hr = 8 * (ø + hcal + tp + 0.004 + 0.02)
+            ' Bolt elongation length: 8ø, then grout, plate, washer and half the nut. Example: ø =
+            ' 0.02, hcal = 0.01, tp = 0.02 gives hr = 0.16 + 0.054 = 0.214.
+            hr = 8 * ø + hcal + tp + 0.004 + 0.02
             kt = 2 * Asb / hr
-            keq = kp + kt
+            keq = 1 / ((1 / kp) + (1 / kt))
             kbp = Ecm * ((beff_comp * leff_comp) ^ 0.5) / (1.275 * E)
             Set_eff_comp = kbp
             ' Lever position ze is weighted by the tension and compression stiffnesses, so it lies
@@ -59,17 +60,17 @@ Partial Module EC3
         ElseIf NEd(iter) > 0 And e1 >= 0 Then
             'La réaction de la fondation se situe en T
             kp = 0.425 * leff_comp * (tp ^ 3) / (m_ext ^ 3)
-            hr = 8 * (ø + hcal + tp + 0.004 + 0.02)
+            hr = 8 * ø + hcal + tp + 0.004 + 0.02
             kt = 2 * Asb / hr
-            keq = kp + kt
+            keq = 1 / ((1 / kp) + (1 / kt))
             ' This is evaluated as (μ·2)/keq, so Sjini = E·z²·keq / (2μ).
             Sjini = E * (z ^ 2) / (μ * 2 * 1 / keq)
         ElseIf NEd(iter) < 0 And e1 <= -zC Then
             'La réaction de la fondation se situe en T et en C
             kp = 0.425 * leff_comp * (tp ^ 3) / (m_ext ^ 3)
-            hr = 8 * (ø + hcal + tp + 0.004 + 0.02)
+            hr = 8 * ø + hcal + tp + 0.004 + 0.02
             kt = 2 * Asb / hr
-            keq = kp + kt
+            keq = 1 / ((1 / kp) + (1 / kt))
             kbp = Ecm * ((beff_comp * leff_comp) ^ 0.5) / (1.275 * E)
             Set_eff_comp = kbp
             ze = ((zC * Set_eff_comp) - (zT * keq)) / (keq + Set_eff_comp)

@@ -105,6 +105,8 @@ Public Class PiedArticule
         ' Gorges de la bèche calculées avec γM2 = 1,25
         Assert.Equal("4", f.lblGbeche.Text)
         Assert.Contains("B\'e8che IPN 140,", Note())
+        ' (6.34) non satisfaite : a = (A - 2.b.tf)/A = 0,38, MnyRd = 19,4 x (1 - n)/(1 - 0,5a)
+        Assert.Contains("MnyRd = 18.6 KN.m", Note())
         m.Dispose()
     End Sub
 End Class
@@ -145,8 +147,8 @@ Public Class PiedEncastre
         Exemple(f)
         f.ChkbAvertiss.Checked = False
         Clic(f.BtnCalcul)
-        Assert.Empty(Messages)
-        Assert.Equal(4, Text.RegularExpressions.Regex.Matches(Note(), "Sjini  > Sjlim").Count)
+        ' Ecm = 22000.((fck + 8)/10)^0,3 ; platine et tiges (8ø + calage + platine + 24 mm) en série
+        Assert.Equal({"313.1", "58.2", "195.1", "133.1"}, Messages.Select(Function(x) Text.RegularExpressions.Regex.Match(x, "Sjini = ([\d.]+) < Slim = 317.1").Groups(1).Value))
         Assert.Equal(4, Text.RegularExpressions.Regex.Matches(Note(), "platine fl\\'e9chie").Count)
         Dim valeurs() As Double = MRd()
         Assert.Equal(4, valeurs.Length)
@@ -209,6 +211,33 @@ Public Class PiedEncastre
         Assert.Contains("Effort sollicitant = 2,547.0 KN.", Messages.Single())
         Assert.Empty(MRd())
         Assert.False(f.BtnNotedeCalcul.Visible Or f.lblProfilBeche.Visible)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Une_traction_qui_demande_plus_de_30_mm_en_S235_donne_une_platine_S275_plus_epaisse()
+        ' Fted 1 479 kN : 31,7 mm en S235, puis 29,3 mm en S275, arrondis à 30 mm
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.Texttp.Text = "20" : f.TextMed1.Text = "500"
+        Clic(f.BtnCalcul)
+        Assert.Equal(137.9, MRd()(0), 1)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Un_poteau_IPE_400_S355_peu_comprime_prend_la_meilleure_classe_permise()
+        ' Limites de NEd : 446 kN (classe 1), 643 kN (classe 2), 2 490 kN (classe 3)
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.CBMod.SelectedIndex = 1 : f.CBDim.Text = "400" : f.CBacier.SelectedIndex = 2
+        Clic(f.BtnCalcul)
+        Assert.Equal({"2", "1", "1", "2"}, Text.RegularExpressions.Regex.Matches(Note(), "Classement de la section transversale: (\d)").
+                     Cast(Of Text.RegularExpressions.Match)().Select(Function(x) x.Groups(1).Value))
         m.Dispose()
     End Sub
 
