@@ -213,17 +213,14 @@ Partial Module EC3
             If Classe = 2 Then
                 If Ned < faib_flex Then Classe = 1
             ElseIf Classe = 3 Then
-                ' When Ned is below both faib_flex and faib_gauch the result is class 2, because
-                ' the faib_gauch test runs last.
-                If Ned < faib_flex Then Classe = 1
+                ' The limits grow from faib_flex (class 1) to csi (class 3). The tests run from
+                ' the largest, so a later true test gives the better class.
                 If Ned < faib_gauch Then Classe = 2
+                If Ned < faib_flex Then Classe = 1
             ElseIf Classe = 4 Then
-                ' These tests run in sequence and a later true test overrides an earlier one. A
-                ' class 4 section with Ned below both faib_flex and csi therefore ends as class 3,
-                ' not class 1.
-                If Ned < faib_flex Then Classe = 1
-                If Ned < faib_gauch Then Classe = 2
                 If Ned < csi Then Classe = 3
+                If Ned < faib_gauch Then Classe = 2
+                If Ned < faib_flex Then Classe = 1
             End If
         End If
 

@@ -117,6 +117,17 @@ Public Class Poteau
     End Sub
 
     <Fact>
+    Public Sub Un_IPE_400_S355_peu_comprime_prend_la_meilleure_classe_permise_par_Ned()
+        ' Âme de classe 4 en compression pure, mais Ned = 100 kN reste sous la limite de la classe 1.
+        Dim f As frmPoteau = Fenetre()
+        Exemple(f)
+        f.CBMod.SelectedIndex = 1 : f.CBDim.Text = "400" : f.CBacier.SelectedIndex = 2
+        f.TextNed.Text = "100"
+        Clic(f.BtnCalcul)
+        Assert.Equal("Profilé de classe 1", f.lblClasse.Text)
+    End Sub
+
+    <Fact>
     Public Sub Une_longueur_nulle_est_refusee()
         Dim f As frmPoteau = Fenetre()
         Exemple(f)
