@@ -58,23 +58,28 @@ Partial Module EC3
 
             Wpl = Wpl + Awc1 * (hcw1 - hcy)
 
-            ' Here the axis lies under the beam bottom flange. In the Else branch it cuts through
-            ' that flange: tf3 is the part above the axis and tf4 the part below.
+            ' Here the axis lies under the beam bottom flange, in the haunch web, whose parts
+            ' above and below it both count. In the Else branch it cuts through that flange: tf3
+            ' is the part above the axis and tf4 the part below.
             If hjar > hcy Then
 
                 Wpl = Wpl + Af1 * (hcf1 - hcy)
+                Wpl = Wpl + Ar * (hr2 - hcy)
+                Wpl = Wpl + twb * ((hjar - hcy) ^ 2 + (hcy - tfb) ^ 2) / 2
+                Wpl = Wpl + Ar * (hcy - hr3)
+                Wpl = Wpl + Af2 * (hcy - hcf2)
 
             Else
 
                 Wpl = Wpl + Ar * (hr2 - hcy)
 
                 tf3 = tfb + hjar - hcy
-                Af03 = tfb * tf3
+                Af03 = bb * tf3
                 hcf03 = tf3 / 2
                 Wpl = Wpl + Af03 * hcf03
 
                 tf4 = tfb - tf3
-                Af04 = tfb * tf4
+                Af04 = bb * tf4
                 hcf04 = tf4 / 2
                 Wpl = Wpl + Af04 * hcf04
 

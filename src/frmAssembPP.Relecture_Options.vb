@@ -638,7 +638,7 @@ Partial Public Class frmAssembPP
     'Bouton PRS : activation des zones de saisie
     '-------------------------------------------------------------------------------
     Private Sub RbtnPRS_CheckedChanged(sender As Object, e As EventArgs) Handles RbtnPRS.CheckedChanged
-        If RbtnPRS.Enabled = True Then
+        If RbtnPRS.Checked = True Then
             Texth.Enabled = True
             Textb.Enabled = True
             Texttf.Enabled = True

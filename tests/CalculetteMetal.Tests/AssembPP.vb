@@ -149,6 +149,18 @@ Public Class AssembPP
     End Sub
 
     <Fact>
+    Public Sub Le_module_plastique_du_jarret_compte_toutes_les_parois_sous_l_axe_neutre()
+        ' IPE 360 et jarret de 350 mm (axe dans la semelle inférieure, largeur bb) puis de 400 mm
+        ' (axe dans l'âme du jarret) : somme des moments statiques des parois et des congés.
+        For Each cas As String() In {New String() {"750", "2,497.02"}, New String() {"800", "2,790.05"}}
+            Dim f As frmAssembPP = Fiche()
+            f.txtHpD.Text = cas(0) : f.txtLjarD.Text = "1500" : f.txtAlphaD.Text = "5"
+            Assert.Contains("Wpl= " & cas(1) & " cm3", Calcul(f))
+            Dispose()
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Traction_categorie_C_acier_S460_M14_et_portee_vide_suivent_les_regles()
         Dim f As frmAssembPP = Fiche()
         f.txtNb1.Text = "-20000"
