@@ -500,7 +500,7 @@ Partial Module EC3
                                 CombE.Charge_Pondere = (1.35 * .Chge.Gtot + 1.5 * qh2) * Cos(.Pente)
                                 CombF.Charge_Pondere = (1.35 * .Chge.Gtot + 1.5 * qh2) * Sin(.Pente)
                             Else
-                                I_g3 = qh2 * Lbu3 * (2 * .L - 2 * Lbu3) / .L ^ 2
+                                I_g3 = .Chge.Q_H * Lbu3 * (2 * .L - 2 * Lbu3) / .L ^ 2
                                 CombE.Charge_Pondere = (1.35 * .Chge.Gtot + 1.5 * I_g3) * Cos(.Pente)
                                 CombF.Charge_Pondere = (1.35 * .Chge.Gtot + 1.5 * I_g3) * Sin(.Pente)
                             End If

@@ -339,6 +339,7 @@ Partial Module EC3
                 Case 3
                     ' In class 3, My_Rd and Mz_Rd hold the elastic moduli in cm³, not moments.
                     ' Critere is later compared with fy, and the moduli are printed as Wely/Welz.
+                    ' A moment in daN.m over a modulus in cm³, times 10, gives MPa.
                     My_Rd = .Prof.Wely          'cm3
                     Mz_Rd = .Prof.Welz          'cm3
 
@@ -381,12 +382,12 @@ Partial Module EC3
                             Aff.msg_Avertiss.Add(mesg)
                             Mz_Rd = .Prof.Welz
                         End If
-                        Critere = Myy / My_Rd + Mz / Mz_Rd * 10000
+                        Critere = (Myy / My_Rd + Mz / Mz_Rd) * 10
                         rtf.WriteString("Pour une section de classe " & .Prof.Classe_Flexyy.ToString("#0") & " en présence d'effet de l'effort tranchant sur la résistance de la section à l'effort de flexion, la résistance de la section à la flexion déviée est assurée si (My / WelRy) + (Mz / WelRz) < fy/γM0 : équation (6.42) de l'article 6.2.9.2(1)")
                         rtf.NewLine()
 
                     Else
-                        Critere = Myy / My_Rd + Mz / Mz_Rd * 10000
+                        Critere = (Myy / My_Rd + Mz / Mz_Rd) * 10
                         rtf.WriteString("Pour une section de classe " & .Prof.Classe_Flexyy.ToString("#0") & " en l'absence d'effet de l'effort tranchant sur la résistance de la section à l'effort de flexion, la résistance de la section à la flexion déviée est assurée si (My / Wely) + (Mz / Welz) < fy/γM0 : équation (6.42) de l'article 6.2.9.2(1)")
                         rtf.NewLine()
                     End If

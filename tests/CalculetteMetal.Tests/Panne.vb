@@ -131,6 +131,17 @@ Public Class Panne
     End Sub
 
     <Fact>
+    Public Sub L_entretien_sur_plus_de_10_m2_part_de_la_charge_surfacique()
+        ' 6 m x 2 m : qk = 80 daN/m² sur Lbu = 2 entraxes, 80 x 4 x (12 - 8) / 36 = 35.6 daN/ml.
+        Dim f As frmPanne = Fenetre()
+        Exemple(f)
+        f.ChkbToitureH.Checked = True : f.ChkbEtancheite.Checked = True
+        Clic(f.BtnCalcul)
+        Dim n As String = Note()
+        Assert.Contains("fort de la panne : 138.1", n.Substring(n.IndexOf("1.35G + 1.5qk")))
+    End Sub
+
+    <Fact>
     Public Sub La_rigidite_de_la_tole_se_calcule_depuis_le_menu()
         Dossier()
         Dim f As frmS_tole = Ouvrir(Of frmS_tole)(Menu().BtnS)
