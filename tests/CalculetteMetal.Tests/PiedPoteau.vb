@@ -133,7 +133,12 @@ Public Class PiedEncastre
 
     ' Moments résistants MRd des quatre combinaisons, lus dans la note
     Private Function MRd() As Double()
-        Return Text.RegularExpressions.Regex.Matches(Note(), "soit moment r\\'e9sistant retenu de la platine MRd = (-?[\d,.]+) KN").
+        Return Valeurs("soit moment r\\'e9sistant retenu de la platine MRd = (-?[\d,.]+) KN")
+    End Function
+
+    ' Nombres que le motif saisit dans la note, dans l'ordre
+    Private Function Valeurs(motif As String) As Double()
+        Return Text.RegularExpressions.Regex.Matches(Note(), motif).
             Cast(Of Text.RegularExpressions.Match)().Select(Function(x) CDbl(x.Groups(1).Value)).ToArray()
     End Function
 
@@ -236,8 +241,7 @@ Public Class PiedEncastre
         Exemple(f)
         f.CBMod.SelectedIndex = 1 : f.CBDim.Text = "400" : f.CBacier.SelectedIndex = 2
         Clic(f.BtnCalcul)
-        Assert.Equal({"2", "1", "1", "2"}, Text.RegularExpressions.Regex.Matches(Note(), "Classement de la section transversale: (\d)").
-                     Cast(Of Text.RegularExpressions.Match)().Select(Function(x) x.Groups(1).Value))
+        Assert.Equal({2.0, 1, 1, 2}, Valeurs("Classement de la section transversale: (\d)"))
         m.Dispose()
     End Sub
 
