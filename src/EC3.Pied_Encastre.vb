@@ -1173,7 +1173,7 @@ Partial Module EC3
             rtf.WriteString(eps)
             rtf.NewLine()
 
-            If m_Rd < MEd(i_comb) Then
+            If m_Rd < Math.Abs(MEd(i_comb)) Then
                 eps = "Le moment résistant de la platine MRd = " + m_Rd.ToString("#,##0.0") + " KN.m < Moment sollicitant MEd = " + MEd(i_comb).ToString("#,##0.0") + " KN.m -> Non satisfaisant"
                 rtf.WriteString(eps)
                 rtf.NewLine()
@@ -1239,14 +1239,14 @@ Partial Module EC3
 
             End If
 
-            ' Moves i_comb past following combinations whose NEd is within 1e-9 of zero, even if
-            ' their MEd is not, so the outer loop skips them. Combination 4 always ends the loop.
+            ' Moves i_comb past following combinations whose NEd and MEd are both within 1e-9 of
+            ' zero, so the outer loop skips them. Combination 4 always ends the loop.
             Do
                 'on saute les combi nulles
                 If i_comb = 4 Then
                     Exit Do
                 End If
-                If Math.Abs(NEd(i_comb + 1)) > 0.000000001 Then Exit Do
+                If Math.Abs(NEd(i_comb + 1)) > 0.000000001 Or Math.Abs(MEd(i_comb + 1)) > 0.000000001 Then Exit Do
                 i_comb = i_comb + 1
             Loop
 

@@ -251,19 +251,19 @@ Z1:
         If bet_LT < 0 Then bet_LT = 0
         ' EN (1993-1-1 §§6.3.2.2(1) et (2))
         eta = 1
-        ' χLTmod and z are only set on the Else branch. When λLT0 ≤ alfa_LT, χLTmod keeps the
-        ' caller's value and the table receives z = 0.
+        ' modification facteur de déversement par le facteur Kc dans le cas des sections non constante - annexe NA.2.2 page 70
+        z = 1 - 0.5 * (1 - Kc) * (1 - 2 * System.Math.Pow((λLT0 - 0.8), 2))
+        If z > 1 Then z = 1
+        ' On the plateau (λLT0 ≤ alfa_LT) chi = 1, and chi / z, with z ≤ 1, is capped at 1.
         If λLT0 <= alfa_LT Then
             chi = 1
+            χLTmod = 1
         Else
             phi_LT = 0.5 * (1 + bet_LT * (λLT0 - alfa_LT) + eta * System.Math.Pow(λLT0, 2))
             chi = 1 / (phi_LT + System.Math.Sqrt(System.Math.Pow(phi_LT, 2) - eta * System.Math.Pow(λLT0, 2)))
             ' chi is capped first at 1/λLT0² and then at 1.
             If chi > 1 / System.Math.Pow(λLT0, 2) Then chi = 1 / System.Math.Pow(λLT0, 2)
             If chi > 1 Then chi = 1
-            ' modification facteur de déversement par le facteur Kc dans le cas des sections non constante - annexe NA.2.2 page 70
-            z = 1 - 0.5 * (1 - Kc) * (1 - 2 * System.Math.Pow((λLT0 - 0.8), 2))
-            If z > 1 Then z = 1
             χLTmod = chi / z
             If χLTmod > 1 / System.Math.Pow(λLT0, 2) Then χLTmod = 1 / System.Math.Pow(λLT0, 2)
             If χLTmod > 1 Then χLTmod = 1

@@ -764,8 +764,10 @@ Partial Module EC3
         lula1 *= lula2
         ' For example, fck = 25 gives τs = 1.26 MPa. With φ = 20 mm and fyb = 240 the basic length
         ' is 0.952 m. At 50 % utilisation that is 0.476 m, minus 0.268 m, giving 0.21 m. A small
-        ' utilisation can give zero or a negative length.
+        ' utilisation gives less than lb,min = max(0,3.lb,rqd ; 10ø ; 100 mm) of EN 1992-1-1
+        ' §8.4.4(1), which then governs.
         lbeq = lula1 - 13.39 * Phi * 0.001 ' Longueur d'ancrage minimale
+        lbeq = Math.Max(lbeq, Math.Max(0.3 * lula1, Math.Max(10 * Phi * 0.001, 0.1)))
 
         ' Rounded to whole centimetres.
         lbeq = Math.Round(lbeq * 100)

@@ -586,9 +586,10 @@ Partial Public Class frmAssembPP
                 LblEffortELS.Visible = True
             End If
         End If
-        ' The identical-bolting checkbox only makes sense with two plates, so it appears only in
-        ' the both-sides case.
+        ' The identical-plate and identical-bolting checkboxes only make sense with two plates,
+        ' so they appear only in the both-sides case.
         If RbtnPPbi.Checked = True Then
+            chkbPlatIdent.Visible = True
             ChkbBoulPlatIdent.Visible = True
         End If
         ' Called last so that the column tab is updated after all beam visibilities are settled.

@@ -149,6 +149,14 @@ Public Class AssembPP
     End Sub
 
     <Fact>
+    Public Sub Des_poutres_des_deux_cotes_offrent_la_case_platines_identiques()
+        Dim f As frmAssembPP = Fiche()
+        f.TabControl1.SelectedTab = f.Tb3
+        f.RbtnPPbi.Checked = True
+        Assert.True(f.chkbPlatIdent.Visible And f.GbPlatD.Visible)
+    End Sub
+
+    <Fact>
     Public Sub Le_module_plastique_du_jarret_compte_toutes_les_parois_sous_l_axe_neutre()
         ' IPE 360 et jarret de 350 mm (axe dans la semelle inférieure, largeur bb) puis de 400 mm
         ' (axe dans l'âme du jarret) : somme des moments statiques des parois et des congés.

@@ -90,6 +90,19 @@ Public Class PiedArticule
     End Sub
 
     <Fact>
+    Public Sub Sans_soulevement_l_ancrage_garde_sa_longueur_minimale()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedArti = Ouvrir(Of frmPiedArti)(m.BtnPiedArti)
+        Exemple(f)
+        f.TextNted.Text = "0"
+        Clic(f.BtnCalcul)
+        ' lb,min = max(0,3.lb,rqd ; 10ø ; 100 mm) en M20
+        Assert.Contains("L'ancrage sera de 20 cm avec crochet", Note())
+        m.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Beche_IPN_sous_fort_effort_tranchant()
         Dossier()
         Dim m As frmMenu = Menu()
@@ -242,6 +255,19 @@ Public Class PiedEncastre
         f.CBMod.SelectedIndex = 1 : f.CBDim.Text = "400" : f.CBacier.SelectedIndex = 2
         Clic(f.BtnCalcul)
         Assert.Equal({2.0, 1, 1, 2}, Valeurs("Classement de la section transversale: (\d)"))
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Un_moment_negatif_et_une_flexion_sans_effort_normal_sont_verifies()
+        Dossier()
+        Dim m As frmMenu = Menu()
+        Dim f As frmPiedEnc = Ouvrir(Of frmPiedEnc)(m.BtnPiedEnc)
+        Exemple(f)
+        f.TextMed3.Text = "-300" : f.TextNed4.Text = "0"
+        Clic(f.BtnCalcul)
+        Assert.Contains("MRd = 141.4 KN.m < Moment sollicitant MEd = -300.0 KN.m -> Non satisfaisant", Note())
+        Assert.Equal(113.1, MRd()(3), 1)
         m.Dispose()
     End Sub
 

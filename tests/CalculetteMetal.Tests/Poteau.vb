@@ -128,6 +128,17 @@ Public Class Poteau
     End Sub
 
     <Fact>
+    Public Sub Un_poteau_court_reste_sur_le_plateau_de_deversement()
+        ' Lc = 0,5 m : λLT sous le plateau, χLT = χLT,mod = 1
+        Dim f As frmPoteau = Fenetre()
+        Exemple(f)
+        f.TextLc.Text = "0.5"
+        Clic(f.BtnCalcul)
+        Assert.Contains("LTmod\cell \pard\intbl 1.000\cell", File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single()))
+        Assert.StartsWith("L'équation 6.61 est égal à 0.49 <1", f.lblResult661.Text)
+    End Sub
+
+    <Fact>
     Public Sub Une_longueur_nulle_est_refusee()
         Dim f As frmPoteau = Fenetre()
         Exemple(f)
