@@ -96,7 +96,7 @@ Public Class Poteau
         f.Textqy.Text = "5" : f.TextZg2y.Text = "0.1" : f.Textdy.Text = "1"
         Clic(f.BtnCalcul)
         ' Cmy,0 = 1 + (π².E.Iy.δ/(L².M) - 1).N/Ncr,y : E MPa, Iy cm4, δ cm, L m, M kN.m
-        Assert.Contains("Cmy0\cell \pard\intbl 1.099\cell", File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single()))
+        Assert.Contains("Cmy0\cell \pard\intbl 1.099\cell", Note())
         Assert.StartsWith("L'équation 6.61 est égal à 0.62 <1", f.lblResult661.Text)
     End Sub
 
@@ -134,7 +134,7 @@ Public Class Poteau
         Exemple(f)
         f.TextLc.Text = "0.5"
         Clic(f.BtnCalcul)
-        Assert.Contains("LTmod\cell \pard\intbl 1.000\cell", File.ReadAllText(Directory.GetFiles("Note_de_calcul").Single()))
+        Assert.Contains("LTmod\cell \pard\intbl 1.000\cell", Note())
         Assert.StartsWith("L'équation 6.61 est égal à 0.49 <1", f.lblResult661.Text)
     End Sub
 
